@@ -1,0 +1,4 @@
+Partial Class Frmgensenhyou
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class frmgensenhyou
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class frmNum
+    Inherits System.Windows.Forms.Form
+
+End Class

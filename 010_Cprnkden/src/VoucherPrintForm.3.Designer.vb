@@ -1,0 +1,4 @@
+Partial Class VoucherPrintForm
+    Inherits System.Windows.Forms.Form
+
+End Class

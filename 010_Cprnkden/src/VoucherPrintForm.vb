@@ -1,0 +1,516 @@
+Partial Public Class VoucherPrintForm
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Draws the voucher onto g: heading and date, debit rows from kyudentoutal, nonzero credit
+    ''' rows from goukeishouyo, both totals, the company name, then the grid sized to the number
+    ''' of rows drawn.
+    ''' </summary>
+    Private Sub hyoujidatatoku(ByVal row As Single, ByVal lm As Single, ByVal tm As Single, ByVal sfont As System.Drawing.Font, ByVal sdrawformat As System.Drawing.StringFormat, ByVal spen As System.Drawing.Pen, ByVal sbrush As System.Drawing.SolidBrush, ByVal g As System.Drawing.Graphics)
+
+        Dim wareki As String
+        Dim hido As Integer = 0
+        Dim haaiphone1 As Integer
+
+        With CsmDocument1
+            '文字幅の設定（全体）
+            .setsuumoji(0, sdrawformat)
+
+            ' The era name is fixed; only the year number comes from kaidata.nen.
+            wareki = "令和" & kaidata.nen & "年"
+
+            .hyoujitext(110, 15, "【　" + wareki + shomeishou(keisantuki) + "  伝 票　】", 0, lm, tm, sfont, sdrawformat, 0, g)
+            ' Str keeps its leading space here, so the month and the day each print with a
+            ' space before the digits.
+            .hyoujitext(40, 20, wareki & Str(dentuki) & "月" & Str(denhi) & "日", 0, lm, tm, sfont, sdrawformat, 0, g)
+
+            .hyoujitext(40, 30, "借方金額", 0, lm, tm, sfont, sdrawformat, 0, g)
+            .hyoujitext(80, 30, "借方科目", 0, lm, tm, sfont, sdrawformat, 0, g)
+            .hyoujitext(125, 30, "摘    要", 0, lm, tm, sfont, sdrawformat, 0, g)
+            .hyoujitext(180, 30, "貸方科目", 0, lm, tm, sfont, sdrawformat, 0, g)
+            .hyoujitext(220, 30, "貸方金額", 0, lm, tm, sfont, sdrawformat, 0, g)
+
+            '行数のカウント
+            '仕訳データ数
+            Dim j As Integer
+            Dim sykazu As Single = 0
+
+            ' Entries are scanned at indexes 1 to 197 in the same order as TransferEntries, so
+            ' the printed debit rows follow the order of the form's debit slots.
+            For j = 1 To 197
+                If kyudentoutal(j).kakunin = 1 Then
+                    .setsuumoji(1, sdrawformat)
+                    ' Each row sits 10 units below the last, starting at y = 40; the amount is
+                    ' drawn in setsuumoji mode 1 and the mode is set back to 0 before the text
+                    ' columns.
+                    .hyoujinum(72, 40 + sykazu * 10, kyudentoutal(j).kingaku, 0, 12, lm, tm, sfont, sdrawformat, 0, g)
+                    .setsuumoji(0, sdrawformat)
+                    ' Str puts a leading space before a non-negative number, which Trim
+                    ' removes so the code lines up with the account name after it.
+                    .hyoujitext(78, 40 + sykazu * 10, Trim(Str(kyudentoutal(j).kamokucode)), 0, lm, tm, sfont, sdrawformat, 0, g)
+                    .hyoujitext(87, 40 + sykazu * 10, kyudentoutal(j).kamokumei, 0, lm, tm, sfont, sdrawformat, 0, g)
+                    .hyoujitext(120, 40 + sykazu * 10, shomeishou(dummytuki), 0, lm, tm, sfont, sdrawformat, 0, g)
+                    sykazu = sykazu + 1
+                End If
+            Next
+
+            ' The debit row count is kept here because kmkzau counts credit rows separately,
+            ' starting from 0.
+            Dim sionokzau As Single
+            sionokzau = sykazu
+
+
+            '仮仮仮仮仮仮仮
+            Dim kmkzau As Single = 0
+            '諸衝引キのデータがあったとき
+
+            If goukeishouyo.kenpo <> 0 Then
+                ' A credit row is drawn only for a nonzero amount and takes the next free row,
+                ' so a kind with no amount leaves no gap.
+                .setsuumoji(1, sdrawformat)
+                .hyoujinum(252, 40 + kmkzau * 10, goukeishouyo.kenpo, 0, 12, lm, tm, sfont, sdrawformat, 0, g)
+                .setsuumoji(0, sdrawformat)
+                .hyoujitext(190, 40 + kmkzau * 10, shodenkamoku(1).kamokumei, 0, lm, tm, sfont, sdrawformat, 0, g)
+                .hyoujitext(177, 40 + kmkzau * 10, Trim(Str(shodenkamoku(1).kamokucode)), 0, lm, tm, sfont, sdrawformat, 0, g)
+                .hyoujitext(150, 40 + kmkzau * 10, "健康保険料", 0, lm, tm, sfont, sdrawformat, 0, g)
+                kmkzau = kmkzau + 1
+            End If
+            If goukeishouyo.kousei <> 0 Then
+                .setsuumoji(1, sdrawformat)
+                .hyoujinum(252, 40 + kmkzau * 10, goukeishouyo.kousei, 0, 12, lm, tm, sfont, sdrawformat, 0, g)
+                .setsuumoji(0, sdrawformat)
+                .hyoujitext(190, 40 + kmkzau * 10, shodenkamoku(2).kamokumei, 0, lm, tm, sfont, sdrawformat, 0, g)
+                .hyoujitext(177, 40 + kmkzau * 10, Trim(Str(shodenkamoku(2).kamokucode)), 0, lm, tm, sfont, sdrawformat, 0, g)
+                .hyoujitext(150, 40 + kmkzau * 10, "厚生年金料", 0, lm, tm, sfont, sdrawformat, 0, g)
+                kmkzau = kmkzau + 1
+            End If
+            If goukeishouyo.koyou <> 0 Then
+                .setsuumoji(1, sdrawformat)
+                .hyoujinum(252, 40 + kmkzau * 10, goukeishouyo.koyou, 0, 12, lm, tm, sfont, sdrawformat, 0, g)
+                .setsuumoji(0, sdrawformat)
+                .hyoujitext(190, 40 + kmkzau * 10, shodenkamoku(3).kamokumei, 0, lm, tm, sfont, sdrawformat, 0, g)
+                .hyoujitext(177, 40 + kmkzau * 10, Trim(Str(shodenkamoku(3).kamokucode)), 0, lm, tm, sfont, sdrawformat, 0, g)
+                .hyoujitext(150, 40 + kmkzau * 10, "雇用保険料", 0, lm, tm, sfont, sdrawformat, 0, g)
+                kmkzau = kmkzau + 1
+            End If
+
+            If goukeishouyo.dummykoyou <> 0 Then
+                .setsuumoji(1, sdrawformat)
+                .hyoujinum(252, 40 + kmkzau * 10, goukeishouyo.dummykoyou, 0, 12, lm, tm, sfont, sdrawformat, 0, g)
+                .setsuumoji(0, sdrawformat)
+                .hyoujitext(190, 40 + kmkzau * 10, shodenkamoku(4).kamokumei, 0, lm, tm, sfont, sdrawformat, 0, g)
+                .hyoujitext(177, 40 + kmkzau * 10, Trim(Str(shodenkamoku(4).kamokucode)), 0, lm, tm, sfont, sdrawformat, 0, g)
+                .hyoujitext(150, 40 + kmkzau * 10, "雇用保険料", 0, lm, tm, sfont, sdrawformat, 0, g)
+                kmkzau = kmkzau + 1
+            End If
+
+
+            If goukeishouyo.gensen <> 0 Then
+                .setsuumoji(1, sdrawformat)
+                .hyoujinum(252, 40 + kmkzau * 10, goukeishouyo.gensen, 0, 12, lm, tm, sfont, sdrawformat, 0, g)
+                .setsuumoji(0, sdrawformat)
+                .hyoujitext(190, 40 + kmkzau * 10, shodenkamoku(5).kamokumei, 0, lm, tm, sfont, sdrawformat, 0, g)
+                .hyoujitext(177, 40 + kmkzau * 10, Trim(Str(shodenkamoku(5).kamokucode)), 0, lm, tm, sfont, sdrawformat, 0, g)
+                .hyoujitext(150, 40 + kmkzau * 10, "源泉所得税", 0, lm, tm, sfont, sdrawformat, 0, g)
+                kmkzau = kmkzau + 1
+            End If
+
+            If goukeishouyo.koujo1 <> 0 Then
+                .setsuumoji(1, sdrawformat)
+                .hyoujinum(252, 40 + kmkzau * 10, goukeishouyo.koujo1, 0, 12, lm, tm, sfont, sdrawformat, 0, g)
+                .setsuumoji(0, sdrawformat)
+                .hyoujitext(190, 40 + kmkzau * 10, shodenkamoku(6).kamokumei, 0, lm, tm, sfont, sdrawformat, 0, g)
+                .hyoujitext(177, 40 + kmkzau * 10, Trim(Str(shodenkamoku(6).kamokucode)), 0, lm, tm, sfont, sdrawformat, 0, g)
+                ' wareki is reused here for the deduction label; the era string it held was
+                ' only needed for the header, which is already drawn.
+                wareki = kyuyoteate(21)
+                .hyoujitext(150, 40 + kmkzau * 10, wareki, 0, lm, tm, sfont, sdrawformat, 0, g)
+                kmkzau = kmkzau + 1
+
+            End If
+            If goukeishouyo.koujo2 <> 0 Then
+                .setsuumoji(1, sdrawformat)
+                .hyoujinum(252, 40 + kmkzau * 10, goukeishouyo.koujo2, 0, 12, lm, tm, sfont, sdrawformat, 0, g)
+                .setsuumoji(0, sdrawformat)
+                .hyoujitext(190, 40 + kmkzau * 10, shodenkamoku(7).kamokumei, 0, lm, tm, sfont, sdrawformat, 0, g)
+                .hyoujitext(177, 40 + kmkzau * 10, Trim(Str(shodenkamoku(7).kamokucode)), 0, lm, tm, sfont, sdrawformat, 0, g)
+                wareki = kyuyoteate(22)
+                .hyoujitext(150, 40 + kmkzau * 10, wareki, 0, lm, tm, sfont, sdrawformat, 0, g)
+                kmkzau = kmkzau + 1
+            End If
+            If goukeishouyo.koujo3 <> 0 Then
+                .setsuumoji(1, sdrawformat)
+                .hyoujinum(252, 40 + kmkzau * 10, goukeishouyo.koujo3, 0, 12, lm, tm, sfont, sdrawformat, 0, g)
+                .setsuumoji(0, sdrawformat)
+                .hyoujitext(190, 40 + kmkzau * 10, shodenkamoku(8).kamokumei, 0, lm, tm, sfont, sdrawformat, 0, g)
+                .hyoujitext(177, 40 + kmkzau * 10, Trim(Str(shodenkamoku(8).kamokucode)), 0, lm, tm, sfont, sdrawformat, 0, g)
+                wareki = kyuyoteate(23)
+                .hyoujitext(150, 40 + kmkzau * 10, wareki, 0, lm, tm, sfont, sdrawformat, 0, g)
+                kmkzau = kmkzau + 1
+            End If
+
+            If goukeishouyo.shikyukingaku <> 0 Then
+                .setsuumoji(1, sdrawformat)
+                .hyoujinum(252, 40 + kmkzau * 10, goukeishouyo.shikyukingaku, 0, 12, lm, tm, sfont, sdrawformat, 0, g)
+                .setsuumoji(0, sdrawformat)
+                .hyoujitext(190, 40 + kmkzau * 10, shodenkamoku(9).kamokumei, 0, lm, tm, sfont, sdrawformat, 0, g)
+                .hyoujitext(177, 40 + kmkzau * 10, Trim(Str(shodenkamoku(9).kamokucode)), 0, lm, tm, sfont, sdrawformat, 0, g)
+                .hyoujitext(150, 40 + kmkzau * 10, "賞　与", 0, lm, tm, sfont, sdrawformat, 0, g)
+                kmkzau = kmkzau + 1
+            End If
+
+            '仮仮仮仮仮仮仮
+            If sionokzau > kmkzau Then
+                kmkzau = sionokzau
+            End If
+
+            '合計の出力
+            .setsuumoji(1, sdrawformat)
+            ' These totals are not summed here; they are the values TransferEntries last
+            ' stored, so the slip shows zero or earlier totals unless TransferEntries ran
+            ' first on the same data.
+            .hyoujinum(72, 40 + kmkzau * 10, karitoutal, 0, 12, lm, tm, sfont, sdrawformat, 0, g)
+            .hyoujinum(252, 40 + kmkzau * 10, kasitoutal, 0, 12, lm, tm, sfont, sdrawformat, 0, g)
+
+
+            .setsuumoji(0, sdrawformat)
+            .hyoujitext(85, 40 + kmkzau * 10, "合  計", 0, lm, tm, sfont, sdrawformat, 0, g)
+            .hyoujitext(190, 40 + kmkzau * 10, "合  計", 0, lm, tm, sfont, sdrawformat, 0, g)
+            ' Moving past the totals row before placing the company name puts the name 20
+            ' units below the totals: totals at 40 + k * 10, name at 50 + (k + 1) * 10.
+            kmkzau = kmkzau + 1
+            .hyoujitext(40, 50 + kmkzau * 10, "商号：" & kaidata.shogo, 0, lm, tm, sfont, sdrawformat, 0, g)
+
+
+            ' Both boxes grow with kmkzau, which by now also counts the totals row; with
+            ' kmkzau = 6 the inner box edge argument is 6 * 10 + 37 = 97.
+            .hyouRectangle(25, 10, 265, kmkzau * 10 + 45, 0, hido, lm, tm, spen, sbrush, g)
+            .hyouRectangle(35, 27, 255, kmkzau * 10 + 37, 0, hido, lm, tm, spen, sbrush, g)
+            ' Rules run from y = 37 to y = kmkzau * 10 + 37, one under the heading and one
+            ' under each printed row; with kmkzau = 6 they fall at 37, 47, ... 97, and the
+            ' last one meets the bottom edge of the inner box.
+            For haaiphone1 = 1 To kmkzau + 1
+                Dim handan As Single = 27 + haaiphone1 * 10
+                .hyouLine(35, handan, 255, handan, 0, hido, lm, tm, spen, sbrush, g)
+            Next
+
+            '投入頁項目行線（数値）
+            .hyouLine(115, 27, 115, kmkzau * 10 + 37, 0, hido, lm, tm, spen, sbrush, g)
+            .hyouLine(175, 27, 175, kmkzau * 10 + 37, 0, hido, lm, tm, spen, sbrush, g)
+            .hyouLine(215, 27, 215, kmkzau * 10 + 37, 0, hido, lm, tm, spen, sbrush, g)
+            '項目行線（文字)
+            .hyouLine(74, 27, 74, kmkzau * 10 + 37, 0, hido, lm, tm, spen, sbrush, g)
+
+        End With
+
+    End Sub
+    ''' <summary>
+    ''' Copies one entry's account name, code, amount and memo into debit slot z; sen picks the
+    ''' source table and a is the index into it.
+    ''' </summary>
+    Private Sub kariokikae(ByVal sen As Integer, ByVal z As Integer, ByVal a As Integer, ByVal kingaku As Decimal, ByVal tekiyou As String)
+
+
+        Dim kamokumei As String = ""
+        Dim kamokucode As String = ""
+        Dim kingakudata As String = ""
+        Dim tekiyoudata As String = ""
+
+        Dim i As Integer
+        '1の時は給与転送　2の時は証憑のパラメータ
+
+        i = sen
+
+        ' A sen other than 1 or 2 leaves all four values empty, and the chosen slot is then
+        ' cleared rather than left as it was.
+        Select Case i
+            Case 1
+                kamokumei = datateigi.kyudentoutal(a).kamokumei
+                kamokucode = datateigi.kyudentoutal(a).kamokucode
+                kingakudata = kingaku.ToString
+                tekiyoudata = tekiyou
+            Case 2
+
+                kamokumei = datateigi.shodenkamoku(a).kamokumei
+                kamokucode = CStr(datateigi.shodenkamoku(a).kamokucode)
+                kingakudata = kingaku.ToString
+                tekiyoudata = tekiyou
+        End Select
+
+        ' A slot number outside 0 to 10 matches no Case, so the call changes nothing on the
+        ' form.
+        Select Case z
+            Case 0
+                karikamoku0.Text = kamokumei
+                karicode0.Text = kamokucode
+                karikingaku0.Text = kingakudata
+                karitekiyou0.Text = tekiyoudata
+            Case 1
+                karikamoku1.Text = kamokumei
+                karicode1.Text = kamokucode
+                karikingaku1.Text = kingakudata
+                karitekiyou1.Text = tekiyoudata
+            Case 2
+                karikamoku2.Text = kamokumei
+                karicode2.Text = kamokucode
+                karikingaku2.Text = kingakudata
+                karitekiyou2.Text = tekiyoudata
+            Case 3
+                karikamoku3.Text = kamokumei
+                karicode3.Text = kamokucode
+                karikingaku3.Text = kingakudata
+                karitekiyou3.Text = tekiyoudata
+
+            Case 4
+                karikamoku4.Text = kamokumei
+                karicode4.Text = kamokucode
+                karikingaku4.Text = kingakudata
+                karitekiyou4.Text = tekiyoudata
+
+            Case 5
+                karikamoku5.Text = kamokumei
+                karicode5.Text = kamokucode
+                karikingaku5.Text = kingakudata
+                karitekiyou5.Text = tekiyoudata
+
+            Case 6
+                karikamoku6.Text = kamokumei
+                karicode6.Text = kamokucode
+                karikingaku6.Text = kingakudata
+                karitekiyou6.Text = tekiyoudata
+
+            Case 7
+                karikamoku7.Text = kamokumei
+                karicode7.Text = kamokucode
+                karikingaku7.Text = kingakudata
+                karitekiyou7.Text = tekiyoudata
+
+            Case 8
+                karikamoku8.Text = kamokumei
+                karicode8.Text = kamokucode
+                karikingaku8.Text = kingakudata
+                karitekiyou8.Text = tekiyoudata
+
+            Case 9
+                karikamoku9.Text = kamokumei
+                karicode9.Text = kamokucode
+                karikingaku9.Text = kingakudata
+                karitekiyou9.Text = tekiyoudata
+            Case 10
+                karikamoku10.Text = kamokumei
+                karicode10.Text = kamokucode
+                karikingaku10.Text = kingakudata
+                karitekiyou0.Text = tekiyoudata
+        End Select
+    End Sub
+    ''' <summary>
+    ''' Same as kariokikae, but fills credit slot z.
+    ''' </summary>
+    Private Sub kasiokikae(ByVal sen As Integer, ByVal z As Integer, ByVal a As Integer, ByVal kingaku As Decimal, ByVal tekiyou As String)
+
+
+        Dim kamokumei As String = ""
+        Dim kamokucode As String = ""
+        Dim kingakudata As String = ""
+        Dim tekiyoudata As String = ""
+
+        Dim i As Integer
+        '1の時は給与転送　2の時は証憑のパラメータ
+
+        i = sen
+
+        Select Case i
+            Case 1
+                kamokumei = datateigi.kyudentoutal(a).kamokumei
+                kamokucode = datateigi.kyudentoutal(a).kamokucode
+                kingakudata = kingaku.ToString
+                tekiyoudata = tekiyou
+            Case 2
+
+                kamokumei = datateigi.shodenkamoku(a).kamokumei
+                kamokucode = CStr(datateigi.shodenkamoku(a).kamokucode)
+                kingakudata = kingaku.ToString
+                tekiyoudata = tekiyou
+        End Select
+
+        Select Case z
+            Case 0
+                kasikamoku0.Text = kamokumei
+                kasicode0.Text = kamokucode
+                kasikingaku0.Text = kingakudata
+                CreditMemo0.Text = tekiyoudata
+            Case 1
+                kasikamoku1.Text = kamokumei
+                kasicode1.Text = kamokucode
+                kasikingaku1.Text = kingakudata
+                CreditMemo1.Text = tekiyoudata
+            Case 2
+                kasikamoku2.Text = kamokumei
+                kasicode2.Text = kamokucode
+                kasikingaku2.Text = kingakudata
+                CreditMemo2.Text = tekiyoudata
+            Case 3
+                kasikamoku3.Text = kamokumei
+                kasicode3.Text = kamokucode
+                kasikingaku3.Text = kingakudata
+                CreditMemo3.Text = tekiyoudata
+
+            Case 4
+                kasikamoku4.Text = kamokumei
+                kasicode4.Text = kamokucode
+                kasikingaku4.Text = kingakudata
+                CreditMemo4.Text = tekiyoudata
+
+            Case 5
+                kasikamoku5.Text = kamokumei
+                kasicode5.Text = kamokucode
+                kasikingaku5.Text = kingakudata
+                CreditMemo5.Text = tekiyoudata
+
+            Case 6
+                kasikamoku6.Text = kamokumei
+                kasicode6.Text = kamokucode
+                kasikingaku6.Text = kingakudata
+                CreditMemo6.Text = tekiyoudata
+
+            Case 7
+                kasikamoku7.Text = kamokumei
+                kasicode7.Text = kamokucode
+                kasikingaku7.Text = kingakudata
+                CreditMemo7.Text = tekiyoudata
+
+            Case 8
+                kasikamoku8.Text = kamokumei
+                kasicode8.Text = kamokucode
+                kasikingaku8.Text = kingakudata
+                CreditMemo8.Text = tekiyoudata
+
+            Case 9
+                kasikamoku9.Text = kamokumei
+                kasicode9.Text = kamokucode
+                kasikingaku9.Text = kingakudata
+                CreditMemo9.Text = tekiyoudata
+
+            Case 10
+                kasikamoku10.Text = kamokumei
+                kasicode10.Text = kamokucode
+                kasikingaku10.Text = kingakudata
+                CreditMemo0.Text = tekiyoudata
+
+        End Select
+    End Sub
+    ''' <summary>
+    ''' Fills the form's debit and credit fields from the same data the slip prints and
+    ''' recomputes both totals, which hyoujidatatoku later prints.
+    ''' </summary>
+    Public Sub TransferEntries()
+
+        Dim i As Integer
+        Dim kamoku As String = ""
+
+
+        Dim syoz As Integer  '証憑の行数カウント
+
+        nyusen.datanyusen(14)
+
+
+        ' Both totals are reset first so that running the transfer again replaces the sums
+        ' instead of adding to them.
+        datateigi.karitoutal = 0
+        datateigi.kasitoutal = 0
+        '1番目は給与領域をコピー
+
+        syoz = 0
+        ' Every entry flagged kakunin = 1 adds to the debit total, but kariokikae fills only
+        ' slots 0 to 10, so from the twelfth such entry on an amount counts in the total
+        ' without appearing in any field.
+        For i = 1 To 197
+            If datateigi.kyudentoutal(i).kakunin = 1 Then
+                kariokikae(1, syoz, i, datateigi.kyudentoutal(i).kingaku, "賞与")
+                datateigi.karitoutal = datateigi.karitoutal + datateigi.kyudentoutal(i).kingaku
+                syoz = syoz + 1
+            End If
+        Next
+
+        ' Credit slots are numbered from 0 on their own, whatever number of debit slots was
+        ' filled.
+        syoz = 0
+        If datateigi.goukeishouyo.kenpo <> 0 Then
+            ' The shodenkamoku index is fixed per kind, 1 for health insurance through 9 for
+            ' the bonus, and matches the index hyoujidatatoku prints for the same kind.
+            i = 1
+            kasiokikae(2, syoz, i, datateigi.goukeishouyo.kenpo, "健康保険料")
+            datateigi.kasitoutal = datateigi.kasitoutal + datateigi.goukeishouyo.kenpo
+            syoz = syoz + 1
+        End If
+        If datateigi.goukeishouyo.kousei <> 0 Then
+            i = 2
+            kasiokikae(2, syoz, i, datateigi.goukeishouyo.kousei, "厚生年金料")
+            datateigi.kasitoutal = datateigi.kasitoutal + datateigi.goukeishouyo.kousei
+            syoz = syoz + 1
+        End If
+
+        If datateigi.goukeishouyo.koyou <> 0 Then
+            i = 3
+            kasiokikae(2, syoz, i, datateigi.goukeishouyo.koyou, "雇用保険料")
+            datateigi.kasitoutal = datateigi.kasitoutal + datateigi.goukeishouyo.koyou
+            syoz = syoz + 1
+        End If
+
+        If datateigi.goukeishouyo.dummykoyou <> 0 Then
+            i = 4
+            kasiokikae(2, syoz, i, datateigi.goukeishouyo.dummykoyou, "雇用保険料")
+            datateigi.kasitoutal = datateigi.kasitoutal + datateigi.goukeishouyo.dummykoyou
+            syoz = syoz + 1
+        End If
+
+
+        If datateigi.goukeishouyo.gensen <> 0 Then
+            i = 5
+            kasiokikae(2, syoz, i, datateigi.goukeishouyo.gensen, "源泉所得税")
+            datateigi.kasitoutal = datateigi.kasitoutal + datateigi.goukeishouyo.gensen
+            syoz = syoz + 1
+        End If
+
+
+        If datateigi.goukeishouyo.koujo1 <> 0 Then
+            ' Deductions 1 to 3 and the bonus get an empty memo on the form, while the printed
+            ' slip labels the first three from kyuyoteate(21) to (23) and the bonus with a
+            ' fixed word.
+            kamoku = ""
+            i = 6
+            kasiokikae(2, syoz, i, datateigi.goukeishouyo.koujo1, kamoku)
+            datateigi.kasitoutal = datateigi.kasitoutal + datateigi.goukeishouyo.koujo1
+            syoz = syoz + 1
+        End If
+
+        If datateigi.goukeishouyo.koujo2 <> 0 Then
+            kamoku = ""
+            i = 7
+            kasiokikae(2, syoz, i, datateigi.goukeishouyo.koujo2, kamoku)
+            datateigi.kasitoutal = datateigi.kasitoutal + datateigi.goukeishouyo.koujo2
+            syoz = syoz + 1
+        End If
+
+        If datateigi.goukeishouyo.koujo3 <> 0 Then
+            kamoku = ""
+            i = 8
+            kasiokikae(2, syoz, i, datateigi.goukeishouyo.koujo3, kamoku)
+            datateigi.kasitoutal = datateigi.kasitoutal + datateigi.goukeishouyo.koujo3
+            syoz = syoz + 1
+        End If
+        If datateigi.goukeishouyo.shikyukingaku <> 0 Then
+            kamoku = ""
+            i = 9
+            kasiokikae(2, syoz, i, datateigi.goukeishouyo.shikyukingaku, kamoku)
+            datateigi.kasitoutal = datateigi.kasitoutal + datateigi.goukeishouyo.shikyukingaku
+        End If
+
+        ' The totals go to the slot 11 fields, one past the last entry slot.
+        karikingaku11.Text = datateigi.karitoutal.ToString
+        kasikingaku11.Text = datateigi.kasitoutal.ToString
+
+        Exit Sub
+    End Sub
+
+End Class

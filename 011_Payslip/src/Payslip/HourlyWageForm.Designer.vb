@@ -1,0 +1,636 @@
+Namespace Payslip
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class HourlyWageForm
+    Inherits System.Windows.Forms.Form
+
+    'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Windows フォーム デザイナーで必要です。
+    Private components As System.ComponentModel.IContainer
+
+    'メモ: 以下のプロシージャは Windows フォーム デザイナーで必要です。
+    'Windows フォーム デザイナーを使用して変更できます。  
+    'コード エディターを使って変更しないでください。
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.midasi0 = New System.Windows.Forms.Label()
+        Me.Label11 = New System.Windows.Forms.Label()
+        Me.FlowLayoutPanel1 = New System.Windows.Forms.FlowLayoutPanel()
+        Me.kamoku0 = New System.Windows.Forms.Label()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.Label8 = New System.Windows.Forms.Label()
+        Me.Label9 = New System.Windows.Forms.Label()
+        Me.zendata0 = New CustomControls.textex()
+        Me.zendata1 = New CustomControls.textex()
+        Me.Label4 = New System.Windows.Forms.Label()
+        Me.zendata2 = New CustomControls.textex()
+        Me.Label5 = New System.Windows.Forms.Label()
+        Me.zendata3 = New CustomControls.textex()
+        Me.zendata4 = New CustomControls.textex()
+        Me.zendata5 = New CustomControls.textex()
+        Me.zendata6 = New CustomControls.textex()
+        Me.suutinyu0 = New CustomControls.textex()
+        Me.suutinyu1 = New CustomControls.textex()
+        Me.Label6 = New System.Windows.Forms.Label()
+        Me.suutinyu2 = New CustomControls.textex()
+        Me.Label7 = New System.Windows.Forms.Label()
+        Me.suutinyu3 = New CustomControls.textex()
+        Me.suutinyu4 = New CustomControls.textex()
+        Me.suutinyu5 = New CustomControls.textex()
+        Me.suutinyu6 = New CustomControls.textex()
+        Me.Button1 = New System.Windows.Forms.Button()
+        Me.Label10 = New System.Windows.Forms.Label()
+        Me.Label14 = New System.Windows.Forms.Label()
+        Me.NameLabel = New System.Windows.Forms.Label()
+        Me.Button2 = New System.Windows.Forms.Button()
+        Me.Label12 = New System.Windows.Forms.Label()
+        Me.FlowLayoutPanel1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'midasi0
+        '
+        Me.midasi0.BackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.midasi0.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.midasi0.Font = New System.Drawing.Font("MS UI Gothic", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.midasi0.ForeColor = System.Drawing.Color.White
+        Me.midasi0.Location = New System.Drawing.Point(109, 9)
+        Me.midasi0.Name = "midasi0"
+        Me.midasi0.Size = New System.Drawing.Size(304, 40)
+        Me.midasi0.TabIndex = 4
+        Me.midasi0.Text = "☆☆　基本手当・時給入力　☆☆"
+        Me.midasi0.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Label11
+        '
+        Me.Label11.BackColor = System.Drawing.Color.Red
+        Me.Label11.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Label11.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label11.ForeColor = System.Drawing.Color.White
+        Me.Label11.Location = New System.Drawing.Point(21, 243)
+        Me.Label11.Name = "Label11"
+        Me.Label11.Size = New System.Drawing.Size(104, 27)
+        Me.Label11.TabIndex = 5
+        Me.Label11.Text = "上段は前月分"
+        Me.Label11.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'FlowLayoutPanel1
+        '
+        Me.FlowLayoutPanel1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.FlowLayoutPanel1.Controls.Add(Me.kamoku0)
+        Me.FlowLayoutPanel1.Controls.Add(Me.Label1)
+        Me.FlowLayoutPanel1.Controls.Add(Me.Label2)
+        Me.FlowLayoutPanel1.Controls.Add(Me.Label3)
+        Me.FlowLayoutPanel1.Controls.Add(Me.Label8)
+        Me.FlowLayoutPanel1.Controls.Add(Me.Label9)
+        Me.FlowLayoutPanel1.Controls.Add(Me.zendata0)
+        Me.FlowLayoutPanel1.Controls.Add(Me.zendata1)
+        Me.FlowLayoutPanel1.Controls.Add(Me.Label4)
+        Me.FlowLayoutPanel1.Controls.Add(Me.zendata2)
+        Me.FlowLayoutPanel1.Controls.Add(Me.Label5)
+        Me.FlowLayoutPanel1.Controls.Add(Me.zendata3)
+        Me.FlowLayoutPanel1.Controls.Add(Me.zendata4)
+        Me.FlowLayoutPanel1.Controls.Add(Me.zendata5)
+        Me.FlowLayoutPanel1.Controls.Add(Me.zendata6)
+        Me.FlowLayoutPanel1.Controls.Add(Me.suutinyu0)
+        Me.FlowLayoutPanel1.Controls.Add(Me.suutinyu1)
+        Me.FlowLayoutPanel1.Controls.Add(Me.Label6)
+        Me.FlowLayoutPanel1.Controls.Add(Me.suutinyu2)
+        Me.FlowLayoutPanel1.Controls.Add(Me.Label7)
+        Me.FlowLayoutPanel1.Controls.Add(Me.suutinyu3)
+        Me.FlowLayoutPanel1.Controls.Add(Me.suutinyu4)
+        Me.FlowLayoutPanel1.Controls.Add(Me.suutinyu5)
+        Me.FlowLayoutPanel1.Controls.Add(Me.suutinyu6)
+        Me.FlowLayoutPanel1.Location = New System.Drawing.Point(21, 139)
+        Me.FlowLayoutPanel1.Name = "FlowLayoutPanel1"
+        Me.FlowLayoutPanel1.Size = New System.Drawing.Size(645, 89)
+        Me.FlowLayoutPanel1.TabIndex = 6
+        '
+        'kamoku0
+        '
+        Me.kamoku0.BackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.kamoku0.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.kamoku0.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.kamoku0.Location = New System.Drawing.Point(0, 0)
+        Me.kamoku0.Margin = New System.Windows.Forms.Padding(0)
+        Me.kamoku0.Name = "kamoku0"
+        Me.kamoku0.Size = New System.Drawing.Size(67, 29)
+        Me.kamoku0.TabIndex = 2
+        Me.kamoku0.Text = "勤務日数"
+        Me.kamoku0.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Label1
+        '
+        Me.Label1.BackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.Label1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Label1.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label1.Location = New System.Drawing.Point(67, 0)
+        Me.Label1.Margin = New System.Windows.Forms.Padding(0)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(134, 29)
+        Me.Label1.TabIndex = 3
+        Me.Label1.Text = "勤務時間"
+        Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Label2
+        '
+        Me.Label2.BackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.Label2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Label2.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label2.Location = New System.Drawing.Point(201, 0)
+        Me.Label2.Margin = New System.Windows.Forms.Padding(0)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(134, 29)
+        Me.Label2.TabIndex = 4
+        Me.Label2.Text = "時給単価"
+        Me.Label2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Label3
+        '
+        Me.Label3.BackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.Label3.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Label3.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label3.Location = New System.Drawing.Point(335, 0)
+        Me.Label3.Margin = New System.Windows.Forms.Padding(0)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(134, 29)
+        Me.Label3.TabIndex = 5
+        Me.Label3.Text = "基本手当"
+        Me.Label3.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Label8
+        '
+        Me.Label8.BackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.Label8.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Label8.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label8.Location = New System.Drawing.Point(469, 0)
+        Me.Label8.Margin = New System.Windows.Forms.Padding(0)
+        Me.Label8.Name = "Label8"
+        Me.Label8.Size = New System.Drawing.Size(72, 29)
+        Me.Label8.TabIndex = 31
+        Me.Label8.Text = "有給時間"
+        Me.Label8.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Label9
+        '
+        Me.Label9.BackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.Label9.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Label9.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label9.Location = New System.Drawing.Point(541, 0)
+        Me.Label9.Margin = New System.Windows.Forms.Padding(0)
+        Me.Label9.Name = "Label9"
+        Me.Label9.Size = New System.Drawing.Size(88, 29)
+        Me.Label9.TabIndex = 32
+        Me.Label9.Text = "有給時間残"
+        Me.Label9.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'zendata0
+        '
+        Me.zendata0.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.zendata0.Canma = True
+        Me.zendata0.Enabled = False
+        Me.zendata0.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!)
+        Me.zendata0.hyozero = False
+        Me.zendata0.Location = New System.Drawing.Point(0, 29)
+        Me.zendata0.Margin = New System.Windows.Forms.Padding(0)
+        Me.zendata0.Name = "zendata0"
+        Me.zendata0.shoketa = 0
+        Me.zendata0.Shosu = False
+        Me.zendata0.Size = New System.Drawing.Size(67, 19)
+        Me.zendata0.TabEnter = True
+        Me.zendata0.TabIndex = 8
+        Me.zendata0.TabStop = False
+        Me.zendata0.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.zendata0.Value = "0"
+        Me.zendata0.zeroketa = 4
+        '
+        'zendata1
+        '
+        Me.zendata1.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.zendata1.Canma = True
+        Me.zendata1.Enabled = False
+        Me.zendata1.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!)
+        Me.zendata1.hyozero = False
+        Me.zendata1.Location = New System.Drawing.Point(67, 29)
+        Me.zendata1.Margin = New System.Windows.Forms.Padding(0)
+        Me.zendata1.Name = "zendata1"
+        Me.zendata1.shoketa = 0
+        Me.zendata1.Shosu = False
+        Me.zendata1.Size = New System.Drawing.Size(38, 19)
+        Me.zendata1.TabEnter = True
+        Me.zendata1.TabIndex = 9
+        Me.zendata1.TabStop = False
+        Me.zendata1.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.zendata1.Value = "0"
+        Me.zendata1.zeroketa = 4
+        '
+        'Label4
+        '
+        Me.Label4.BackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.Label4.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Label4.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label4.Location = New System.Drawing.Point(105, 29)
+        Me.Label4.Margin = New System.Windows.Forms.Padding(0)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(29, 19)
+        Me.Label4.TabIndex = 19
+        Me.Label4.Text = "時"
+        Me.Label4.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'zendata2
+        '
+        Me.zendata2.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.zendata2.Canma = True
+        Me.zendata2.Enabled = False
+        Me.zendata2.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!)
+        Me.zendata2.hyozero = False
+        Me.zendata2.Location = New System.Drawing.Point(134, 29)
+        Me.zendata2.Margin = New System.Windows.Forms.Padding(0)
+        Me.zendata2.Name = "zendata2"
+        Me.zendata2.shoketa = 0
+        Me.zendata2.Shosu = False
+        Me.zendata2.Size = New System.Drawing.Size(38, 19)
+        Me.zendata2.TabEnter = True
+        Me.zendata2.TabIndex = 20
+        Me.zendata2.TabStop = False
+        Me.zendata2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.zendata2.Value = "0"
+        Me.zendata2.zeroketa = 4
+        '
+        'Label5
+        '
+        Me.Label5.BackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.Label5.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Label5.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label5.Location = New System.Drawing.Point(172, 29)
+        Me.Label5.Margin = New System.Windows.Forms.Padding(0)
+        Me.Label5.Name = "Label5"
+        Me.Label5.Size = New System.Drawing.Size(29, 19)
+        Me.Label5.TabIndex = 21
+        Me.Label5.Text = "分"
+        Me.Label5.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'zendata3
+        '
+        Me.zendata3.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.zendata3.Canma = True
+        Me.zendata3.Enabled = False
+        Me.zendata3.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!)
+        Me.zendata3.hyozero = False
+        Me.zendata3.Location = New System.Drawing.Point(201, 29)
+        Me.zendata3.Margin = New System.Windows.Forms.Padding(0)
+        Me.zendata3.Name = "zendata3"
+        Me.zendata3.shoketa = 0
+        Me.zendata3.Shosu = False
+        Me.zendata3.Size = New System.Drawing.Size(134, 19)
+        Me.zendata3.TabEnter = True
+        Me.zendata3.TabIndex = 22
+        Me.zendata3.TabStop = False
+        Me.zendata3.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.zendata3.Value = "0"
+        Me.zendata3.zeroketa = 4
+        '
+        'zendata4
+        '
+        Me.zendata4.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.zendata4.Canma = True
+        Me.zendata4.Enabled = False
+        Me.zendata4.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!)
+        Me.zendata4.hyozero = False
+        Me.zendata4.Location = New System.Drawing.Point(335, 29)
+        Me.zendata4.Margin = New System.Windows.Forms.Padding(0)
+        Me.zendata4.Name = "zendata4"
+        Me.zendata4.shoketa = 0
+        Me.zendata4.Shosu = False
+        Me.zendata4.Size = New System.Drawing.Size(134, 19)
+        Me.zendata4.TabEnter = True
+        Me.zendata4.TabIndex = 23
+        Me.zendata4.TabStop = False
+        Me.zendata4.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.zendata4.Value = "0"
+        Me.zendata4.zeroketa = 4
+        '
+        'zendata5
+        '
+        Me.zendata5.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.zendata5.Canma = True
+        Me.zendata5.Enabled = False
+        Me.zendata5.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!)
+        Me.zendata5.hyozero = False
+        Me.zendata5.Location = New System.Drawing.Point(469, 29)
+        Me.zendata5.Margin = New System.Windows.Forms.Padding(0)
+        Me.zendata5.Name = "zendata5"
+        Me.zendata5.shoketa = 0
+        Me.zendata5.Shosu = False
+        Me.zendata5.Size = New System.Drawing.Size(72, 19)
+        Me.zendata5.TabEnter = True
+        Me.zendata5.TabIndex = 33
+        Me.zendata5.TabStop = False
+        Me.zendata5.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.zendata5.Value = "0"
+        Me.zendata5.zeroketa = 4
+        '
+        'zendata6
+        '
+        Me.zendata6.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.zendata6.Canma = True
+        Me.zendata6.Enabled = False
+        Me.zendata6.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!)
+        Me.zendata6.hyozero = False
+        Me.zendata6.Location = New System.Drawing.Point(541, 29)
+        Me.zendata6.Margin = New System.Windows.Forms.Padding(0)
+        Me.zendata6.Name = "zendata6"
+        Me.zendata6.shoketa = 0
+        Me.zendata6.Shosu = False
+        Me.zendata6.Size = New System.Drawing.Size(88, 19)
+        Me.zendata6.TabEnter = True
+        Me.zendata6.TabIndex = 34
+        Me.zendata6.TabStop = False
+        Me.zendata6.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.zendata6.Value = "0"
+        Me.zendata6.zeroketa = 4
+        '
+        'suutinyu0
+        '
+        Me.suutinyu0.Canma = True
+        Me.suutinyu0.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!)
+        Me.suutinyu0.hyozero = False
+        Me.suutinyu0.Location = New System.Drawing.Point(0, 48)
+        Me.suutinyu0.Margin = New System.Windows.Forms.Padding(0)
+        Me.suutinyu0.Name = "suutinyu0"
+        Me.suutinyu0.shoketa = 0
+        Me.suutinyu0.Shosu = False
+        Me.suutinyu0.Size = New System.Drawing.Size(67, 19)
+        Me.suutinyu0.TabEnter = True
+        Me.suutinyu0.TabIndex = 0
+        Me.suutinyu0.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.suutinyu0.Value = "0"
+        Me.suutinyu0.zeroketa = 4
+        '
+        'suutinyu1
+        '
+        Me.suutinyu1.Canma = True
+        Me.suutinyu1.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!)
+        Me.suutinyu1.hyozero = False
+        Me.suutinyu1.Location = New System.Drawing.Point(67, 48)
+        Me.suutinyu1.Margin = New System.Windows.Forms.Padding(0)
+        Me.suutinyu1.Name = "suutinyu1"
+        Me.suutinyu1.shoketa = 0
+        Me.suutinyu1.Shosu = False
+        Me.suutinyu1.Size = New System.Drawing.Size(38, 19)
+        Me.suutinyu1.TabEnter = True
+        Me.suutinyu1.TabIndex = 1
+        Me.suutinyu1.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.suutinyu1.Value = "0"
+        Me.suutinyu1.zeroketa = 4
+        '
+        'Label6
+        '
+        Me.Label6.BackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.Label6.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Label6.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label6.Location = New System.Drawing.Point(105, 48)
+        Me.Label6.Margin = New System.Windows.Forms.Padding(0)
+        Me.Label6.Name = "Label6"
+        Me.Label6.Size = New System.Drawing.Size(29, 19)
+        Me.Label6.TabIndex = 26
+        Me.Label6.Text = "時"
+        Me.Label6.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'suutinyu2
+        '
+        Me.suutinyu2.Canma = True
+        Me.suutinyu2.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!)
+        Me.suutinyu2.hyozero = False
+        Me.suutinyu2.Location = New System.Drawing.Point(134, 48)
+        Me.suutinyu2.Margin = New System.Windows.Forms.Padding(0)
+        Me.suutinyu2.Name = "suutinyu2"
+        Me.suutinyu2.shoketa = 0
+        Me.suutinyu2.Shosu = False
+        Me.suutinyu2.Size = New System.Drawing.Size(38, 19)
+        Me.suutinyu2.TabEnter = True
+        Me.suutinyu2.TabIndex = 2
+        Me.suutinyu2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.suutinyu2.Value = "0"
+        Me.suutinyu2.zeroketa = 4
+        '
+        'Label7
+        '
+        Me.Label7.BackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.Label7.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Label7.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label7.Location = New System.Drawing.Point(172, 48)
+        Me.Label7.Margin = New System.Windows.Forms.Padding(0)
+        Me.Label7.Name = "Label7"
+        Me.Label7.Size = New System.Drawing.Size(29, 19)
+        Me.Label7.TabIndex = 28
+        Me.Label7.Text = "分"
+        Me.Label7.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'suutinyu3
+        '
+        Me.suutinyu3.Canma = True
+        Me.suutinyu3.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!)
+        Me.suutinyu3.hyozero = False
+        Me.suutinyu3.Location = New System.Drawing.Point(201, 48)
+        Me.suutinyu3.Margin = New System.Windows.Forms.Padding(0)
+        Me.suutinyu3.Name = "suutinyu3"
+        Me.suutinyu3.shoketa = 0
+        Me.suutinyu3.Shosu = False
+        Me.suutinyu3.Size = New System.Drawing.Size(134, 19)
+        Me.suutinyu3.TabEnter = True
+        Me.suutinyu3.TabIndex = 3
+        Me.suutinyu3.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.suutinyu3.Value = "0"
+        Me.suutinyu3.zeroketa = 4
+        '
+        'suutinyu4
+        '
+        Me.suutinyu4.Canma = True
+        Me.suutinyu4.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!)
+        Me.suutinyu4.hyozero = False
+        Me.suutinyu4.Location = New System.Drawing.Point(335, 48)
+        Me.suutinyu4.Margin = New System.Windows.Forms.Padding(0)
+        Me.suutinyu4.Name = "suutinyu4"
+        Me.suutinyu4.shoketa = 0
+        Me.suutinyu4.Shosu = False
+        Me.suutinyu4.Size = New System.Drawing.Size(134, 19)
+        Me.suutinyu4.TabEnter = True
+        Me.suutinyu4.TabIndex = 4
+        Me.suutinyu4.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.suutinyu4.Value = "0"
+        Me.suutinyu4.zeroketa = 4
+        '
+        'suutinyu5
+        '
+        Me.suutinyu5.Canma = True
+        Me.suutinyu5.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!)
+        Me.suutinyu5.hyozero = False
+        Me.suutinyu5.Location = New System.Drawing.Point(469, 48)
+        Me.suutinyu5.Margin = New System.Windows.Forms.Padding(0)
+        Me.suutinyu5.Name = "suutinyu5"
+        Me.suutinyu5.shoketa = 0
+        Me.suutinyu5.Shosu = False
+        Me.suutinyu5.Size = New System.Drawing.Size(72, 19)
+        Me.suutinyu5.TabEnter = True
+        Me.suutinyu5.TabIndex = 5
+        Me.suutinyu5.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.suutinyu5.Value = "0"
+        Me.suutinyu5.zeroketa = 4
+        '
+        'suutinyu6
+        '
+        Me.suutinyu6.Canma = True
+        Me.suutinyu6.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!)
+        Me.suutinyu6.hyozero = False
+        Me.suutinyu6.Location = New System.Drawing.Point(541, 48)
+        Me.suutinyu6.Margin = New System.Windows.Forms.Padding(0)
+        Me.suutinyu6.Name = "suutinyu6"
+        Me.suutinyu6.shoketa = 0
+        Me.suutinyu6.Shosu = False
+        Me.suutinyu6.Size = New System.Drawing.Size(88, 19)
+        Me.suutinyu6.TabEnter = True
+        Me.suutinyu6.TabIndex = 6
+        Me.suutinyu6.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.suutinyu6.Value = "0"
+        Me.suutinyu6.zeroketa = 4
+        '
+        'Button1
+        '
+        Me.Button1.Location = New System.Drawing.Point(533, 243)
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(179, 22)
+        Me.Button1.TabIndex = 7
+        Me.Button1.Text = "次の画面へ"
+        Me.Button1.UseVisualStyleBackColor = True
+        '
+        'Label10
+        '
+        Me.Label10.BackColor = System.Drawing.Color.White
+        Me.Label10.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Label10.Font = New System.Drawing.Font("ＭＳ 明朝", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label10.ForeColor = System.Drawing.Color.Black
+        Me.Label10.Location = New System.Drawing.Point(464, 59)
+        Me.Label10.Name = "Label10"
+        Me.Label10.Size = New System.Drawing.Size(202, 30)
+        Me.Label10.TabIndex = 12
+        Me.Label10.Text = "支給日：令和　年　月　日"
+        Me.Label10.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Label14
+        '
+        Me.Label14.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.Label14.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Label14.Font = New System.Drawing.Font("ＭＳ 明朝", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label14.ForeColor = System.Drawing.Color.Maroon
+        Me.Label14.Location = New System.Drawing.Point(21, 58)
+        Me.Label14.Name = "Label14"
+        Me.Label14.Size = New System.Drawing.Size(272, 30)
+        Me.Label14.TabIndex = 13
+        Me.Label14.Text = "令和　年　月分　給料明細"
+        Me.Label14.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'NameLabel
+        '
+        Me.NameLabel.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.NameLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.NameLabel.Font = New System.Drawing.Font("MS UI Gothic", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.NameLabel.ForeColor = System.Drawing.Color.Red
+        Me.NameLabel.Location = New System.Drawing.Point(21, 104)
+        Me.NameLabel.Name = "NameLabel"
+        Me.NameLabel.Size = New System.Drawing.Size(210, 29)
+        Me.NameLabel.TabIndex = 14
+        Me.NameLabel.Text = "氏名"
+        Me.NameLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Button2
+        '
+        Me.Button2.BackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.Button2.Location = New System.Drawing.Point(553, 110)
+        Me.Button2.Name = "Button2"
+        Me.Button2.Size = New System.Drawing.Size(96, 23)
+        Me.Button2.TabIndex = 15
+        Me.Button2.Text = "入力形式の変更"
+        Me.Button2.UseVisualStyleBackColor = False
+        Me.Button2.Visible = False
+        '
+        'Label12
+        '
+        Me.Label12.BackColor = System.Drawing.Color.White
+        Me.Label12.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Label12.Location = New System.Drawing.Point(175, 242)
+        Me.Label12.Name = "Label12"
+        Me.Label12.Size = New System.Drawing.Size(213, 23)
+        Me.Label12.TabIndex = 16
+        Me.Label12.Text = "前項目（PageUp)次項目(PageDown)"
+        Me.Label12.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'HourlyWageForm
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.ClientSize = New System.Drawing.Size(774, 290)
+        Me.Controls.Add(Me.Label12)
+        Me.Controls.Add(Me.Button2)
+        Me.Controls.Add(Me.NameLabel)
+        Me.Controls.Add(Me.Label14)
+        Me.Controls.Add(Me.Label10)
+        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.FlowLayoutPanel1)
+        Me.Controls.Add(Me.Label11)
+        Me.Controls.Add(Me.midasi0)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.SizableToolWindow
+        Me.Name = "HourlyWageForm"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
+        Me.Text = "時給・入力"
+        Me.FlowLayoutPanel1.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents midasi0 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents FlowLayoutPanel1 As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents kamoku0 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents zendata0 As CustomControls.textex
+    Friend WithEvents zendata1 As CustomControls.textex
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents zendata2 As CustomControls.textex
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents zendata3 As CustomControls.textex
+    Friend WithEvents zendata4 As CustomControls.textex
+    Friend WithEvents suutinyu0 As CustomControls.textex
+    Friend WithEvents suutinyu1 As CustomControls.textex
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents suutinyu2 As CustomControls.textex
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents suutinyu3 As CustomControls.textex
+    Friend WithEvents suutinyu4 As CustomControls.textex
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents zendata5 As CustomControls.textex
+    Friend WithEvents zendata6 As CustomControls.textex
+    Friend WithEvents suutinyu5 As CustomControls.textex
+    Friend WithEvents suutinyu6 As CustomControls.textex
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents NameLabel As System.Windows.Forms.Label
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+End Class
+End Namespace

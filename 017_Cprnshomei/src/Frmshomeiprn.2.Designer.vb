@@ -1,0 +1,502 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Frmshomeiprn
+    Inherits System.Windows.Forms.Form
+
+    'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Windows フォーム デザイナーで必要です。
+
+    'メモ: 以下のプロシージャは Windows フォーム デザイナーで必要です。
+    'Windows フォーム デザイナーを使用して変更できます。  
+    'コード エディターを使って変更しないでください。
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.lblnamae10 = New System.Windows.Forms.Label()
+        Me.lblnamae9 = New System.Windows.Forms.Label()
+        Me.Label7 = New System.Windows.Forms.Label()
+        Me.lblnamae8 = New System.Windows.Forms.Label()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.Label6 = New System.Windows.Forms.Label()
+        Me.Label5 = New System.Windows.Forms.Label()
+        Me.lblnamae7 = New System.Windows.Forms.Label()
+        Me.Label4 = New System.Windows.Forms.Label()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.shomei = New System.Windows.Forms.Label()
+        Me.lblnamae6 = New System.Windows.Forms.Label()
+        Me.Button1 = New System.Windows.Forms.Button()
+        Me.lblnamae5 = New System.Windows.Forms.Label()
+        Me.lblnamae4 = New System.Windows.Forms.Label()
+        Me.lblnamae3 = New System.Windows.Forms.Label()
+        Me.Button2 = New System.Windows.Forms.Button()
+        Me.Label13 = New System.Windows.Forms.Label()
+        Me.Panel3 = New System.Windows.Forms.Panel()
+        Me.Label11 = New System.Windows.Forms.Label()
+        Me.suutinyu2 = New NorraNex.Textex()
+        Me.suutinyu1 = New NorraNex.Textex()
+        Me.meisentaku = New NorraNex.Textex()
+        Me.Panel1 = New System.Windows.Forms.Panel()
+        Me.Panel2 = New System.Windows.Forms.Panel()
+        Me.lblnamae2 = New System.Windows.Forms.Label()
+        Me.lblnamae1 = New System.Windows.Forms.Label()
+        Me.ｌlblhyou = New System.Windows.Forms.Label()
+        Me.CsmDocument1 = New NorraNex.CsmDocument()
+        Me.Panel4 = New System.Windows.Forms.Panel()
+        Me.hyoumeisyou4 = New System.Windows.Forms.Label()
+        Me.hyoumeisyou3 = New System.Windows.Forms.Label()
+        Me.hyoumeisyou2 = New System.Windows.Forms.Label()
+        Me.hyoumeisyou1 = New System.Windows.Forms.Label()
+        Me.Label14 = New System.Windows.Forms.Label()
+        Me.PrintDialog1 = New System.Windows.Forms.PrintDialog()
+        Me.Panel3.SuspendLayout()
+        Me.Panel1.SuspendLayout()
+        Me.Panel2.SuspendLayout()
+        Me.Panel4.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'lblnamae10
+        '
+        Me.lblnamae10.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.lblnamae10.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lblnamae10.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lblnamae10.Location = New System.Drawing.Point(238, 126)
+        Me.lblnamae10.Name = "lblnamae10"
+        Me.lblnamae10.Size = New System.Drawing.Size(128, 26)
+        Me.lblnamae10.TabIndex = 38
+        Me.lblnamae10.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lblnamae9
+        '
+        Me.lblnamae9.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.lblnamae9.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lblnamae9.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lblnamae9.Location = New System.Drawing.Point(238, 100)
+        Me.lblnamae9.Name = "lblnamae9"
+        Me.lblnamae9.Size = New System.Drawing.Size(128, 26)
+        Me.lblnamae9.TabIndex = 37
+        Me.lblnamae9.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'Label7
+        '
+        Me.Label7.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.Label7.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Label7.Font = New System.Drawing.Font("ＭＳ Ｐ明朝", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label7.Location = New System.Drawing.Point(22, 18)
+        Me.Label7.Name = "Label7"
+        Me.Label7.Size = New System.Drawing.Size(114, 22)
+        Me.Label7.TabIndex = 12
+        Me.Label7.Text = "令和　年分"
+        Me.Label7.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'lblnamae8
+        '
+        Me.lblnamae8.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.lblnamae8.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lblnamae8.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lblnamae8.Location = New System.Drawing.Point(238, 74)
+        Me.lblnamae8.Name = "lblnamae8"
+        Me.lblnamae8.Size = New System.Drawing.Size(128, 26)
+        Me.lblnamae8.TabIndex = 36
+        Me.lblnamae8.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'Label1
+        '
+        Me.Label1.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.Label1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Label1.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label1.Location = New System.Drawing.Point(142, 13)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(188, 27)
+        Me.Label1.TabIndex = 6
+        Me.Label1.Text = "賞与明細書の印刷"
+        Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Label6
+        '
+        Me.Label6.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label6.Location = New System.Drawing.Point(23, 119)
+        Me.Label6.Name = "Label6"
+        Me.Label6.Size = New System.Drawing.Size(114, 27)
+        Me.Label6.TabIndex = 5
+        Me.Label6.Text = "よろしいですか？"
+        Me.Label6.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Label5
+        '
+        Me.Label5.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label5.Location = New System.Drawing.Point(338, 80)
+        Me.Label5.Name = "Label5"
+        Me.Label5.Size = New System.Drawing.Size(39, 27)
+        Me.Label5.TabIndex = 4
+        Me.Label5.Text = "まで"
+        Me.Label5.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'lblnamae7
+        '
+        Me.lblnamae7.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.lblnamae7.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lblnamae7.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lblnamae7.Location = New System.Drawing.Point(238, 48)
+        Me.lblnamae7.Name = "lblnamae7"
+        Me.lblnamae7.Size = New System.Drawing.Size(128, 26)
+        Me.lblnamae7.TabIndex = 35
+        Me.lblnamae7.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'Label4
+        '
+        Me.Label4.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label4.Location = New System.Drawing.Point(200, 80)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(39, 27)
+        Me.Label4.TabIndex = 3
+        Me.Label4.Text = "から"
+        Me.Label4.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Label3
+        '
+        Me.Label3.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.Label3.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Label3.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label3.Location = New System.Drawing.Point(23, 77)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(114, 27)
+        Me.Label3.TabIndex = 2
+        Me.Label3.Text = "社員コード"
+        Me.Label3.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'shomei
+        '
+        Me.shomei.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.shomei.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.shomei.Location = New System.Drawing.Point(217, 48)
+        Me.shomei.Name = "shomei"
+        Me.shomei.Size = New System.Drawing.Size(160, 27)
+        Me.shomei.TabIndex = 1
+        Me.shomei.Text = "賞与名称"
+        Me.shomei.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'lblnamae6
+        '
+        Me.lblnamae6.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.lblnamae6.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lblnamae6.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lblnamae6.Location = New System.Drawing.Point(238, 22)
+        Me.lblnamae6.Name = "lblnamae6"
+        Me.lblnamae6.Size = New System.Drawing.Size(128, 26)
+        Me.lblnamae6.TabIndex = 34
+        Me.lblnamae6.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'Button1
+        '
+        Me.Button1.Location = New System.Drawing.Point(152, 129)
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(97, 25)
+        Me.Button1.TabIndex = 3
+        Me.Button1.Text = "はい"
+        Me.Button1.UseVisualStyleBackColor = True
+        '
+        'lblnamae5
+        '
+        Me.lblnamae5.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.lblnamae5.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lblnamae5.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lblnamae5.Location = New System.Drawing.Point(37, 126)
+        Me.lblnamae5.Name = "lblnamae5"
+        Me.lblnamae5.Size = New System.Drawing.Size(128, 26)
+        Me.lblnamae5.TabIndex = 33
+        Me.lblnamae5.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lblnamae4
+        '
+        Me.lblnamae4.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.lblnamae4.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lblnamae4.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lblnamae4.Location = New System.Drawing.Point(37, 100)
+        Me.lblnamae4.Name = "lblnamae4"
+        Me.lblnamae4.Size = New System.Drawing.Size(128, 26)
+        Me.lblnamae4.TabIndex = 32
+        Me.lblnamae4.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lblnamae3
+        '
+        Me.lblnamae3.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.lblnamae3.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lblnamae3.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lblnamae3.Location = New System.Drawing.Point(37, 74)
+        Me.lblnamae3.Name = "lblnamae3"
+        Me.lblnamae3.Size = New System.Drawing.Size(128, 26)
+        Me.lblnamae3.TabIndex = 31
+        Me.lblnamae3.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'Button2
+        '
+        Me.Button2.Location = New System.Drawing.Point(259, 129)
+        Me.Button2.Name = "Button2"
+        Me.Button2.Size = New System.Drawing.Size(97, 25)
+        Me.Button2.TabIndex = 4
+        Me.Button2.Text = "終了"
+        Me.Button2.UseVisualStyleBackColor = True
+        '
+        'Label13
+        '
+        Me.Label13.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Label13.Location = New System.Drawing.Point(301, 42)
+        Me.Label13.Name = "Label13"
+        Me.Label13.Size = New System.Drawing.Size(205, 20)
+        Me.Label13.TabIndex = 42
+        Me.Label13.Text = "前画面＝←　次画面＝→"
+        Me.Label13.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Panel3
+        '
+        Me.Panel3.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.Panel3.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Panel3.Controls.Add(Me.Label11)
+        Me.Panel3.Controls.Add(Me.suutinyu2)
+        Me.Panel3.Controls.Add(Me.suutinyu1)
+        Me.Panel3.Controls.Add(Me.meisentaku)
+        Me.Panel3.Controls.Add(Me.Label7)
+        Me.Panel3.Controls.Add(Me.Button2)
+        Me.Panel3.Controls.Add(Me.Button1)
+        Me.Panel3.Controls.Add(Me.Label1)
+        Me.Panel3.Controls.Add(Me.Label6)
+        Me.Panel3.Controls.Add(Me.Label5)
+        Me.Panel3.Controls.Add(Me.Label4)
+        Me.Panel3.Controls.Add(Me.Label3)
+        Me.Panel3.Controls.Add(Me.shomei)
+        Me.Panel3.Location = New System.Drawing.Point(50, 31)
+        Me.Panel3.Name = "Panel3"
+        Me.Panel3.Size = New System.Drawing.Size(446, 174)
+        Me.Panel3.TabIndex = 9
+        '
+        'Label11
+        '
+        Me.Label11.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.Label11.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Label11.Font = New System.Drawing.Font("ＭＳ Ｐ明朝", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label11.Location = New System.Drawing.Point(23, 50)
+        Me.Label11.Name = "Label11"
+        Me.Label11.Size = New System.Drawing.Size(114, 22)
+        Me.Label11.TabIndex = 16
+        Me.Label11.Text = "賞与名称の選択"
+        Me.Label11.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'suutinyu2
+        '
+        Me.suutinyu2.Canma = True
+        Me.suutinyu2.Hyozero = False
+        Me.suutinyu2.Location = New System.Drawing.Point(259, 82)
+        Me.suutinyu2.Name = "suutinyu2"
+        Me.suutinyu2.Shoketa = 0
+        Me.suutinyu2.Shosu = False
+        Me.suutinyu2.Size = New System.Drawing.Size(35, 19)
+        Me.suutinyu2.TabEnter = True
+        Me.suutinyu2.TabIndex = 2
+        Me.suutinyu2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.suutinyu2.Value = "0"
+        Me.suutinyu2.Zeroketa = 4
+        '
+        'suutinyu1
+        '
+        Me.suutinyu1.Canma = True
+        Me.suutinyu1.Hyozero = False
+        Me.suutinyu1.Location = New System.Drawing.Point(155, 82)
+        Me.suutinyu1.Name = "suutinyu1"
+        Me.suutinyu1.Shoketa = 0
+        Me.suutinyu1.Shosu = False
+        Me.suutinyu1.Size = New System.Drawing.Size(35, 19)
+        Me.suutinyu1.TabEnter = True
+        Me.suutinyu1.TabIndex = 1
+        Me.suutinyu1.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.suutinyu1.Value = "0"
+        Me.suutinyu1.Zeroketa = 4
+        '
+        'meisentaku
+        '
+        Me.meisentaku.Canma = True
+        Me.meisentaku.Hyozero = False
+        Me.meisentaku.Location = New System.Drawing.Point(155, 50)
+        Me.meisentaku.Name = "meisentaku"
+        Me.meisentaku.Shoketa = 0
+        Me.meisentaku.Shosu = False
+        Me.meisentaku.Size = New System.Drawing.Size(35, 19)
+        Me.meisentaku.TabEnter = True
+        Me.meisentaku.TabIndex = 0
+        Me.meisentaku.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.meisentaku.Value = "0"
+        Me.meisentaku.Zeroketa = 4
+        '
+        'Panel1
+        '
+        Me.Panel1.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.Panel1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Panel1.Controls.Add(Me.Label13)
+        Me.Panel1.Controls.Add(Me.Panel2)
+        Me.Panel1.Controls.Add(Me.ｌlblhyou)
+        Me.Panel1.Location = New System.Drawing.Point(73, 211)
+        Me.Panel1.Name = "Panel1"
+        Me.Panel1.Size = New System.Drawing.Size(547, 243)
+        Me.Panel1.TabIndex = 8
+        '
+        'Panel2
+        '
+        Me.Panel2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Panel2.Controls.Add(Me.lblnamae10)
+        Me.Panel2.Controls.Add(Me.lblnamae9)
+        Me.Panel2.Controls.Add(Me.lblnamae8)
+        Me.Panel2.Controls.Add(Me.lblnamae7)
+        Me.Panel2.Controls.Add(Me.lblnamae6)
+        Me.Panel2.Controls.Add(Me.lblnamae5)
+        Me.Panel2.Controls.Add(Me.lblnamae4)
+        Me.Panel2.Controls.Add(Me.lblnamae3)
+        Me.Panel2.Controls.Add(Me.lblnamae2)
+        Me.Panel2.Controls.Add(Me.lblnamae1)
+        Me.Panel2.Location = New System.Drawing.Point(52, 65)
+        Me.Panel2.Name = "Panel2"
+        Me.Panel2.Size = New System.Drawing.Size(413, 165)
+        Me.Panel2.TabIndex = 19
+        '
+        'lblnamae2
+        '
+        Me.lblnamae2.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.lblnamae2.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lblnamae2.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lblnamae2.Location = New System.Drawing.Point(37, 48)
+        Me.lblnamae2.Name = "lblnamae2"
+        Me.lblnamae2.Size = New System.Drawing.Size(128, 26)
+        Me.lblnamae2.TabIndex = 30
+        Me.lblnamae2.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lblnamae1
+        '
+        Me.lblnamae1.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.lblnamae1.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lblnamae1.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lblnamae1.Location = New System.Drawing.Point(37, 22)
+        Me.lblnamae1.Name = "lblnamae1"
+        Me.lblnamae1.Size = New System.Drawing.Size(128, 26)
+        Me.lblnamae1.TabIndex = 29
+        Me.lblnamae1.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'ｌlblhyou
+        '
+        Me.ｌlblhyou.BackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.ｌlblhyou.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.ｌlblhyou.Font = New System.Drawing.Font("HG創英角ﾎﾟｯﾌﾟ体", 15.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.ｌlblhyou.Location = New System.Drawing.Point(116, 9)
+        Me.ｌlblhyou.Name = "ｌlblhyou"
+        Me.ｌlblhyou.Size = New System.Drawing.Size(235, 33)
+        Me.ｌlblhyou.TabIndex = 4
+        Me.ｌlblhyou.Text = "社員氏名一覧"
+        Me.ｌlblhyou.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'CsmDocument1
+        '
+        Me.CsmDocument1.DocumentName = "印刷"
+        '
+        'Panel4
+        '
+        Me.Panel4.BackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.Panel4.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Panel4.Controls.Add(Me.hyoumeisyou4)
+        Me.Panel4.Controls.Add(Me.hyoumeisyou3)
+        Me.Panel4.Controls.Add(Me.hyoumeisyou2)
+        Me.Panel4.Controls.Add(Me.hyoumeisyou1)
+        Me.Panel4.Controls.Add(Me.Label14)
+        Me.Panel4.Location = New System.Drawing.Point(502, 31)
+        Me.Panel4.Name = "Panel4"
+        Me.Panel4.Size = New System.Drawing.Size(183, 174)
+        Me.Panel4.TabIndex = 14
+        '
+        'hyoumeisyou4
+        '
+        Me.hyoumeisyou4.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.hyoumeisyou4.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.hyoumeisyou4.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.hyoumeisyou4.Location = New System.Drawing.Point(17, 127)
+        Me.hyoumeisyou4.Name = "hyoumeisyou4"
+        Me.hyoumeisyou4.Size = New System.Drawing.Size(155, 27)
+        Me.hyoumeisyou4.TabIndex = 11
+        Me.hyoumeisyou4.Text = "４．特別賞与"
+        Me.hyoumeisyou4.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'hyoumeisyou3
+        '
+        Me.hyoumeisyou3.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.hyoumeisyou3.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.hyoumeisyou3.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.hyoumeisyou3.Location = New System.Drawing.Point(17, 100)
+        Me.hyoumeisyou3.Name = "hyoumeisyou3"
+        Me.hyoumeisyou3.Size = New System.Drawing.Size(155, 27)
+        Me.hyoumeisyou3.TabIndex = 10
+        Me.hyoumeisyou3.Text = "３．決算賞与"
+        Me.hyoumeisyou3.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'hyoumeisyou2
+        '
+        Me.hyoumeisyou2.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.hyoumeisyou2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.hyoumeisyou2.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.hyoumeisyou2.Location = New System.Drawing.Point(17, 73)
+        Me.hyoumeisyou2.Name = "hyoumeisyou2"
+        Me.hyoumeisyou2.Size = New System.Drawing.Size(155, 27)
+        Me.hyoumeisyou2.TabIndex = 9
+        Me.hyoumeisyou2.Text = "２．冬期賞与"
+        Me.hyoumeisyou2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'hyoumeisyou1
+        '
+        Me.hyoumeisyou1.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.hyoumeisyou1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.hyoumeisyou1.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.hyoumeisyou1.Location = New System.Drawing.Point(17, 48)
+        Me.hyoumeisyou1.Name = "hyoumeisyou1"
+        Me.hyoumeisyou1.Size = New System.Drawing.Size(155, 27)
+        Me.hyoumeisyou1.TabIndex = 8
+        Me.hyoumeisyou1.Text = "１．夏期賞与"
+        Me.hyoumeisyou1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Label14
+        '
+        Me.Label14.BackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.Label14.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Label14.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label14.Location = New System.Drawing.Point(33, 13)
+        Me.Label14.Name = "Label14"
+        Me.Label14.Size = New System.Drawing.Size(121, 27)
+        Me.Label14.TabIndex = 7
+        Me.Label14.Text = "賞与名称"
+        Me.Label14.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'PrintDialog1
+        '
+        Me.PrintDialog1.UseEXDialog = True
+        '
+        'Frmshomeiprn
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(740, 466)
+        Me.Controls.Add(Me.Panel4)
+        Me.Controls.Add(Me.Panel3)
+        Me.Controls.Add(Me.Panel1)
+        Me.Name = "frmshomeiprn"
+        Me.Text = "賞与明細書の印刷"
+        Me.Panel3.ResumeLayout(False)
+        Me.Panel1.ResumeLayout(False)
+        Me.Panel2.ResumeLayout(False)
+        Me.Panel4.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+
+End Class

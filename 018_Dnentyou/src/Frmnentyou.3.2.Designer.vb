@@ -1,0 +1,4 @@
+Partial Class Frmnentyou
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class frmnentyou
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,5 @@
+Partial Class frmprnden
+    Inherits System.Windows.Forms.Form
+#Region "Windows フォーム デザイナで必要です。"
+#End Region
+End Class
