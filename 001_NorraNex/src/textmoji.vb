@@ -26,7 +26,7 @@ Public Class textmoji
 
     Public Sub New()
         ' The IME starts in Hiragana mode for Japanese entry.
-        ImeModeBase = Windows.Forms.ImeMode.Hiragana
+        ImeMode = Windows.Forms.ImeMode.Hiragana
     End Sub
 
     'Keydownイベントハンドラ

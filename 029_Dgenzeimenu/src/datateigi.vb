@@ -1,5 +1,5 @@
 Imports System.IO
-Module datateigi
+Public Module datateigi
     ''' <summary>
     ''' VBFixedString sets how many characters a string field takes when the structure is written or
     ''' read with FilePut and FileGet. Longer text is cut and shorter text is padded.

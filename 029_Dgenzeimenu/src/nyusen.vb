@@ -1,7 +1,7 @@
 Option Strict Off
 Option Explicit On
 Imports System.IO
-Module nyusen
+Public Module nyusen
     ''' <summary>
     '''                             入力ルーチン　仕分鑑～給与まで
     ''' </summary>
