@@ -47,19 +47,31 @@ Public Class CsmDocument
 
     '横書きの文字
     Public Sub hyoujitext(ByVal x As Single, ByVal y As Single, ByVal moji As String, ByVal shu As Integer, ByVal lm As Single, ByVal tm As Single, ByVal sfont As Font, ByVal sdrawformat As StringFormat, ByVal sen As Single, ByRef g As Graphics)
-        g.DrawString(moji, sfont, Brushes.Black, lm + x, tm + y, sdrawformat)
+        moji_kaku(moji, sfont, lm + x, tm + y, sdrawformat, g)
     End Sub
 
     '縦書きの文字
     Public Sub hyoujitate(ByVal x As Single, ByVal y As Single, ByVal moji As String, ByVal shu As Integer, ByVal lm As Single, ByVal tm As Single, ByVal sfont As Font, ByVal sdrawformat As StringFormat, ByVal sen As Single, ByRef g As Graphics)
         Dim tate As New StringFormat(sdrawformat)
         tate.FormatFlags = tate.FormatFlags Or StringFormatFlags.DirectionVertical
-        g.DrawString(moji, sfont, Brushes.Black, lm + x, tm + y, tate)
+        moji_kaku(moji, sfont, lm + x, tm + y, tate, g)
     End Sub
 
     '数字（桁区切り）
     Public Sub hyoujinum(ByVal x As Single, ByVal y As Single, ByVal suu As Decimal, ByVal shu As Integer, ByVal keta As Integer, ByVal lm As Single, ByVal tm As Single, ByVal sfont As Font, ByVal sdrawformat As StringFormat, Optional ByVal sen As Single = 0, Optional ByRef g As Graphics = Nothing)
-        g.DrawString(suu.ToString("#,##0.##########"), sfont, Brushes.Black, lm + x, tm + y, sdrawformat)
+        moji_kaku(suu.ToString("#,##0.##########"), sfont, lm + x, tm + y, sdrawformat, g)
+    End Sub
+
+    ''' <summary>
+    ''' Draws text at a point in page units. Mono's GDI+ takes the origin of DrawString in device
+    ''' units whatever the page unit is (lines and sizes it scales right), so the point is moved
+    ''' to through the world transform and the text drawn at its origin.
+    ''' </summary>
+    Private Sub moji_kaku(ByVal moji As String, ByVal sfont As Font, ByVal x As Single, ByVal y As Single, ByVal sdrawformat As StringFormat, ByVal g As Graphics)
+        Dim st As Drawing2D.GraphicsState = g.Save()
+        g.TranslateTransform(x, y)
+        g.DrawString(moji, sfont, Brushes.Black, 0, 0, sdrawformat)
+        g.Restore(st)
     End Sub
 
     '線

@@ -1,4 +1,4 @@
-Module namaefile
+Public Module namaefile
 
     ''' <summary>
     ''' Runs the list or file step picked by shori. Every list mode clears namaemax first and then

@@ -5,7 +5,7 @@ Imports System.IO
 ''' records, and the per-employee files are indexed by the employee sequence number
 ''' (kojindata.shano).
 ''' </summary>
-Module Gznyusen
+Public Module Gznyusen
 
     ''' <summary>
     ''' Fixed strings and field order set Len(), which is the record length of the files. Changing a

@@ -1,4 +1,4 @@
-Module kyuryou
+Public Module kyuryou
     Public Function tuukinkeisan(ByVal tuukinku As Integer, _
                                 ByVal tuukingaku As Decimal, _
                                 ByVal tuukintuki As Integer) As Decimal

@@ -2,7 +2,7 @@ Imports Lorretia.datateigi
 Imports Lorretia.kyuryou
 Imports NorraNex.Csm_Conv_12
 
-Module shakaikeisan
+Public Module shakaikeisan
     ''' <summary>
     ''' The premium is sd times the per-mille rate for the current month's table row. A rituku other
     ''' than 1 or 2 leaves yobi at 0.

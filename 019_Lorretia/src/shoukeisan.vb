@@ -1,7 +1,7 @@
 Imports Lorretia.datateigi
 Imports Lorretia.kyuryou
 
-Module shoukeisan
+Public Module shoukeisan
     '***************************
     Public shouyomeino As Integer   ' 納入数
     Public shouyoruikei As Long
