@@ -45,25 +45,25 @@ Public Class PrintForm
         fname = datateigi.Fname + "\kyuteigenzei.kyu"
         ' Random-access file whose record number is the employee number, so each employee's record
         ' must sit at record shano, counting from 1.
-        FileOpen(1, fname, OpenMode.Random, , , Len(TeigenEntryStore.teigendata))
+        FileOpen(1, fname, OpenMode.Random, , , Len(Gznyusen.teigendata))
         datateigi.sentakushano = 0
-        TeigenEntryStore.tate = 0
+        Gznyusen.tate = 0
         For dummy = 1 To datateigi.kaidata.maxsha
-            TeigenEntryStore.tate = TeigenEntryStore.tate + 1
+            Gznyusen.tate = Gznyusen.tate + 1
             datateigi.kojindata.shano = datateigi.namae(dummy).shano
             datateigi.sentakushano = datateigi.namae(dummy).shano
             datateigi.kojindata.shanamae = datateigi.namae(dummy).shanamae
-            FileGet(1, TeigenEntryStore.teigendata, datateigi.kojindata.shano)
-            shanamae = TeigenEntryStore.teigendata.shanamae
-            num = TeigenEntryStore.teigendata.genzeigaku
+            FileGet(1, Gznyusen.teigendata, datateigi.kojindata.shano)
+            shanamae = Gznyusen.teigendata.shanamae
+            num = Gznyusen.teigendata.genzeigaku
             prnteigendata(col, lm, ww, inpfont, strformat, P, sbrush, g)
         Next
 
         FileClose(1)
 
 
-        TeigenEntryStore.yoko = 0
-        TeigenEntryStore.tate = 0
+        Gznyusen.yoko = 0
+        Gznyusen.tate = 0
 
         col = 0
         datateigi.sentakushano = 0
@@ -74,16 +74,16 @@ Public Class PrintForm
             ' like "gztukikyuyogenzei.t6".
             fname = datateigi.Fname + "\gztukikyuyogenzei.t" + Trim(Str(datateigi.dummytuki))
 
-            FileOpen(2, fname, OpenMode.Random, , , Len(TeigenEntryStore.teigengaku))
+            FileOpen(2, fname, OpenMode.Random, , , Len(Gznyusen.teigengaku))
 
             For kaisu = 1 To datateigi.kaidata.maxsha
-                TeigenEntryStore.tate = TeigenEntryStore.tate + 1
+                Gznyusen.tate = Gznyusen.tate + 1
                 datateigi.kojindata.shano = datateigi.namae(kaisu).shano
                 datateigi.kojindata.shanamae = datateigi.namae(kaisu).shanamae
-                FileGet(2, TeigenEntryStore.teigengaku, datateigi.kojindata.shano)
+                FileGet(2, Gznyusen.teigengaku, datateigi.kojindata.shano)
                 ' Records whose nyukakunin is not 1 leave their cell blank, but tate has already
                 ' advanced, so rows stay aligned with the employee rows.
-                If TeigenEntryStore.teigengaku.nyukakunin = 1 Then
+                If Gznyusen.teigengaku.nyukakunin = 1 Then
                     prnteigengaku(col, lm, ww, inpfont, strformat, P, sbrush, g)
 
                 End If
@@ -100,8 +100,8 @@ Public Class PrintForm
             datateigi.dummytuki = datateigi.dummytuki + 1
             ' yoko moves on only after data and heading are drawn, so both land in the same
             ' column; tate goes back to 0 for the next column.
-            TeigenEntryStore.yoko = TeigenEntryStore.yoko + 1
-            TeigenEntryStore.tate = 0
+            Gznyusen.yoko = Gznyusen.yoko + 1
+            Gznyusen.tate = 0
         Next
 
         datateigi.dummytuki = 1
@@ -109,14 +109,14 @@ Public Class PrintForm
 
             fname = datateigi.Fname + "\gzshouyogenzei.k" + LTrim(Str(datateigi.dummytuki))
 
-            FileOpen(2, fname, OpenMode.Random, , , Len(TeigenEntryStore.teigengaku))
+            FileOpen(2, fname, OpenMode.Random, , , Len(Gznyusen.teigengaku))
 
             For kaisu = 1 To datateigi.kaidata.maxsha
-                TeigenEntryStore.tate = TeigenEntryStore.tate + 1
+                Gznyusen.tate = Gznyusen.tate + 1
                 datateigi.kojindata.shano = datateigi.namae(kaisu).shano
                 datateigi.kojindata.shanamae = datateigi.namae(kaisu).shanamae
-                FileGet(2, TeigenEntryStore.teigengaku, datateigi.kojindata.shano)
-                If TeigenEntryStore.teigengaku.nyukakunin = 1 Then
+                FileGet(2, Gznyusen.teigengaku, datateigi.kojindata.shano)
+                If Gznyusen.teigengaku.nyukakunin = 1 Then
                     prnteigengaku(col, lm, ww, inpfont, strformat, P, sbrush, g)
                 End If
             Next
@@ -127,8 +127,8 @@ Public Class PrintForm
             itiranwaku(col, lm, ww, inpfont, strformat, P, sbrush, g)
 
             datateigi.dummytuki = datateigi.dummytuki + 1
-            TeigenEntryStore.yoko = TeigenEntryStore.yoko + 1
-            TeigenEntryStore.tate = 0
+            Gznyusen.yoko = Gznyusen.yoko + 1
+            Gznyusen.tate = 0
         Next
 
         ' Everything is drawn on this single page; nothing carries over to a second page.
@@ -203,7 +203,7 @@ Public Class PrintForm
                 Dim gg, tt, nn As String
                 ' shikyuhi is read as YYMMDD in the Reiwa era, for example "060614" prints as
                 ' "令06年06月14日".
-                sdate = TeigenEntryStore.teigengaku.shikyuhi
+                sdate = Gznyusen.teigengaku.shikyuhi
                 gg = "令"
                 tt = Mid(sdate, 1, 2)
                 nn = Mid(sdate, 3, 2)
@@ -211,11 +211,11 @@ Public Class PrintForm
 
                 syotime = gg + tt + "年" + nn + "月" + last + "日"
 
-                Call cDoc.hyoujitext(78 + TeigenEntryStore.yoko * 18, 19, syotime, 0, lm, tm, sfont, sdrawformat, 0, g)
+                Call cDoc.hyoujitext(78 + Gznyusen.yoko * 18, 19, syotime, 0, lm, tm, sfont, sdrawformat, 0, g)
 
-                Call cDoc.hyoujitext(78 + TeigenEntryStore.yoko * 18, 22, "控除前の残額", 0, lm, tm, sfont, sdrawformat, 0, g)
-                Call cDoc.hyoujitext(78 + TeigenEntryStore.yoko * 18, 26, "控除した金額", 0, lm, tm, sfont, sdrawformat, 0, g)
-                Call cDoc.hyoujitext(78 + TeigenEntryStore.yoko * 18, 30, "控除後の残額", 0, lm, tm, sfont, sdrawformat, 0, g)
+                Call cDoc.hyoujitext(78 + Gznyusen.yoko * 18, 22, "控除前の残額", 0, lm, tm, sfont, sdrawformat, 0, g)
+                Call cDoc.hyoujitext(78 + Gznyusen.yoko * 18, 26, "控除した金額", 0, lm, tm, sfont, sdrawformat, 0, g)
+                Call cDoc.hyoujitext(78 + Gznyusen.yoko * 18, 30, "控除後の残額", 0, lm, tm, sfont, sdrawformat, 0, g)
         End Select
 
     End Sub
@@ -231,14 +231,14 @@ Public Class PrintForm
 
         ' Name and number print for every employee; the count and reduction below print only when
         ' nyukakunin is 1.
-        Call cDoc.hyoujitext(17, 20 + TeigenEntryStore.tate * 15, Str(datateigi.kojindata.shano), reidefault, lm, tm, sfont, sdrawformat, 0, g)
-        Call cDoc.hyoujitext(22, 20 + TeigenEntryStore.tate * 15, datateigi.kojindata.shanamae, reidefault, lm, tm, sfont, sdrawformat, 0, g)
+        Call cDoc.hyoujitext(17, 20 + Gznyusen.tate * 15, Str(datateigi.kojindata.shano), reidefault, lm, tm, sfont, sdrawformat, 0, g)
+        Call cDoc.hyoujitext(22, 20 + Gznyusen.tate * 15, datateigi.kojindata.shanamae, reidefault, lm, tm, sfont, sdrawformat, 0, g)
 
-        If TeigenEntryStore.teigendata.nyukakunin = 1 Then
+        If Gznyusen.teigendata.nyukakunin = 1 Then
             Call cDoc.setsuumoji(1, sdrawformat)
 
-            Call cDoc.hyoujinum(50, 20 + TeigenEntryStore.tate * 15, TeigenEntryStore.teigendata.kazu, reidefault, 12, lm, tm, sfont, sdrawformat, 0, g)
-            Call cDoc.hyoujinum(75, 20 + TeigenEntryStore.tate * 15, TeigenEntryStore.teigendata.genzeigaku, reidefault, 12, lm, tm, sfont, sdrawformat, 0, g)
+            Call cDoc.hyoujinum(50, 20 + Gznyusen.tate * 15, Gznyusen.teigendata.kazu, reidefault, 12, lm, tm, sfont, sdrawformat, 0, g)
+            Call cDoc.hyoujinum(75, 20 + Gznyusen.tate * 15, Gznyusen.teigendata.genzeigaku, reidefault, 12, lm, tm, sfont, sdrawformat, 0, g)
         End If
 
     End Sub
@@ -246,7 +246,7 @@ Public Class PrintForm
     Private Sub insatukakunin1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles insatukakunin1.Click
 
         datateigi.sentakushano = 0
-        TeigenEntryStore.koujokai = 0
+        Gznyusen.koujokai = 0
 
 
         ' A fresh PrinterSettings makes the dialog open on the default printer each time, not on
@@ -280,14 +280,14 @@ Public Class PrintForm
         Dim cDoc As NorraNex.CsmDocument = CsmDocument1
 
 
-        If TeigenEntryStore.teigengaku.nyukakunin = 1 Then
+        If Gznyusen.teigengaku.nyukakunin = 1 Then
             Call cDoc.setsuumoji(1, sdrawformat)
 
             ' Three stacked values sit at y offsets 20, 25 and 30 inside a 15-unit row; yoko 0
             ' places them at x 93, just inside the column line at 95.
-            Call cDoc.hyoujinum(93 + TeigenEntryStore.yoko * 18, 20 + TeigenEntryStore.tate * 15, TeigenEntryStore.teigengaku.maegenzeizan, reidefault, 12, lm, tm, sfont, sdrawformat, 0, g)
-            Call cDoc.hyoujinum(93 + TeigenEntryStore.yoko * 18, 25 + TeigenEntryStore.tate * 15, TeigenEntryStore.teigengaku.toukoujo, reidefault, 12, lm, tm, sfont, sdrawformat, 0, g)
-            Call cDoc.hyoujinum(93 + TeigenEntryStore.yoko * 18, 30 + TeigenEntryStore.tate * 15, TeigenEntryStore.teigengaku.touzanteigen, reidefault, 12, lm, tm, sfont, sdrawformat, 0, g)
+            Call cDoc.hyoujinum(93 + Gznyusen.yoko * 18, 20 + Gznyusen.tate * 15, Gznyusen.teigengaku.maegenzeizan, reidefault, 12, lm, tm, sfont, sdrawformat, 0, g)
+            Call cDoc.hyoujinum(93 + Gznyusen.yoko * 18, 25 + Gznyusen.tate * 15, Gznyusen.teigengaku.toukoujo, reidefault, 12, lm, tm, sfont, sdrawformat, 0, g)
+            Call cDoc.hyoujinum(93 + Gznyusen.yoko * 18, 30 + Gznyusen.tate * 15, Gznyusen.teigengaku.touzanteigen, reidefault, 12, lm, tm, sfont, sdrawformat, 0, g)
         End If
 
 
@@ -331,7 +331,7 @@ Public Class PrintForm
 
         Call nyusen.datanyusen(0)
         Call datateigi.kaidatanyusen(1)
-        Call TeigenEntryStore.gzdatanyusen(25)
+        Call Gznyusen.gzdatanyusen(25)
 
         ' This depends on kaidatanyusen having loaded kaidata first; Str adds a leading space, so
         ' the year 6 shows as "令和 6年".

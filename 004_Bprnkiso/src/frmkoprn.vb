@@ -329,7 +329,6 @@ Public Class frmkoprn
         spen.Dispose()
         sbrush.Dispose()
         sfont.Dispose()
-        g.Dispose()
     End Sub
 
 End Class

@@ -183,7 +183,7 @@ Public Class frmnamae
                 If menusentaku.menubangou = 0 Then
                     frmkiso.Show()
                 Else
-                    frmhoukiso.Show()
+                    frmkiso.Show()
                 End If
 
             Case Keys.Left, Keys.Right

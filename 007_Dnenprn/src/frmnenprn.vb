@@ -308,7 +308,6 @@ Public Class frmnenprn
         sbrush.Dispose()
         sfont.Dispose()
 
-        g.Dispose()
     End Sub
 
     ''' <summary>

@@ -239,4 +239,12 @@ Module BakkuTeigi
 		File.Copy(bfile, ofile, True)
 	End Sub
 
+	''' <summary>
+	''' Ends the text backup (frmbakku Button6): closes every file number still open, so the files
+	''' written into the backup folder are complete before focus returns to Button3.
+	''' </summary>
+	Public Sub kakikomi()
+		FileClose()
+	End Sub
+
 End Module

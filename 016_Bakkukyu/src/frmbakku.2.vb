@@ -30,6 +30,11 @@ Partial Public Class frmbakku
 
     End Sub
 
+    Private Sub Button3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button3.Click
+        Me.Close()
+        Me.Dispose()
+    End Sub
+
     Private Sub frmbakku_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' 二重起動を防止する
         Dim procName As String = System.Diagnostics.Process.GetCurrentProcess().ProcessName

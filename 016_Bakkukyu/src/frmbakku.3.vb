@@ -49,7 +49,8 @@ Partial Public Class frmbakku
         ' Random mode reads fixed-length records of Len(kaidata) bytes, numbered from 1. The
         ' company header is record 1 only.
         FileOpen(1, kubunstr, OpenMode.Random, , , Len(datateigi.kaidata))
-        FileGet(1, datateigi.kaidata, 1)
+        ' A company in its first year has no kyushogo.zen yet: its header is then blank (no employees).
+        If LOF(1) = 0 Then datateigi.datashoki(0) Else FileGet(1, datateigi.kaidata, 1)
         FileClose(1)
 
         ' The .zen header goes to shogo.zen and the .kyu header later goes to shogo.txt. The
@@ -429,7 +430,8 @@ Partial Public Class frmbakku
             FileOpen(1, kubunstr, OpenMode.Random, , , Len(datateigi.kyuyo))
             For s = 1 To datateigi.kaidata.maxsha
                 datateigi.datashoki(1)
-                FileGet(1, datateigi.kyuyo, s)
+                ' A month not yet entered has no record for this employee: it stays blank.
+                If LOF(1) >= s * Len(datateigi.kyuyo) Then FileGet(1, datateigi.kyuyo, s)
                 Write(2, datateigi.kyuyo.nyukakunin)
                 Write(2, datateigi.kyuyo.kihongaku)
                 Write(2, datateigi.kyuyo.kihonkyu)
@@ -563,7 +565,7 @@ Partial Public Class frmbakku
             buf = datateigi.Fname + "\shouyo.k" + LTrim(Str(x))
             FileOpen(1, buf, OpenMode.Random, , , Len(datateigi.shouyo))
             For y = 1 To datateigi.kaidata.maxsha
-                FileGet(1, datateigi.shouyo, y)
+                If LOF(1) >= y * Len(datateigi.shouyo) Then FileGet(1, datateigi.shouyo, y) Else datateigi.shouyo = Nothing
                 Write(2, datateigi.shouyo.nyukakunin)
                 Write(2, datateigi.shouyo.kihongaku)
                 Write(2, datateigi.shouyo.shikyuritu)

@@ -30,6 +30,8 @@ Partial Public Class frmnentyou
                     freeno = FreeFile()
                     datatext = Fname & "\" & "tukikyuyo.t" & LTrim(Str(datano))
                     FileOpen(freeno, datatext, OpenMode.Random, , , Len(kyuyo))
+                    ' Cleared first: a month with no record (empty file) must not count the previous month again.
+                    datashoki(1)
                     FileGet(freeno, kyuyo, kojindata.shano)
                     If kyuyo.nyukakunin = 1 Then
                         dummykyuyo.kazei += kyuyo.kazei
@@ -54,6 +56,7 @@ Partial Public Class frmnentyou
                     freeno = FreeFile()
                     datatext = Fname & "\" & "shouyo.k" & LTrim(Str(i))
                     FileOpen(freeno, datatext, OpenMode.Random, , , Len(shouyo))
+                    datashoki(2)
                     FileGet(freeno, shouyo, kojindata.shano)
                     If shouyo.nyukakunin = 1 Then
                         dummykyuyo.kazei += shouyo.sougaku

@@ -86,6 +86,9 @@ Partial Public Class frmnentyou
             Label2.Text = "社員コード：" & Str(kojindata.shacode)
             Label3.Text = "氏名：" & kojindata.shanamae
             Call datanyusen(26)
+            If "6" = 6 Then
+                Call gzdatanyusen(31)
+            End If
 
             Label63.Text = nentyoudata.nentyouku
             ' When nentyouku is 1 the saved record is reloaded, and otherwise it is reset with

@@ -102,6 +102,11 @@ Public Module Gznyusen
     Public nenteigendata As TGnenteigendata
     Public goukeinenteigendata As TGnenteigendata
     ''' <summary>
+    ''' 定額減税の年 (令和6年分): 6 opens the year-end adjustment's 定額減税 panel and saves
+    ''' nentyougenzeisei.kyu (018 frmnentyou).
+    ''' </summary>
+    Public gzsyugyou As Integer = 6
+    ''' <summary>
     ''' a selects the operation. Callers set the shared inputs first (kojindata.shano, dummytuki,
     ''' koujokai, sentakushano) and read the result from the shared records. File numbers 1, 2, 5, 6
     ''' and 7 are fixed, so they must not be open elsewhere when this runs.

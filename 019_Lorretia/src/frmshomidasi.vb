@@ -1,4 +1,5 @@
 Public Class frmshomidasi
+    Private kyushoku As Integer = 7  '年度（令和７年版：定額減税は６年のみ）
     Private Sub frmshokai_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim myProcName As String
         Dim myProcesses() As System.Diagnostics.Process

@@ -92,42 +92,42 @@ Public Module shoukeisan
             Input(5, kagaku16)
             Select Case fuyou
                 Case 0
-                    If zenkin >= kakaku1 * 1000 And zenkin < kakaku9 * 1000 Or zenkin >= kakaku1 * 1000 And ctr = 19 Then
+                    If zenkin >= kakaku1 * 1000 And zenkin < kakaku9 * 1000 Or zenkin >= kakaku1 * 1000 And ctr = 20 Then
                         cnt = 1
                         GoTo getout    'ループから抜ける
                     End If
                 Case 1
-                    If zenkin >= kagaku2 * 1000 And zenkin < kagaku10 * 1000 Or zenkin >= kagaku2 * 1000 And ctr = 19 Then
+                    If zenkin >= kagaku2 * 1000 And zenkin < kagaku10 * 1000 Or zenkin >= kagaku2 * 1000 And ctr = 20 Then
                         cnt = 1
                         GoTo getout    'ループから抜ける
                     End If
                 Case 2
-                    If zenkin >= kagaku3 * 1000 And zenkin < kagaku11 * 1000 Or zenkin >= kagaku3 * 1000 And ctr = 19 Then
+                    If zenkin >= kagaku3 * 1000 And zenkin < kagaku11 * 1000 Or zenkin >= kagaku3 * 1000 And ctr = 20 Then
                         cnt = 1
                         GoTo getout    'ループから抜ける
                     End If
                 Case 3
-                    If zenkin >= kagaku4 * 1000 And zenkin < kagaku12 * 1000 Or zenkin >= kagaku4 * 1000 And ctr = 19 Then
+                    If zenkin >= kagaku4 * 1000 And zenkin < kagaku12 * 1000 Or zenkin >= kagaku4 * 1000 And ctr = 20 Then
                         cnt = 1
                         GoTo getout    'ループから抜ける
                     End If
                 Case 4
-                    If zenkin >= kagaku5 * 1000 And zenkin < kagaku13 * 1000 Or zenkin >= kagaku5 * 1000 And ctr = 19 Then
+                    If zenkin >= kagaku5 * 1000 And zenkin < kagaku13 * 1000 Or zenkin >= kagaku5 * 1000 And ctr = 20 Then
                         cnt = 1
                         GoTo getout    'ループから抜ける
                     End If
                 Case 5
-                    If zenkin >= kagaku6 * 1000 And zenkin < kagaku14 * 1000 Or zenkin >= kagaku6 * 1000 And ctr = 19 Then
+                    If zenkin >= kagaku6 * 1000 And zenkin < kagaku14 * 1000 Or zenkin >= kagaku6 * 1000 And ctr = 20 Then
                         cnt = 1
                         GoTo getout    'ループから抜ける
                     End If
                 Case 6
-                    If zenkin >= kagaku7 * 1000 And zenkin < kagaku15 * 1000 Or zenkin >= kagaku7 * 1000 And ctr = 19 Then
+                    If zenkin >= kagaku7 * 1000 And zenkin < kagaku15 * 1000 Or zenkin >= kagaku7 * 1000 And ctr = 20 Then
                         cnt = 1
                         GoTo getout    'ループから抜ける
                     End If
                 Case 7
-                    If zenkin >= kagaku8 * 1000 And zenkin < kagaku16 * 1000 Or zenkin >= kagaku8 * 1000 And ctr = 19 Then
+                    If zenkin >= kagaku8 * 1000 And zenkin < kagaku16 * 1000 Or zenkin >= kagaku8 * 1000 And ctr = 20 Then
                         cnt = 1
                         GoTo getout    'ループから抜ける
                     End If

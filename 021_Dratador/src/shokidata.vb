@@ -506,9 +506,8 @@ Module shokidata
         datashoki(4)
 
         path = Fname & "\siwake.hoj"
-        ' With the mode omitted, FileOpen opens in Random mode, so this writes one fixed-length
-        ' record of filehojo.
-        FileOpen(1, path, , , , Len(filehojo))
+        ' Random mode, so this writes one fixed-length record of filehojo.
+        FileOpen(1, path, OpenMode.Random, , , Len(filehojo))
         FilePut(1, filehojo, 1)
         FileClose(1)
 
@@ -549,8 +548,8 @@ Module shokidata
         dummyshahodata.koyourituA = 6
         dummyshahodata.koyourituB = 7
         path = Fname & "\shaho.kyu"
-        ' Mode omitted means Random, and the record length is taken from dummyshahodata.
-        FileOpen(1, path, , , , Len(dummyshahodata))
+        ' Random mode, and the record length is taken from dummyshahodata.
+        FileOpen(1, path, OpenMode.Random, , , Len(dummyshahodata))
         ' 13 records, with tuki running 0 to 12 and record number = tuki + 1. dummyshahodata is
         ' not reset between passes, so a value set at one month carries into every later record.
         For shokishouyo = 1 To 13

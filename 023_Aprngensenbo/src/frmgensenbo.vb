@@ -1016,7 +1016,6 @@ Public Class frmgensenbo
         spen.Dispose()
         sbrush.Dispose()
         sfont.Dispose()
-        g.Dispose()
     End Sub
 
     ''' <summary>

@@ -1,4 +1,4 @@
-Module prngenbo
+Public Module prngenbo
     Public goukeizenshokudata As datateigi.TGzenshoku
     ''' <summary>
     ''' Upper bound 18 gives nineteen rows, indexes 0 through 18.

@@ -1,5 +1,4 @@
 using Microsoft.VisualBasic;
-using Microsoft.VisualBasic.PowerPacks.Printing;
 using Microsoft.VisualBasic.CompilerServices;
 using System;
 using System.ComponentModel;
@@ -352,22 +351,6 @@ namespace symetra
 			}
 		}
 
-		[AccessedThroughProperty("PrintForm1")]
-		private PrintForm _PrintForm1;
-
-		internal virtual PrintForm PrintForm1
-		{
-			get
-			{
-				return _PrintForm1;
-			}
-			[MethodImpl(MethodImplOptions.Synchronized)]
-			set
-			{
-				_PrintForm1 = value;
-			}
-		}
-
 		[AccessedThroughProperty("Panel2")]
 		private System.Windows.Forms.Panel _Panel2;
 
@@ -601,7 +584,6 @@ namespace symetra
 			Label3 = new System.Windows.Forms.Label();
 			Label2 = new System.Windows.Forms.Label();
 			CsmDocument1 = new NorraNex.CsmDocument();
-			PrintForm1 = new PrintForm(components);
 			Panel1.SuspendLayout();
 			Panel2.SuspendLayout();
 			Panel3.SuspendLayout();
@@ -819,11 +801,6 @@ namespace symetra
 			Label2.TabIndex = 8;
 			Label2.Text = "給料計算";
 			Label2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter;
-			PrintForm1.DocumentName = "document";
-			PrintForm1.Form = this;
-			PrintForm1.PrintAction = System.Drawing.Printing.PrintAction.PrintToPrinter;
-			PrintForm1.PrinterSettings = ((System.Drawing.Printing.PrinterSettings)(resources.GetObject("PrintForm1.PrinterSettings")));
-			PrintForm1.PrintFileName = ((string)null);
 			AutoScaleDimensions = new System.Drawing.SizeF(6f, 12f);
 			AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font;
 			AutoSize = true;
@@ -975,7 +952,7 @@ namespace symetra
 					datateigi.datashoki(50);
 					string tempF = fname;
 					FileSystem.FileOpen(9, tempF, OpenMode.Input, OpenAccess.Default, OpenShare.Default, -1);
-					string argValue = datateigi.menusentaku.passkakunin;
+					int argValue = datateigi.menusentaku.passkakunin;
 					FileSystem.Input(9, ref argValue);
 					datateigi.menusentaku.passkakunin = argValue;
 					string argValue1 = datateigi.menusentaku.kyupass;

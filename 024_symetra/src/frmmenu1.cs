@@ -1,4 +1,3 @@
-using CC;
 using Microsoft.Win32;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
@@ -1136,11 +1135,11 @@ namespace symetra
             string buttonName = button.Name;
             if ((buttonName ?? "") == "Button1")
             {
-                symetra.My.MyProject.Forms.frmmenu1_1.Show();
+                symetra.My.MyProject.Forms.frmmenu0_1.Show();
             }
             else if ((buttonName ?? "") == "Button2")
             {
-                symetra.My.MyProject.Forms.frmmenu1_2.Show();
+                symetra.My.MyProject.Forms.frmmenu0_2.Show();
             }
             else if ((buttonName ?? "") == "Button3")
             {
@@ -1148,7 +1147,7 @@ namespace symetra
             }
             else if ((buttonName ?? "") == "Button4")
             {
-                symetra.My.MyProject.Forms.frmmenu1_4.Show();
+                symetra.My.MyProject.Forms.frmmenu0_3.Show();
             }
             else if ((buttonName ?? "") == "Button5")
             {
@@ -1164,7 +1163,7 @@ namespace symetra
             }
             else if ((buttonName ?? "") == "Button8")
             {
-                symetra.My.MyProject.Forms.frmmenu1_3.Show();
+                symetra.My.MyProject.Forms.frmmenu0_4.Show();
             }
             else if ((buttonName ?? "") == "Button9")
             {

@@ -105,6 +105,7 @@ Public Class frmkodehen
         datateigi.kaidatanyusen(1)
         Label1.Text = "平成" + Str(datateigi.kaidata.nen) + "年"
         namaefile.namaenyusen(1)
+        datateigi.namaeno = 1
         Call namaehyouji(1)
     End Sub
 

@@ -225,6 +225,7 @@ Public Module nyusen
                     Exit Sub
                 Case 19
                     '賞与の読み出し
+                    Call datashoki(2)
                     tukibetu = Fname & "\shouyo.k" & LTrim(Str(dummytuki))
                     FileOpen(fn, tukibetu, OpenMode.Random, , , Len(shouyo))
                     FileGet(fn, shouyo, kojindata.shano)
@@ -349,6 +350,8 @@ Public Module nyusen
             End If
 
         Catch ex As System.IO.IOException
+            ' Mono's FileGet throws past the last record (Windows reads an empty record): close the file it left open.
+            FileClose(fn)
             GoTo errshori1
         End Try
 errshori1:

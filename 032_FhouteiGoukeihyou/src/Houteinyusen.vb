@@ -1,7 +1,7 @@
 Option Strict Off
 Option Explicit On
 Namespace FhouteiGoukeihyou
-Module Houteinyusen
+Public Module Houteinyusen
     ''' <summary>
     ''' This layout is the fixed-length record stored in houteityou.kai. Changing any field's order
     ''' or size makes previously saved files read wrongly.

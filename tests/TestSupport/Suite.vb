@@ -33,6 +33,13 @@ Public Module Suite
         Application.DoEvents()
     End Sub
 
+    ''' <summary>Presses a key in the box (Enter, arrows, F1 ...): its KeyDown handlers run as for a person's key.</summary>
+    Public Sub PressKey(ByVal f As Control, ByVal name As String, ByVal key As Keys)
+        Dim c As Control = Ctl(f, name)
+        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {New KeyEventArgs(key)})
+        Application.DoEvents()
+    End Sub
+
     Public Sub Click(ByVal f As Control, ByVal name As String)
         DirectCast(Ctl(f, name), Button).PerformClick()
         Application.DoEvents()

@@ -1,6 +1,6 @@
 Namespace Payslip
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class BasicPayForm
+Partial Class frmkihonB
     Inherits System.Windows.Forms.Form
 
     'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
@@ -32,18 +32,18 @@ Partial Class BasicPayForm
         Me.Label3 = New System.Windows.Forms.Label()
         Me.Label4 = New System.Windows.Forms.Label()
         Me.Label5 = New System.Windows.Forms.Label()
-        Me.zendata0 = New CustomControls.textex()
-        Me.zendata1 = New CustomControls.textex()
-        Me.zendata2 = New CustomControls.textex()
-        Me.zendata3 = New CustomControls.textex()
-        Me.zendata4 = New CustomControls.textex()
-        Me.zendata5 = New CustomControls.textex()
-        Me.suutinyu0 = New CustomControls.textex()
-        Me.suutinyu1 = New CustomControls.textex()
-        Me.suutinyu2 = New CustomControls.textex()
-        Me.suutinyu3 = New CustomControls.textex()
-        Me.suutinyu4 = New CustomControls.textex()
-        Me.suutinyu5 = New CustomControls.textex()
+        Me.zendata0 = New NorraNex.textex()
+        Me.zendata1 = New NorraNex.textex()
+        Me.zendata2 = New NorraNex.textex()
+        Me.zendata3 = New NorraNex.textex()
+        Me.zendata4 = New NorraNex.textex()
+        Me.zendata5 = New NorraNex.textex()
+        Me.suutinyu0 = New NorraNex.textex()
+        Me.suutinyu1 = New NorraNex.textex()
+        Me.suutinyu2 = New NorraNex.textex()
+        Me.suutinyu3 = New NorraNex.textex()
+        Me.suutinyu4 = New NorraNex.textex()
+        Me.suutinyu5 = New NorraNex.textex()
         Me.Button1 = New System.Windows.Forms.Button()
         Me.midasi1 = New System.Windows.Forms.Label()
         Me.PayDateLabel = New System.Windows.Forms.Label()
@@ -507,18 +507,18 @@ Partial Class BasicPayForm
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents Label5 As System.Windows.Forms.Label
-    Friend WithEvents zendata0 As CustomControls.textex
-    Friend WithEvents zendata1 As CustomControls.textex
-    Friend WithEvents zendata2 As CustomControls.textex
-    Friend WithEvents zendata3 As CustomControls.textex
-    Friend WithEvents zendata4 As CustomControls.textex
-    Friend WithEvents zendata5 As CustomControls.textex
-    Friend WithEvents suutinyu0 As CustomControls.textex
-    Friend WithEvents suutinyu1 As CustomControls.textex
-    Friend WithEvents suutinyu2 As CustomControls.textex
-    Friend WithEvents suutinyu3 As CustomControls.textex
-    Friend WithEvents suutinyu4 As CustomControls.textex
-    Friend WithEvents suutinyu5 As CustomControls.textex
+    Friend WithEvents zendata0 As NorraNex.textex
+    Friend WithEvents zendata1 As NorraNex.textex
+    Friend WithEvents zendata2 As NorraNex.textex
+    Friend WithEvents zendata3 As NorraNex.textex
+    Friend WithEvents zendata4 As NorraNex.textex
+    Friend WithEvents zendata5 As NorraNex.textex
+    Friend WithEvents suutinyu0 As NorraNex.textex
+    Friend WithEvents suutinyu1 As NorraNex.textex
+    Friend WithEvents suutinyu2 As NorraNex.textex
+    Friend WithEvents suutinyu3 As NorraNex.textex
+    Friend WithEvents suutinyu4 As NorraNex.textex
+    Friend WithEvents suutinyu5 As NorraNex.textex
     Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents midasi1 As System.Windows.Forms.Label
     Friend WithEvents PayDateLabel As System.Windows.Forms.Label

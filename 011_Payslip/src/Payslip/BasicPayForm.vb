@@ -1,5 +1,5 @@
 Namespace Payslip
-Public Class BasicPayForm
+Public Class frmkihonB
 
     Private Sub utiwakekeisan(ByVal mode As Integer)
         Select Case mode

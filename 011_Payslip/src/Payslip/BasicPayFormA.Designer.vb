@@ -1,6 +1,6 @@
 Namespace Payslip
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class BasicPayFormA
+Partial Class frmkihonA
     Inherits System.Windows.Forms.Form
 
     'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
@@ -29,28 +29,28 @@ Partial Class BasicPayFormA
         Me.Label2 = New System.Windows.Forms.Label()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.Label4 = New System.Windows.Forms.Label()
-        Me.zendata0 = New CustomControls.textex()
-        Me.zendata1 = New CustomControls.textex()
-        Me.zendata2 = New CustomControls.textex()
-        Me.zendata3 = New CustomControls.textex()
-        Me.zendata4 = New CustomControls.textex()
-        Me.suutinyu0 = New CustomControls.textex()
-        Me.suutinyu1 = New CustomControls.textex()
-        Me.suutinyu2 = New CustomControls.textex()
-        Me.suutinyu3 = New CustomControls.textex()
-        Me.suutinyu4 = New CustomControls.textex()
+        Me.zendata0 = New NorraNex.textex()
+        Me.zendata1 = New NorraNex.textex()
+        Me.zendata2 = New NorraNex.textex()
+        Me.zendata3 = New NorraNex.textex()
+        Me.zendata4 = New NorraNex.textex()
+        Me.suutinyu0 = New NorraNex.textex()
+        Me.suutinyu1 = New NorraNex.textex()
+        Me.suutinyu2 = New NorraNex.textex()
+        Me.suutinyu3 = New NorraNex.textex()
+        Me.suutinyu4 = New NorraNex.textex()
         Me.Label5 = New System.Windows.Forms.Label()
         Me.Label6 = New System.Windows.Forms.Label()
         Me.Label7 = New System.Windows.Forms.Label()
         Me.Label8 = New System.Windows.Forms.Label()
-        Me.zendata5 = New CustomControls.textex()
-        Me.zendata6 = New CustomControls.textex()
-        Me.zendata7 = New CustomControls.textex()
-        Me.zendata8 = New CustomControls.textex()
-        Me.suutinyu5 = New CustomControls.textex()
-        Me.suutinyu6 = New CustomControls.textex()
-        Me.suutinyu7 = New CustomControls.textex()
-        Me.suutinyu8 = New CustomControls.textex()
+        Me.zendata5 = New NorraNex.textex()
+        Me.zendata6 = New NorraNex.textex()
+        Me.zendata7 = New NorraNex.textex()
+        Me.zendata8 = New NorraNex.textex()
+        Me.suutinyu5 = New NorraNex.textex()
+        Me.suutinyu6 = New NorraNex.textex()
+        Me.suutinyu7 = New NorraNex.textex()
+        Me.suutinyu8 = New NorraNex.textex()
         Me.midasi0 = New System.Windows.Forms.Label()
         Me.Label11 = New System.Windows.Forms.Label()
         Me.Button1 = New System.Windows.Forms.Button()
@@ -674,27 +674,27 @@ Partial Class BasicPayFormA
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents Label5 As System.Windows.Forms.Label
-    Friend WithEvents zendata0 As CustomControls.textex
-    Friend WithEvents zendata1 As CustomControls.textex
-    Friend WithEvents zendata2 As CustomControls.textex
-    Friend WithEvents zendata3 As CustomControls.textex
-    Friend WithEvents zendata4 As CustomControls.textex
-    Friend WithEvents zendata5 As CustomControls.textex
-    Friend WithEvents suutinyu0 As CustomControls.textex
-    Friend WithEvents suutinyu1 As CustomControls.textex
-    Friend WithEvents suutinyu2 As CustomControls.textex
-    Friend WithEvents suutinyu3 As CustomControls.textex
-    Friend WithEvents suutinyu4 As CustomControls.textex
-    Friend WithEvents suutinyu5 As CustomControls.textex
+    Friend WithEvents zendata0 As NorraNex.textex
+    Friend WithEvents zendata1 As NorraNex.textex
+    Friend WithEvents zendata2 As NorraNex.textex
+    Friend WithEvents zendata3 As NorraNex.textex
+    Friend WithEvents zendata4 As NorraNex.textex
+    Friend WithEvents zendata5 As NorraNex.textex
+    Friend WithEvents suutinyu0 As NorraNex.textex
+    Friend WithEvents suutinyu1 As NorraNex.textex
+    Friend WithEvents suutinyu2 As NorraNex.textex
+    Friend WithEvents suutinyu3 As NorraNex.textex
+    Friend WithEvents suutinyu4 As NorraNex.textex
+    Friend WithEvents suutinyu5 As NorraNex.textex
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents Label7 As System.Windows.Forms.Label
     Friend WithEvents Label8 As System.Windows.Forms.Label
-    Friend WithEvents zendata6 As CustomControls.textex
-    Friend WithEvents zendata7 As CustomControls.textex
-    Friend WithEvents zendata8 As CustomControls.textex
-    Friend WithEvents suutinyu6 As CustomControls.textex
-    Friend WithEvents suutinyu7 As CustomControls.textex
-    Friend WithEvents suutinyu8 As CustomControls.textex
+    Friend WithEvents zendata6 As NorraNex.textex
+    Friend WithEvents zendata7 As NorraNex.textex
+    Friend WithEvents zendata8 As NorraNex.textex
+    Friend WithEvents suutinyu6 As NorraNex.textex
+    Friend WithEvents suutinyu7 As NorraNex.textex
+    Friend WithEvents suutinyu8 As NorraNex.textex
     Friend WithEvents Label11 As System.Windows.Forms.Label
     Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents namaehyouji As System.Windows.Forms.Label

@@ -1,5 +1,5 @@
 Namespace Payslip
-Public Class BasicPayFormA
+Public Class frmkihonA
 
     Private Sub utiwakekeisan(ByVal a As Integer)
 

@@ -1,6 +1,6 @@
 Namespace Payslip
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class CommuteAllowanceForm
+Partial Class frmtuukinhi
     Inherits System.Windows.Forms.Form
 
     'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
@@ -26,7 +26,7 @@ Partial Class CommuteAllowanceForm
         Me.midasi0 = New System.Windows.Forms.Label()
         Me.SettingsButton = New System.Windows.Forms.Button()
         Me.Label1 = New System.Windows.Forms.Label()
-        Me.CommuteFareInput = New CustomControls.textex()
+        Me.CommuteFareInput = New NorraNex.textex()
         Me.FlowLayoutPanel1 = New System.Windows.Forms.FlowLayoutPanel()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.Label3 = New System.Windows.Forms.Label()
@@ -38,9 +38,9 @@ Partial Class CommuteAllowanceForm
         Me.Label8 = New System.Windows.Forms.Label()
         Me.Label9 = New System.Windows.Forms.Label()
         Me.Label10 = New System.Windows.Forms.Label()
-        Me.suutinyu1 = New CustomControls.textex()
+        Me.suutinyu1 = New NorraNex.textex()
         Me.Label11 = New System.Windows.Forms.Label()
-        Me.datanyu = New CustomControls.textex()
+        Me.datanyu = New NorraNex.textex()
         Me.Label12 = New System.Windows.Forms.Label()
         Me.Label13 = New System.Windows.Forms.Label()
         Me.FlowLayoutPanel1.SuspendLayout()
@@ -303,7 +303,7 @@ Partial Class CommuteAllowanceForm
     Friend WithEvents midasi0 As System.Windows.Forms.Label
     Friend WithEvents SettingsButton As System.Windows.Forms.Button
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents CommuteFareInput As CustomControls.textex
+    Friend WithEvents CommuteFareInput As NorraNex.textex
     Friend WithEvents FlowLayoutPanel1 As System.Windows.Forms.FlowLayoutPanel
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Label3 As System.Windows.Forms.Label
@@ -314,9 +314,9 @@ Partial Class CommuteAllowanceForm
     Friend WithEvents Label8 As System.Windows.Forms.Label
     Friend WithEvents Label9 As System.Windows.Forms.Label
     Friend WithEvents Label10 As System.Windows.Forms.Label
-    Friend WithEvents suutinyu1 As CustomControls.textex
+    Friend WithEvents suutinyu1 As NorraNex.textex
     Friend WithEvents Label11 As System.Windows.Forms.Label
-    Friend WithEvents datanyu As CustomControls.textex
+    Friend WithEvents datanyu As NorraNex.textex
     Friend WithEvents Label12 As System.Windows.Forms.Label
     Friend WithEvents Label13 As System.Windows.Forms.Label
     Friend WithEvents Label14 As System.Windows.Forms.Label

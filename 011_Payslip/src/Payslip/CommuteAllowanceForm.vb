@@ -1,5 +1,5 @@
 Namespace Payslip
-Public Class CommuteAllowanceForm
+Public Class frmtuukinhi
 
     Private Sub frmtuukinku_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
@@ -17,7 +17,7 @@ Public Class CommuteAllowanceForm
         kyuyo.tuukingaku = suutinyu1.Value
         frmkyuuyo.suutinyu8.Text = kyuyo.tuukingaku
         ' Reads back the three values just stored.
-        kyuyo.hikazei1 = SalaryTaxCalc.tuukinkeisan(kyuyo.tuukinku, kyuyo.tuukingaku, kyuyo.tuukintuki)
+        kyuyo.hikazei1 = kyuryou.tuukinkeisan(kyuyo.tuukinku, kyuyo.tuukingaku, kyuyo.tuukintuki)
         ' Must follow hikazei1 so the total uses the new commute figure.
         kyuyo.hikazei0 = kyuyo.hikazei1 + kyuyo.hikazei2
         Me.Close()

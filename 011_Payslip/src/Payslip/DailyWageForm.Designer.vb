@@ -1,6 +1,6 @@
 Namespace Payslip
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class DailyWageForm
+Partial Class frmhikyu
     Inherits System.Windows.Forms.Form
 
     'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
@@ -31,16 +31,16 @@ Partial Class DailyWageForm
         Me.Label2 = New System.Windows.Forms.Label()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.Label4 = New System.Windows.Forms.Label()
-        Me.zendata0 = New CustomControls.textex()
-        Me.zendata1 = New CustomControls.textex()
-        Me.zendata2 = New CustomControls.textex()
-        Me.zendata3 = New CustomControls.textex()
-        Me.zendata4 = New CustomControls.textex()
-        Me.suutinyu0 = New CustomControls.textex()
-        Me.suutinyu1 = New CustomControls.textex()
-        Me.suutinyu2 = New CustomControls.textex()
-        Me.suutinyu3 = New CustomControls.textex()
-        Me.suutinyu4 = New CustomControls.textex()
+        Me.zendata0 = New NorraNex.textex()
+        Me.zendata1 = New NorraNex.textex()
+        Me.zendata2 = New NorraNex.textex()
+        Me.zendata3 = New NorraNex.textex()
+        Me.zendata4 = New NorraNex.textex()
+        Me.suutinyu0 = New NorraNex.textex()
+        Me.suutinyu1 = New NorraNex.textex()
+        Me.suutinyu2 = New NorraNex.textex()
+        Me.suutinyu3 = New NorraNex.textex()
+        Me.suutinyu4 = New NorraNex.textex()
         Me.Button1 = New System.Windows.Forms.Button()
         Me.Label14 = New System.Windows.Forms.Label()
         Me.Label9 = New System.Windows.Forms.Label()
@@ -450,16 +450,16 @@ Partial Class DailyWageForm
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Label4 As System.Windows.Forms.Label
-    Friend WithEvents zendata0 As CustomControls.textex
-    Friend WithEvents zendata1 As CustomControls.textex
-    Friend WithEvents zendata2 As CustomControls.textex
-    Friend WithEvents zendata3 As CustomControls.textex
-    Friend WithEvents zendata4 As CustomControls.textex
-    Friend WithEvents suutinyu0 As CustomControls.textex
-    Friend WithEvents suutinyu1 As CustomControls.textex
-    Friend WithEvents suutinyu2 As CustomControls.textex
-    Friend WithEvents suutinyu3 As CustomControls.textex
-    Friend WithEvents suutinyu4 As CustomControls.textex
+    Friend WithEvents zendata0 As NorraNex.textex
+    Friend WithEvents zendata1 As NorraNex.textex
+    Friend WithEvents zendata2 As NorraNex.textex
+    Friend WithEvents zendata3 As NorraNex.textex
+    Friend WithEvents zendata4 As NorraNex.textex
+    Friend WithEvents suutinyu0 As NorraNex.textex
+    Friend WithEvents suutinyu1 As NorraNex.textex
+    Friend WithEvents suutinyu2 As NorraNex.textex
+    Friend WithEvents suutinyu3 As NorraNex.textex
+    Friend WithEvents suutinyu4 As NorraNex.textex
     Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents Label14 As System.Windows.Forms.Label
     Friend WithEvents Label9 As System.Windows.Forms.Label

@@ -1,5 +1,5 @@
 Namespace Payslip
-Public Class DailyWageForm
+Public Class frmhikyu
     Private Sub utiwakekeisan(ByVal a As Integer)
         Select Case a
             Case 1

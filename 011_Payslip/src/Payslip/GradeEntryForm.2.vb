@@ -1,5 +1,5 @@
 Namespace Payslip
-Partial Public Class GradeEntryForm
+Partial Public Class frmkyuuyo
     Inherits System.Windows.Forms.Form
 
     Private Sub frmkyuuyo_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -1,5 +1,5 @@
 Namespace Payslip
-Partial Public Class GradeEntryForm
+Partial Public Class frmkyuuyo
     Inherits Form
 
     ''' <summary>
@@ -93,7 +93,7 @@ Partial Public Class GradeEntryForm
 
 
         Else
-            kyuyo.gensen = SalaryTaxCalc.csvgensen(kyuyo.genkazei, Val(kyuyo.huyou), kojindata.shazeiku)
+            kyuyo.gensen = kyuryou.csvgensen(kyuyo.genkazei, Val(kyuyo.huyou), kojindata.shazeiku)
 
             If "7" = 6 And keisantuki >= 6 Then
                 teigengaku.maegensenzei = kyuyo.gensen

@@ -1,6 +1,6 @@
-Imports CustomControls
+Imports NorraNex
 Namespace Payslip
-Partial Public Class GradeEntryForm
+Partial Public Class frmkyuuyo
     Inherits System.Windows.Forms.Form
 
     ''' <summary>

@@ -1,6 +1,6 @@
 Namespace Payslip
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Public Class GradeEntryForm
+Partial Public Class frmkyuuyo
     Inherits System.Windows.Forms.Form
 
     'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
@@ -25,26 +25,26 @@ Partial Public Class GradeEntryForm
     'Windows フォーム デザイナーで必要です。
     Private components As System.ComponentModel.IContainer
 
-    Friend WithEvents suutinyu15 As CustomControls.textex
-    Friend WithEvents suutinyu16 As CustomControls.textex
-    Friend WithEvents suutinyu17 As CustomControls.textex
-    Friend WithEvents suutinyu18 As CustomControls.textex
-    Friend WithEvents suutinyu19 As CustomControls.textex
+    Friend WithEvents suutinyu15 As NorraNex.textex
+    Friend WithEvents suutinyu16 As NorraNex.textex
+    Friend WithEvents suutinyu17 As NorraNex.textex
+    Friend WithEvents suutinyu18 As NorraNex.textex
+    Friend WithEvents suutinyu19 As NorraNex.textex
     Friend WithEvents kamoku20 As System.Windows.Forms.Label
     Friend WithEvents kamoku21 As System.Windows.Forms.Label
     Friend WithEvents kamoku22 As System.Windows.Forms.Label
     Friend WithEvents kamoku23 As System.Windows.Forms.Label
     Friend WithEvents kamoku24 As System.Windows.Forms.Label
-    Friend WithEvents TotalBox20 As CustomControls.textex
-    Friend WithEvents TotalBox21 As CustomControls.textex
-    Friend WithEvents TotalBox22 As CustomControls.textex
-    Friend WithEvents TotalBox23 As CustomControls.textex
-    Friend WithEvents TotalBox24 As CustomControls.textex
-    Friend WithEvents suutinyu20 As CustomControls.textex
-    Friend WithEvents suutinyu21 As CustomControls.textex
-    Friend WithEvents suutinyu22 As CustomControls.textex
-    Friend WithEvents suutinyu23 As CustomControls.textex
-    Friend WithEvents suutinyu24 As CustomControls.textex
+    Friend WithEvents TotalBox20 As NorraNex.textex
+    Friend WithEvents TotalBox21 As NorraNex.textex
+    Friend WithEvents TotalBox22 As NorraNex.textex
+    Friend WithEvents TotalBox23 As NorraNex.textex
+    Friend WithEvents TotalBox24 As NorraNex.textex
+    Friend WithEvents suutinyu20 As NorraNex.textex
+    Friend WithEvents suutinyu21 As NorraNex.textex
+    Friend WithEvents suutinyu22 As NorraNex.textex
+    Friend WithEvents suutinyu23 As NorraNex.textex
+    Friend WithEvents suutinyu24 As NorraNex.textex
     Friend WithEvents midasi0 As System.Windows.Forms.Label
     Friend WithEvents NameLabel As System.Windows.Forms.Label
     Friend WithEvents PaymentFrameLabel As System.Windows.Forms.Label

@@ -1,5 +1,5 @@
 Namespace Payslip
-Public Class HolidayPayForm
+Public Class frmkyuujitu
     Private Sub utiwakekeisan(ByVal a As Integer)
         Dim w, wan, zan As Integer
         Dim kyuhi, zensuutinyu, suutinyu As String

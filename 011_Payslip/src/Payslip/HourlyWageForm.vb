@@ -1,5 +1,5 @@
 Namespace Payslip
-Public Class HourlyWageForm
+Public Class frmjikyu
     Private Sub utiwakekeisan(ByVal mode As Integer)
         Select Case mode
             Case 1

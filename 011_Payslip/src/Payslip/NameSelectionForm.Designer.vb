@@ -1,6 +1,6 @@
 Namespace Payslip
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class NameSelectionForm
+Partial Class frmnamaekyu
     Inherits System.Windows.Forms.Form
 
     'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
@@ -25,7 +25,7 @@ Partial Class NameSelectionForm
     Private Sub InitializeComponent()
         Me.Label11 = New System.Windows.Forms.Label
         Me.Label22 = New System.Windows.Forms.Label
-        Me.suutinyu = New CustomControls.textex
+        Me.suutinyu = New NorraNex.textex
         Me.Button1 = New System.Windows.Forms.Button
         Me.StatusLabel10 = New System.Windows.Forms.Label
         Me.StatusLabel9 = New System.Windows.Forms.Label
@@ -426,7 +426,7 @@ Partial Class NameSelectionForm
     End Sub
     Friend WithEvents Label11 As System.Windows.Forms.Label
     Friend WithEvents Label22 As System.Windows.Forms.Label
-    Friend WithEvents suutinyu As CustomControls.textex
+    Friend WithEvents suutinyu As NorraNex.textex
     Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents StatusLabel10 As System.Windows.Forms.Label
     Friend WithEvents StatusLabel9 As System.Windows.Forms.Label

@@ -1,5 +1,5 @@
 Namespace Payslip
-Public Class NameSelectionForm
+Public Class frmnamaekyu
     Private Sub NameSelectionForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim p() As Process
         Dim processName As String

@@ -1,6 +1,6 @@
 Namespace Payslip
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class NonTaxableAmountForm
+Partial Class frmhikazei
     Inherits System.Windows.Forms.Form
 
     'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
@@ -29,9 +29,9 @@ Partial Class NonTaxableAmountForm
         Me.kamoku0 = New System.Windows.Forms.Label()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.Label2 = New System.Windows.Forms.Label()
-        Me.datanyu0 = New CustomControls.textex()
-        Me.datanyu1 = New CustomControls.textex()
-        Me.datanyu2 = New CustomControls.textex()
+        Me.datanyu0 = New NorraNex.textex()
+        Me.datanyu1 = New NorraNex.textex()
+        Me.datanyu2 = New NorraNex.textex()
         Me.FlowLayoutPanel1.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -184,8 +184,8 @@ Partial Class NonTaxableAmountForm
     Friend WithEvents kamoku0 As System.Windows.Forms.Label
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
-    Friend WithEvents datanyu0 As CustomControls.textex
-    Friend WithEvents datanyu1 As CustomControls.textex
-    Friend WithEvents datanyu2 As CustomControls.textex
+    Friend WithEvents datanyu0 As NorraNex.textex
+    Friend WithEvents datanyu1 As NorraNex.textex
+    Friend WithEvents datanyu2 As NorraNex.textex
 End Class
 End Namespace

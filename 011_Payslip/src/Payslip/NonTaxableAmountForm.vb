@@ -1,5 +1,5 @@
 Namespace Payslip
-Public Class NonTaxableAmountForm
+Public Class frmhikazei
 
     ''' <summary>
     ''' Every focus reloads the boxes from the pay record and copies the recomputed total to the

@@ -1,5 +1,5 @@
 Namespace Payslip
-Public Class OvertimeInputForm
+Public Class frmzangyou
     Private Sub OvertimeInputForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         '二重起動

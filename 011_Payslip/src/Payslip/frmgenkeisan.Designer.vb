@@ -30,11 +30,11 @@ Partial Class frmgenkeisan
         Me.Label1 = New System.Windows.Forms.Label
         Me.Label2 = New System.Windows.Forms.Label
         Me.Label10 = New System.Windows.Forms.Label
-        Me.datanyu1 = New CustomControls.textex
-        Me.datanyu2 = New CustomControls.textex
-        Me.datanyu3 = New CustomControls.textex
-        Me.datanyu4 = New CustomControls.textex
-        Me.datanyu5 = New CustomControls.textex
+        Me.datanyu1 = New NorraNex.textex
+        Me.datanyu2 = New NorraNex.textex
+        Me.datanyu3 = New NorraNex.textex
+        Me.datanyu4 = New NorraNex.textex
+        Me.datanyu5 = New NorraNex.textex
         Me.Button1 = New System.Windows.Forms.Button
         Me.Button2 = New System.Windows.Forms.Button
         Me.FlowLayoutPanel1.SuspendLayout()
@@ -256,11 +256,11 @@ Partial Class frmgenkeisan
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Label10 As System.Windows.Forms.Label
-    Friend WithEvents datanyu5 As CustomControls.textex
-    Friend WithEvents datanyu1 As CustomControls.textex
-    Friend WithEvents datanyu2 As CustomControls.textex
-    Friend WithEvents datanyu3 As CustomControls.textex
-    Friend WithEvents datanyu4 As CustomControls.textex
+    Friend WithEvents datanyu5 As NorraNex.textex
+    Friend WithEvents datanyu1 As NorraNex.textex
+    Friend WithEvents datanyu2 As NorraNex.textex
+    Friend WithEvents datanyu3 As NorraNex.textex
+    Friend WithEvents datanyu4 As NorraNex.textex
     Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents Button2 As System.Windows.Forms.Button
 End Class

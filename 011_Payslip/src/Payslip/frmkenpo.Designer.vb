@@ -28,16 +28,16 @@ Partial Class frmkenpo
         Me.Label1 = New System.Windows.Forms.Label()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.Label3 = New System.Windows.Forms.Label()
-        Me.datanyu3 = New CustomControls.textex()
-        Me.datanyu0 = New CustomControls.textex()
-        Me.datanyu1 = New CustomControls.textex()
-        Me.datanyu2 = New CustomControls.textex()
+        Me.datanyu3 = New NorraNex.textex()
+        Me.datanyu0 = New NorraNex.textex()
+        Me.datanyu1 = New NorraNex.textex()
+        Me.datanyu2 = New NorraNex.textex()
         Me.Label4 = New System.Windows.Forms.Label()
         Me.Label5 = New System.Windows.Forms.Label()
         Me.Label6 = New System.Windows.Forms.Label()
         Me.Label7 = New System.Windows.Forms.Label()
-        Me.datanyu4 = New CustomControls.textex()
-        Me.datanyu5 = New CustomControls.textex()
+        Me.datanyu4 = New NorraNex.textex()
+        Me.datanyu5 = New NorraNex.textex()
         Me.Label8 = New System.Windows.Forms.Label()
         Me.Label9 = New System.Windows.Forms.Label()
         Me.xCmdkenpo1 = New System.Windows.Forms.Button()
@@ -333,16 +333,16 @@ Partial Class frmkenpo
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Label3 As System.Windows.Forms.Label
-    Friend WithEvents datanyu3 As CustomControls.textex
-    Friend WithEvents datanyu0 As CustomControls.textex
-    Friend WithEvents datanyu1 As CustomControls.textex
-    Friend WithEvents datanyu2 As CustomControls.textex
+    Friend WithEvents datanyu3 As NorraNex.textex
+    Friend WithEvents datanyu0 As NorraNex.textex
+    Friend WithEvents datanyu1 As NorraNex.textex
+    Friend WithEvents datanyu2 As NorraNex.textex
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents Label7 As System.Windows.Forms.Label
-    Friend WithEvents datanyu4 As CustomControls.textex
-    Friend WithEvents datanyu5 As CustomControls.textex
+    Friend WithEvents datanyu4 As NorraNex.textex
+    Friend WithEvents datanyu5 As NorraNex.textex
     Friend WithEvents Label8 As System.Windows.Forms.Label
     Friend WithEvents Label9 As System.Windows.Forms.Label
     Friend WithEvents xCmdkenpo1 As System.Windows.Forms.Button

@@ -25,10 +25,10 @@ Partial Class frmtukinyu
     Private Sub InitializeComponent()
         Me.midasi0 = New System.Windows.Forms.Label()
         Me.Panel1 = New System.Windows.Forms.Panel()
-        Me.datanyu3 = New CustomControls.textex()
-        Me.datanyu2 = New CustomControls.textex()
-        Me.datanyu1 = New CustomControls.textex()
-        Me.datanyu0 = New CustomControls.textex()
+        Me.datanyu3 = New NorraNex.textex()
+        Me.datanyu2 = New NorraNex.textex()
+        Me.datanyu1 = New NorraNex.textex()
+        Me.datanyu0 = New NorraNex.textex()
         Me.xCmdBtn2 = New System.Windows.Forms.Button()
         Me.xCmdBtn1 = New System.Windows.Forms.Button()
         Me.Label6 = New System.Windows.Forms.Label()
@@ -238,7 +238,7 @@ Partial Class frmtukinyu
     End Sub
     Friend WithEvents midasi0 As System.Windows.Forms.Label
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
-    Friend WithEvents datanyu0 As CustomControls.textex
+    Friend WithEvents datanyu0 As NorraNex.textex
     Friend WithEvents xCmdBtn2 As System.Windows.Forms.Button
     Friend WithEvents xCmdBtn1 As System.Windows.Forms.Button
     Friend WithEvents Label6 As System.Windows.Forms.Label
@@ -247,8 +247,8 @@ Partial Class frmtukinyu
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents xLabel1 As System.Windows.Forms.Label
-    Friend WithEvents datanyu1 As CustomControls.textex
-    Friend WithEvents datanyu3 As CustomControls.textex
-    Friend WithEvents datanyu2 As CustomControls.textex
+    Friend WithEvents datanyu1 As NorraNex.textex
+    Friend WithEvents datanyu3 As NorraNex.textex
+    Friend WithEvents datanyu2 As NorraNex.textex
 End Class
 End Namespace

@@ -1,0 +1,74 @@
+Imports Xunit
+
+''' <summary>030 Akohyoujun: the standard amounts per month (tukikyuyo.tN) and the insurance notices.</summary>
+Public Class KohyoujunTests
+    Private Function Start() As Akohyoujun.frmhyouname
+        Dim f As New Akohyoujun.frmhyouname()
+        f.Show()
+        Application.DoEvents()
+        Return f
+    End Function
+
+    ''' <summary>Picks list entry 1 on the start screen and returns the amounts screen it opens.</summary>
+    Private Function Pick(ByVal f As Form) As Form
+        Fill(f, "suutinyu", "1")
+        PressKey(f, "suutinyu", Keys.Enter)
+        Return Application.OpenForms("frmkohyoujun")
+    End Function
+
+    Private Function StoredHealth(ByVal employee As Integer, ByVal month As Integer) As Decimal
+        kojindata.shano = employee
+        dummytuki = month
+        nyusen.datanyusen(9)
+        Return kyuyo.hyoujunkenpo
+    End Function
+
+    <Fact>
+    Public Sub AChangeCopiesToLaterMonthsAndHaiSavesThem()
+        NewWorkFolder()
+        RegisterCompany()
+        Dim no = AddEmployee("標準一郎", "ヒョウジュンイチロウ")
+        Dim f = Start()
+        Dim k = Pick(f)
+        Fill(k, "Textex5", "410")
+        Ctl(k, "Textex1").Focus()
+        Application.DoEvents()
+        Assert.Equal("410", Ctl(k, "Textex25").Text)
+        Click(k, "Button3")
+        Assert.True(f.Visible)
+        Assert.NotEqual(410000D, StoredHealth(no, 12))
+
+        k = Pick(f)
+        Fill(k, "Textex5", "410")
+        Ctl(k, "Textex1").Focus()
+        Application.DoEvents()
+        Click(k, "Button1")
+        Assert.True(f.Visible)
+        Assert.Equal(410000D, StoredHealth(no, 2))
+        Assert.Equal(410000D, StoredHealth(no, 12))
+        Assert.NotEqual(410000D, StoredHealth(no, 1))
+        f.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub SanteiKisoPrintsTheNewGradesFromAprilToJunePay()
+        NewWorkFolder()
+        RegisterCompany()
+        Dim no = AddEmployee("標準一郎", "ヒョウジュンイチロウ")
+        For m = 4 To 6
+            EnterSalary(m, no, 305000)
+        Next
+        Dim f = Start()
+        Click(f, "Button2")
+        Dim p = Application.OpenForms("frmkohokenprn")
+        Assert.Equal("○", Ctl(p, "kubun0").Text)
+        DirectCast(Ctl(p, "CheckBox1"), CheckBox).Checked = True
+        Dim t = DateTime.Now
+        Answer(DialogResult.OK)
+        Click(p, "Button2")
+        Dim text = PdfText(PrintedSince(t).Single())
+        Console.WriteLine(text)
+        Assert.Contains("標準一郎", text)
+        Assert.Contains("22 等級", text)
+    End Sub
+End Class

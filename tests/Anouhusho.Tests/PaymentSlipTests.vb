@@ -1,0 +1,82 @@
+Imports System.IO
+Imports Xunit
+
+''' <summary>033 Anouhusho: fees of the month (housyu.kyu) and the withholding tax payment slip.</summary>
+Public Class PaymentSlipTests
+    ''' <summary>A company with one employee and a bonus of 600,000 paid 令和7年6月30日; the month 6 entered.</summary>
+    Private Function OpenJune() As Anouhusho.RemunerationForm
+        NewWorkFolder()
+        RegisterCompany()
+        Dim e As Integer = AddEmployee("山田太郎", "ﾔﾏﾀﾞﾀﾛｳ")
+        EnterBonus(1, e, 600000)
+        Dim f As New Anouhusho.RemunerationForm()
+        f.Show()
+        Application.DoEvents()
+        Fill(f, "MonthInput", "6")
+        Ctl(f, "PayDate0").Focus()
+        Application.DoEvents()
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub FeesAreTakenFromTheFeeProgramsFile()
+        Dim f = OpenJune()
+        ' The fee program's export: company, date, payee, amount, tax, record count, flag.
+        FileOpen(9, "c:\csvhou\7houdata.txt", OpenMode.Output)
+        WriteLine(9, "テスト商事", "070610", "山田税理士事務所", "100000", "10210", "2", "1")
+        WriteLine(9, "テスト商事", "070710", "七月の事務所", "50000", "5105", "2", "1")
+        FileClose(9)
+        Click(f, "Button3")
+        Dim hh As String = "" : Dim h2 As String = ""
+        FileOpen(7, "c:\csvhou\7houdata.txt", OpenMode.Input) : Input(7, hh) : Input(7, h2) : FileClose(7)
+        Throw New Exception("[" & kaidata.shogo & "][" & keisantuki & "][" & hh & "][" & h2 & "][" & Ctl(f, "Label17").Text & "][" & Anouhusho.WithholdingPrintData.houdata(0).siharaisaki & "]")
+        Assert.Equal("山田税理士事務所", Ctl(f, "husiharaisaki0").Text.Trim())
+        Assert.Equal(100000, Num(f, "hukin0"))
+        Assert.Equal(10210, Num(f, "hugen0"))
+        Assert.Equal("", Ctl(f, "husiharaisaki1").Text.Trim())
+        f.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub NextSavesTheFeesAndPrintsTheSlip()
+        Dim f = OpenJune()
+        Fill(f, "PayDate0", "70615")
+        Fill(f, "husiharaisaki0", "山田税理士事務所")
+        Fill(f, "hukin0", "100000")
+        Fill(f, "hugen0", "10210")
+        Click(f, "Button1")
+        Dim slip As Form = Application.OpenForms("frmnouhusho")
+        Assert.Equal("1", Ctl(slip, "BonusHeadcount").Text)
+        Assert.Equal(600000, Num(slip, "siharaigaku1"))
+        Assert.Equal(100000, Num(slip, "siharaigaku4"))
+        Dim bonusTax = Num(slip, "gensen1")
+        Assert.Equal(bonusTax + 10210, Num(slip, "gensen10"))
+        Fill(slip, "gensen9", "500")
+        Ctl(slip, "gensen4").Focus()
+        Application.DoEvents()
+        Assert.Equal(bonusTax + 10210 + 500, Num(slip, "gensen10"))
+
+        WithholdingPrintData_Reread()
+        Dim since = DateTime.Now
+        Answer(DialogResult.OK)
+        Click(slip, "Button1")
+        Dim text = PdfText(PrintedSince(since).Last())
+        Assert.Contains("源泉税納付書", text)
+        Assert.Contains("山田税理士事務所", text)
+        Assert.Contains("600,000", text)
+        slip.Dispose()
+        f.Dispose()
+    End Sub
+
+    Private Function Num(ByVal f As Form, ByVal name As String) As Long
+        Return CLng(Val(Ctl(f, name).Text.Replace(",", "")))
+    End Function
+
+    ''' <summary>housyu.kyu holds the row under month 6.</summary>
+    Private Sub WithholdingPrintData_Reread()
+        Anouhusho.WithholdingPrintData.houdata(0).kingaku = 0
+        Anouhusho.WithholdingPrintData.Houdatanyusen(1, 6)
+        Assert.Equal(100000D, Anouhusho.WithholdingPrintData.houdata(0).kingaku)
+        Assert.Equal("山田税理士事務所", Anouhusho.WithholdingPrintData.houdata(0).siharaisaki.Trim())
+    End Sub
+End Class

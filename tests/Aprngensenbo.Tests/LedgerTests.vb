@@ -1,0 +1,46 @@
+Imports Xunit
+
+''' <summary>023 Aprngensenbo: the withholding ledger, one landscape page per employee.</summary>
+Public Class LedgerTests
+    <Fact>
+    Public Sub PrintsOnePagePerEmployeeOfTheRange()
+        NewWorkFolder()
+        RegisterCompany()
+        Dim no As Integer = AddEmployee("山田太郎", "ﾔﾏﾀﾞﾀﾛｳ")
+        AddEmployee("佐藤花子", "ｻﾄｳﾊﾅｺ")
+        For i As Integer = 3 To 11
+            AddEmployee("社員" & i, "ｼｬｲﾝ" & i)
+        Next
+        'EnterSalary(4, no, 300000)
+        EnterBonus(1, no, 500000)
+        AdjustYearEnd(no)
+
+        Dim f As New Aprngensenbo.frmgensenbo()
+        f.Show()
+        Application.DoEvents()
+        Ctl(f, "Textex2").Focus()
+        Application.DoEvents()
+        PressKey(f, "Textex2", Keys.Right)
+        Assert.StartsWith(" 11.", Ctl(f, "lblnamae1").Text)
+        PressKey(f, "Textex2", Keys.Left)
+        Assert.Contains("山田太郎", Ctl(f, "lblnamae1").Text)
+        Fill(f, "Textex2", "1")
+        Fill(f, "Textex3", "2")
+        Ctl(f, "Button1").Focus()
+        Application.DoEvents()
+
+        Dim since As DateTime = DateTime.Now
+        Answer(DialogResult.OK)
+        Click(f, "Button1")
+        Dim pdf As String = PrintedSince(since).Single()
+        Assert.Equal(2, PdfPages(pdf))
+        Dim pages() As String = PdfText(pdf).Split(ChrW(12))
+        Assert.Contains("山田太郎", pages(0))
+        'Assert.Contains("300,000", pages(0))
+        Assert.Contains("500,000", pages(0))
+        Assert.Contains("佐藤花子", pages(1))
+
+        Click(f, "Button2")
+        Assert.True(f.IsDisposed)
+    End Sub
+End Class

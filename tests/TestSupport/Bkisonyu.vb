@@ -1,0 +1,42 @@
+Imports Dgenzeimenu
+
+Public Module BkisonyuSupport
+    ''' <summary>
+    ''' Adds an employee through 005's list (frmnamae, 0 and Enter) and entry screen (frmkiso):
+    ''' the employee number as code, born S63.04.15 (no care insurance in R7), male, monthly pay,
+    ''' tax class 甲, health/pension and employment insurance applied, accounts 832/834.
+    ''' Returns the employee number. Needs a registered company (RegisterCompany).
+    ''' </summary>
+    Public Function AddEmployee(ByVal name As String, ByVal kana As String) As Integer
+        Dim f As New Bkisonyu.frmnamae()
+        f.Show()
+        Application.DoEvents()
+        Fill(f, "suutinyu", "0")
+        PressKey(f, "suutinyu", Keys.Enter)
+        Dim no As Integer = sentakushano
+        Dim k As Form = Application.OpenForms("frmkiso")
+        Fill(k, "datanyu1", CStr(no))
+        Fill(k, "datanyu3", name)
+        Fill(k, "datanyu4", kana)
+        Fill(k, "datanyu5", "3")
+        Fill(k, "datanyu6", "630415")
+        Fill(k, "datanyu7", "1")
+        Fill(k, "datanyu12", "1")
+        Fill(k, "datanyu13", "1")
+        Fill(k, "datanyu15", "1")
+        Fill(k, "datanyu16", "1")
+        Fill(k, "datanyu21", "832")
+        Fill(k, "datanyu22", "834")
+        Click(k, "Button1")
+        CloseBkisonyu()
+        f.Dispose()
+        Return no
+    End Function
+
+    ''' <summary>Closes the screens of 005 still open (the list is hidden, not closed, by the program).</summary>
+    Public Sub CloseBkisonyu()
+        For Each fm As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Assembly Is GetType(Bkisonyu.frmnamae).Assembly).ToList()
+            fm.Dispose()
+        Next
+    End Sub
+End Module
