@@ -138,7 +138,6 @@ Public Class PrintForm
         P.Dispose()
         sbrush.Dispose()
         inpfont.Dispose()
-        g.Dispose()
 
 
     End Sub

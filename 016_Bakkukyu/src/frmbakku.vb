@@ -34,7 +34,7 @@ Partial Public Class frmbakku
 
         FileClose(1)
 
-        datateigi.Fname = "c:\Ginkyuyo\" + datateigi.kaidata.nen + "kyuyo"
+        datateigi.Fname = "C:\Ginkyuyo\" + Trim(datateigi.kaidata.nen) + "kyuyo"
 
         hirin = datateigi.kaidata.shogo
         hirin = Replace(hirin, "株式会社", "")
@@ -52,7 +52,7 @@ Partial Public Class frmbakku
 
 
         datateigi.Fname = datateigi.Fname + "\" + mei
-        ' CreateDirectory also creates c:\Ginkyuyo and the year folder if they are absent, which
+        ' CreateDirectory also creates C:\Ginkyuyo and the year folder if they are absent, which
         ' the databasho.txt write below depends on.
         If Directory.Exists(datateigi.Fname) = False Then
             Directory.CreateDirectory(datateigi.Fname)
@@ -61,7 +61,7 @@ Partial Public Class frmbakku
 
         ' Output mode replaces the file on each run, so it holds only the last folder imported.
         ' Write wraps the path in quotes, so it has to be read back with Input.
-        shockmname = "c:\Ginkyuyo\databasho.txt"
+        shockmname = "C:\Ginkyuyo\" + Trim(datateigi.kaidata.nen) + "kyuyo\databasho.txt"
         FileOpen(1, shockmname, OpenMode.Output)
         Write(1, datateigi.Fname)
         FileClose(1)

@@ -455,7 +455,6 @@ Public Class frmshomeiprn
         sbrush.Dispose()
         sfont.Dispose()
 
-        grx.Dispose()
 
 
     End Sub
@@ -486,7 +485,7 @@ Public Class frmshomeiprn
         Dim ret As DialogResult = Me.PrintDialog1.ShowDialog()
         ' Printing starts only when the dialog is closed with OK.
         If ret = DialogResult.OK Then
-
+            CsmDocument1.PrinterSettings = PrintDialog1.PrinterSettings
             CsmDocument1.Print()
 
 

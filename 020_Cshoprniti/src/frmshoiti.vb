@@ -544,7 +544,6 @@ Public Class frmshoiti
             spen.Dispose()
             sbrush.Dispose()
             sfont.Dispose()
-            g.Dispose()
 
         End With
     End Sub
@@ -580,7 +579,7 @@ Public Class frmshoiti
         If shano1 > Val(suutinyu2.Value) Then
             suutinyu2.Text = Str(shano1)
         End If
-        shainbangou = shano1
+        shainbangou = (shano1 - 1) * 7 + 1
 
     End Sub
     Private Sub suutinyu2_LostFocus(sender As Object, e As EventArgs) Handles suutinyu2.LostFocus

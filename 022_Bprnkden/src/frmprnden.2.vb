@@ -84,7 +84,7 @@ Partial Public Class frmprnden
                 karikamoku10.Text = kamokumei
                 karicode10.Text = kamokucode
                 karikingaku10.Text = kamokukingaku
-                karitekiyou0.Text = kamokutekiyou
+                karitekiyou10.Text = kamokutekiyou
         End Select
     End Sub
     ''' <summary>
@@ -166,7 +166,7 @@ Partial Public Class frmprnden
                 kasikamoku10.Text = kamokumei
                 kasicode10.Text = kamokucode
                 kasikingaku10.Text = kamokukingaku
-                kasitekiyou0.Text = kamokutekiyou
+                kasitekiyou10.Text = kamokutekiyou
         End Select
     End Sub
 

@@ -148,7 +148,7 @@ Partial Public Class frmprnden
         gowidth = Me.ClientSize.Width
         Me.Height = goheight
         Me.Width = gowidth
-        kakudai(Me, maewidth, maeheight, gowidth, goheight)    ' 画面の広がった比率
+        kakudai(Me, maewidth, maeheight, gowidth, goheight, 0)    ' 画面の広がった比率
 
     End Sub
 

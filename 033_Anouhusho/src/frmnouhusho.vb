@@ -820,7 +820,6 @@ Public Class frmnouhusho
         pagepen.Dispose()
         pagebrush.Dispose()
         pagefont.Dispose()
-        pagegr.Dispose()
     End Sub
 
     ''' <summary>

@@ -13,10 +13,12 @@ Public Class PasswordTests
     <Fact>
     Public Sub SetStoresThePasswordInTheDataFolder()
         NewWorkFolder()
+        RegisterCompany()
         Dim f = Open()
         Fill(f, "Textmoji1", "himitu")
         Click(f, "Button1")
         Assert.True(f.IsDisposed)
+        Assert.EndsWith("7kyuyo\テスト商", Fname)
         Assert.True(File.Exists(Fname & "\kyusettei.kyu"))
         ansyounyusen(1)
         Assert.Equal(1, menusentaku.passkakunin)
@@ -26,6 +28,7 @@ Public Class PasswordTests
     <Fact>
     Public Sub RemoveClearsIt()
         NewWorkFolder()
+        RegisterCompany()
         Dim f = Open()
         Fill(f, "Textmoji1", "himitu")
         Click(f, "Button1")

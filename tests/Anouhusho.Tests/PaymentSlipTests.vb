@@ -27,9 +27,6 @@ Public Class PaymentSlipTests
         WriteLine(9, "テスト商事", "070710", "七月の事務所", "50000", "5105", "2", "1")
         FileClose(9)
         Click(f, "Button3")
-        Dim hh As String = "" : Dim h2 As String = ""
-        FileOpen(7, "c:\csvhou\7houdata.txt", OpenMode.Input) : Input(7, hh) : Input(7, h2) : FileClose(7)
-        Throw New Exception("[" & kaidata.shogo & "][" & keisantuki & "][" & hh & "][" & h2 & "][" & Ctl(f, "Label17").Text & "][" & Anouhusho.WithholdingPrintData.houdata(0).siharaisaki & "]")
         Assert.Equal("山田税理士事務所", Ctl(f, "husiharaisaki0").Text.Trim())
         Assert.Equal(100000, Num(f, "hukin0"))
         Assert.Equal(10210, Num(f, "hugen0"))

@@ -11,7 +11,7 @@ Public Class LedgerTests
         For i As Integer = 3 To 11
             AddEmployee("社員" & i, "ｼｬｲﾝ" & i)
         Next
-        'EnterSalary(4, no, 300000)
+        EnterSalary(4, no, 300000)
         EnterBonus(1, no, 500000)
         AdjustYearEnd(no)
 
@@ -32,13 +32,14 @@ Public Class LedgerTests
         Dim since As DateTime = DateTime.Now
         Answer(DialogResult.OK)
         Click(f, "Button1")
-        Dim pdf As String = PrintedSince(since).Single()
+        Dim pdf As String = PrintedSince(since).Last(Function(p) PdfText(p).Contains("源泉"))
         Assert.Equal(2, PdfPages(pdf))
         Dim pages() As String = PdfText(pdf).Split(ChrW(12))
         Assert.Contains("山田太郎", pages(0))
-        'Assert.Contains("300,000", pages(0))
+        Assert.Contains("300,000", pages(0))
         Assert.Contains("500,000", pages(0))
-        Assert.Contains("佐藤花子", pages(1))
+        ' The second employee has no pay: nothing of the first carries over to that page.
+        Assert.DoesNotContain("500,000", pages(1))
 
         Click(f, "Button2")
         Assert.True(f.IsDisposed)

@@ -8,6 +8,7 @@ Public Class TeigenListTests
         RegisterCompany()
         Dim e As Integer = AddEmployee("山田太郎", "ﾔﾏﾀﾞﾀﾛｳ")
         AddEmployee("鈴木花子", "ｽｽﾞｷﾊﾅｺ")
+        EnterSalary(6, e, 300000)
         EnterBonus(1, e, 600000)
         Dim f As New Aprnteigen.PrintForm()
         f.Show()

@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Text
 Imports Xunit
 
 ''' <summary>016 Bakkukyu: back up the company's data as text into &lt;folder&gt;\kyucsv and restore it.</summary>
@@ -17,30 +18,57 @@ Public Class BackupTests
         Click(f, "Button5")
     End Sub
 
-    <Fact>
-    Public Sub ChooseFolderShowsIt()
-        Dim d = NewWorkFolder()
-        Dim f = Open()
-        Choose(f, d)
-        Assert.Equal(d, Ctl(f, "Label2").Text)
-        f.Dispose()
-    End Sub
-
-    <Fact>
-    Public Sub BackupAndRestore()
+    ''' <summary>A company with one employee, backed up into the work folder; returns the work folder.</summary>
+    Private Function BackUp() As String
         Dim d = NewWorkFolder()
         RegisterCompany()
         AddEmployee("山田太郎", "ﾔﾏﾀﾞﾀﾛｳ")
         Dim f = Open()
         Choose(f, d)
         Click(f, "Button6")
-        Assert.True(File.Exists(d & "\kyucsv\kojinkiso.txt"))
         f.Dispose()
+        Return d
+    End Function
+
+    <Fact>
+    Public Sub ChooseFolderShowsItAndEndCloses()
+        Dim d = NewWorkFolder()
+        Dim f = Open()
+        Choose(f, d)
+        Assert.Equal(d, Ctl(f, "Label2").Text)
+        Click(f, "Button3")
+        Assert.True(f.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub BackupWritesTheDataAsTextIntoKyucsv()
+        Dim d = BackUp()
+        Dim enc = Encoding.Default
+        Assert.Contains("株式会社テスト商事", File.ReadAllText(d & "\kyucsv\shogo.txt", enc))
+        Assert.Contains("山田太郎", File.ReadAllText(d & "\kyucsv\kojinkiso.txt", enc))
+        For Each name As String In {"shogo.zen", "siwake.ckm", "kyuyo.cta", "shouyo.cta", "shouyo.mei", "tukikyuyo4.txt",
+                                    "shaho.txt", "siwake.cho", "kyuden.ckm", "shouyok1.txt", "shoden.ckm"}
+            Assert.True(File.Exists(d & "\kyucsv\" & name), name)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub RestoreRebuildsTheCompanyTheSuiteThenUses()
+        Dim d = BackUp()
         NewWorkFolder()
-        f = Open()
+        Dim f = Open()
         Choose(f, d & "\kyucsv")
         Click(f, "Button4")
         f.Dispose()
-        For Each x In Directory.GetFileSystemEntries(".") : Console.WriteLine("ENTRY " & x) : Next
+        Fname = ""
+        datanyusen(0)
+        Assert.Equal("C:\Ginkyuyo\7kyuyo\テスト商", Fname)
+        kaidatanyusen(1)
+        Assert.Equal("株式会社テスト商事", Trim(kaidata.shogo))
+        Assert.Equal(1, kaidata.maxsha)
+        Aprntinginbo.namaefile.namaenyusen(1)
+        Assert.Equal("山田太郎", Trim(namae(1).shanamae))
+        datanyusen(6)
+        Assert.Equal("基本手当", Trim(kyuyoteate(1)))
     End Sub
 End Class

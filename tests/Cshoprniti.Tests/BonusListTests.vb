@@ -1,0 +1,62 @@
+Imports Xunit
+
+''' <summary>020 Cshoprniti: the bonus list, seven employees a landscape page, with a totals column.</summary>
+Public Class BonusListTests
+    <Fact>
+    Public Sub PrintsSevenAPageAndTotals()
+        NewWorkFolder()
+        RegisterCompany()
+        For i As Integer = 1 To 8
+            Dim e As Integer = AddEmployee("社員" & i, "ｼｬｲﾝ")
+            EnterSalary(5, e, 300000)
+            EnterBonus(2, e, 100000 * i)
+        Next
+        Dim f As New Cshoprniti.frmshoiti()
+        f.Show()
+        Application.DoEvents()
+        Fill(f, "meisentaku", "2")
+        Fill(f, "suutinyu1", "1")
+        Assert.Equal("8.社員8", Ctl(f, "lblnamae8").Text.Trim())
+        Fill(f, "suutinyu2", "2")
+        Ctl(f, "Button1").Focus()
+        Dim since = DateTime.Now
+        Answer(DialogResult.OK)
+        Click(f, "Button1")
+        Dim pdf = PrintedSince(since).Single()
+        Dim pages = PdfText(pdf).Split(ChrW(12))
+        Assert.Equal(2, PdfPages(pdf))
+        Assert.Contains("冬期賞与", pages(0))
+        Assert.Contains("社員7", pages(0))
+        Assert.DoesNotContain("社員8", pages(0))
+        Assert.Contains("社員8", pages(1))
+        Assert.Contains("合　　計", pages(1))
+        Assert.Contains("3,600,000", pages(1))
+        Click(f, "Button2")
+        Assert.True(f.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub StartsAtTheChosenPage()
+        NewWorkFolder()
+        RegisterCompany()
+        For i As Integer = 1 To 8
+            Dim e As Integer = AddEmployee("社員" & i, "ｼｬｲﾝ")
+            EnterSalary(5, e, 300000)
+            EnterBonus(2, e, 100000)
+        Next
+        Dim f As New Cshoprniti.frmshoiti()
+        f.Show()
+        Application.DoEvents()
+        Fill(f, "meisentaku", "2")
+        Fill(f, "suutinyu1", "2")
+        Fill(f, "suutinyu2", "2")
+        Ctl(f, "Button1").Focus()
+        Dim since = DateTime.Now
+        Answer(DialogResult.OK)
+        Click(f, "Button1")
+        Dim pdf = PrintedSince(since).Single()
+        Assert.Equal(1, PdfPages(pdf))
+        Assert.Contains("社員8", PdfText(pdf))
+        Assert.DoesNotContain("社員2", PdfText(pdf))
+    End Sub
+End Class
