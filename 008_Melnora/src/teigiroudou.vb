@@ -32,6 +32,9 @@ Module teigiroudou
     Sub roudounyusen(ByVal a As Integer)
         Dim ff As Integer
         Dim wd As String
+        ' Mono's FileGet throws past the last record where Windows reads an empty one (a month or
+        ' carried-over file without that employee): go on with the cleared record.
+        On Error Resume Next
         ' FreeFile gives a file number not in use at this moment, so this routine does not clash
         ' with files opened elsewhere.
         ff = FreeFile()

@@ -411,7 +411,7 @@ Partial Public Class VoucherPrintForm
 
         Dim syoz As Integer  '証憑の行数カウント
 
-        nyusen.datanyusen(14)
+        nyusen.datanyusen(20)
 
 
         ' Both totals are reset first so that running the transfer again replaces the sums
@@ -511,6 +511,141 @@ Partial Public Class VoucherPrintForm
         kasikingaku11.Text = datateigi.kasitoutal.ToString
 
         Exit Sub
+    End Sub
+
+    Private Sub VoucherPrintForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        '処理の重複禁止
+        Dim duplicate As String = Process.GetCurrentProcess().ProcessName
+        Dim Ps As Process() = Process.GetProcessesByName(duplicate)
+        If 0 < UBound(Ps) Then
+            Me.Close()
+            Me.Dispose()
+            End
+        End If
+        '初期処理
+        maeheight = Me.ClientSize.Height
+        maewidth = Me.ClientSize.Width
+        Me.WindowState = FormWindowState.Maximized
+        goheight = Me.ClientSize.Height
+        gowidth = Me.ClientSize.Width
+        Me.Height = goheight
+        Me.Width = gowidth
+        kakudai(Me, maewidth, maeheight, gowidth, goheight, 0)    ' 画面の広がった比率
+    End Sub
+
+    ''' <summary>
+    ''' Entering the bonus choice reloads the company, the bonus names, the item names (the
+    ''' deduction memos) and the bonus voucher accounts.
+    ''' </summary>
+    Private Sub meisentaku_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles meisentaku.GotFocus
+        drvkakunin()
+        kaidatanyusen(1)
+        Label2.Text = "令和 " & kaidata.nen & " 年"
+        nyusen.datanyusen(16)   '賞与の名称
+        nyusen.datanyusen(6)    '項目名
+        nyusen.datanyusen(20)   '賞与の会計科目
+        meisyou1.Text = "１．" & shomeishou(1)
+        meisyou2.Text = "２．" & shomeishou(2)
+        meisyou3.Text = "３．" & shomeishou(3)
+        meisyou4.Text = "４．" & shomeishou(4)
+    End Sub
+
+    ''' <summary>
+    ''' The chosen bonus (0 counts as 1) is totalled by account and moved onto the form.
+    ''' </summary>
+    Private Sub meisentaku_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles meisentaku.LostFocus
+        keisantuki = meisentaku.Value
+        If keisantuki = 0 Then keisantuki = 1
+        Label3.Text = shomeishou(keisantuki)
+        shodenkei()
+        TransferEntries()
+    End Sub
+
+    ''' <summary>
+    ''' Totals the chosen bonus of every employee with a confirmed, nonzero bonus: the gross goes
+    ''' to the employee's bonus account (debit), the deductions and the net pay to goukeishouyo
+    ''' (credit). Accounts 119 to 141 (製造) take their employment insurance into dummykoyou.
+    ''' </summary>
+    Sub shodenkei()
+        Dim a As Integer
+        Dim b As Integer
+        goukeishouyo = Nothing
+        For a = 1 To 197
+            kyudentoutal(a).kakunin = 0
+            kyudentoutal(a).kingaku = 0
+        Next
+        For b = 1 To kaidata.maxsha
+            sentakushano = b
+            namaenyusen(2)
+            dummytuki = keisantuki
+            datanyusen(19)
+            If shouyo.nyukakunin = 1 And shouyo.shikyukingaku <> 0 Then
+                a = kojindata.skamokuno
+                kyudentoutal(a).kakunin = 1
+                kyudentoutal(a).kamokucode = CStr(kojindata.skamokucode)
+                kyudentoutal(a).kamokumei = kojindata.skamokumei
+                kyudentoutal(a).kingaku = kyudentoutal(a).kingaku + shouyo.sougaku
+                goukeishouyo.sougaku = goukeishouyo.sougaku + shouyo.sougaku
+                goukeishouyo.kenpo = goukeishouyo.kenpo + shouyo.kenpo
+                goukeishouyo.kousei = goukeishouyo.kousei + shouyo.kousei
+                If a >= 119 And a <= 141 Then
+                    goukeishouyo.dummykoyou = goukeishouyo.dummykoyou + shouyo.koyou
+                Else
+                    goukeishouyo.koyou = goukeishouyo.koyou + shouyo.koyou
+                End If
+                goukeishouyo.gensen = goukeishouyo.gensen + shouyo.gensen
+                goukeishouyo.koujo1 = goukeishouyo.koujo1 + shouyo.koujo1
+                goukeishouyo.koujo2 = goukeishouyo.koujo2 + shouyo.koujo2
+                goukeishouyo.koujo3 = goukeishouyo.koujo3 + shouyo.koujo3
+                goukeishouyo.shikyukingaku = goukeishouyo.shikyukingaku + shouyo.shikyukingaku
+            End If
+        Next
+        dummytuki = keisantuki
+    End Sub
+
+    Private Sub YearInput_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles YearInput.LostFocus
+        Label6.Text = "令和"
+        dennen = YearInput.Value
+    End Sub
+
+    Private Sub MonthInput_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles MonthInput.LostFocus
+        dentuki = MonthInput.Value
+    End Sub
+
+    Private Sub hinyu_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles hinyu.LostFocus
+        denhi = hinyu.Value
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click 'プリント印刷
+        PrintDialog1.PrinterSettings = New Printing.PrinterSettings
+        If PrintDialog1.ShowDialog() = DialogResult.OK Then
+            CsmDocument1.DefaultPageSettings.Landscape = True
+            CsmDocument1.PrinterSettings.PrinterName = PrintDialog1.PrinterSettings.PrinterName
+            CsmDocument1.Print()
+        End If
+        Button2.Focus()
+    End Sub
+
+    Private Sub CsmDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles CsmDocument1.PrintPage
+        Dim g As Graphics = e.Graphics
+        Dim lm As Single
+        Dim tm As Single
+        Dim stfo As New StringFormat()
+        Dim spen As New Pen(Color.Black, 0.2)
+        Dim sbrush As New SolidBrush(Color.Green)
+        Dim fontb As New Font("ＭＳ Ｐ明朝", 10, FontStyle.Regular)
+        CsmDocument1.kihonsettei(lm, tm, g)
+        CsmDocument1.setfont(fontb, 10, 0, 0, 0)
+        hyoujidatatoku(0, lm, tm, fontb, stfo, spen, sbrush, g)
+        stfo.Dispose()
+        spen.Dispose()
+        sbrush.Dispose()
+        fontb.Dispose()
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        Me.Close()
+        Me.Dispose()
     End Sub
 
 End Class

@@ -531,13 +531,13 @@ end1:
                         ' Integer division drops f to a multiple of 4000 and quarters it before
                         ' the rate is applied. The Double product is then rounded back into the
                         ' Long kin2. Example: 2,000,000 gives 500,000 x 2.8 - 80,000 = 1,320,000.
-                        kin2 = f \ 4000 * 1000
+                        kin2 = (f \ 4000) * 1000
                         kin2 = kin2 * 2.4 + 100000
                     Case 1800000 To 3599999
-                        kin2 = f \ 4000 * 1000
+                        kin2 = (f \ 4000) * 1000
                         kin2 = kin2 * 2.8 - 80000
                     Case 3600000 To 6599999
-                        kin2 = f \ 4000 * 1000
+                        kin2 = (f \ 4000) * 1000
                         kin2 = kin2 * 3.2 - 440000
                     Case 6600000 To 8499999
                         ' This band does not drop f to a multiple of 4000 first. The result's

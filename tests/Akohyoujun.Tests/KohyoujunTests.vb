@@ -2,6 +2,15 @@ Imports Xunit
 
 ''' <summary>030 Akohyoujun: the standard amounts per month (tukikyuyo.tN) and the insurance notices.</summary>
 Public Class KohyoujunTests
+    Implements IDisposable
+
+    ''' <summary>Closes the screens the test left open (the program hides its start screen, not closes it).</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each fm As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Assembly Is GetType(Akohyoujun.frmhyouname).Assembly).ToList()
+            fm.Dispose()
+        Next
+    End Sub
+
     Private Function Start() As Akohyoujun.frmhyouname
         Dim f As New Akohyoujun.frmhyouname()
         f.Show()
@@ -47,7 +56,6 @@ Public Class KohyoujunTests
         Assert.Equal(410000D, StoredHealth(no, 2))
         Assert.Equal(410000D, StoredHealth(no, 12))
         Assert.NotEqual(410000D, StoredHealth(no, 1))
-        f.Dispose()
     End Sub
 
     <Fact>
@@ -55,10 +63,15 @@ Public Class KohyoujunTests
         NewWorkFolder()
         RegisterCompany()
         Dim no = AddEmployee("標準一郎", "ヒョウジュンイチロウ")
+        Dim f = Start()
+        Dim k = Pick(f)
+        Fill(k, "Textex1", "280")
+        Fill(k, "Textex2", "280")
+        Ctl(k, "Textex3").Focus()
+        Click(k, "Button1")
         For m = 4 To 6
             EnterSalary(m, no, 305000)
         Next
-        Dim f = Start()
         Click(f, "Button2")
         Dim p = Application.OpenForms("frmkohokenprn")
         Assert.Equal("○", Ctl(p, "kubun0").Text)
@@ -67,8 +80,36 @@ Public Class KohyoujunTests
         Answer(DialogResult.OK)
         Click(p, "Button2")
         Dim text = PdfText(PrintedSince(t).Single())
-        Console.WriteLine(text)
         Assert.Contains("標準一郎", text)
         Assert.Contains("22 等級", text)
+        Assert.Contains("21 等級", text)
+        Assert.Contains("9 月より変更します", text)
+    End Sub
+
+    <Fact>
+    Public Sub NoticeTellsTheChangeMonthAndLeavesOutThoseMarkedX()
+        NewWorkFolder()
+        RegisterCompany()
+        AddEmployee("標準一郎", "ヒョウジュンイチロウ")
+        AddEmployee("除外次郎", "ジョガイジロウ")
+        Dim f = Start()
+        Dim k = Pick(f)
+        Fill(k, "Textex1", "280")
+        Fill(k, "Textex2", "280")
+        Fill(k, "Textex11", "300")
+        Fill(k, "Textex12", "300")
+        Ctl(k, "Textex13").Focus()
+        Click(k, "Button1")
+        Click(f, "Button2")
+        Dim p = Application.OpenForms("frmkohokenprn")
+        Click(p, "kubun1")
+        Assert.Equal("×", Ctl(p, "kubun1").Text)
+        Dim t = DateTime.Now
+        Answer(DialogResult.OK)
+        Click(p, "Button2")
+        Dim text = PdfText(PrintedSince(t).Single())
+        Assert.Contains("標準一郎", text)
+        Assert.DoesNotContain("除外次郎", text)
+        Assert.Contains("月より変更します", text)
     End Sub
 End Class

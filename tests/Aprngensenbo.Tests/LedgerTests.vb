@@ -12,8 +12,11 @@ Public Class LedgerTests
             AddEmployee("社員" & i, "ｼｬｲﾝ" & i)
         Next
         EnterSalary(4, no, 300000)
+        IO.File.AppendAllText("/tmp/tr23.txt", "EnterSalary(4, no, 300000)" & vbLf)
         EnterBonus(1, no, 500000)
+        IO.File.AppendAllText("/tmp/tr23.txt", "EnterBonus(1, no, 500000)" & vbLf)
         AdjustYearEnd(no)
+        IO.File.AppendAllText("/tmp/tr23.txt", "AdjustYearEnd(no)" & vbLf)
 
         Dim f As New Aprngensenbo.frmgensenbo()
         f.Show()
@@ -32,6 +35,7 @@ Public Class LedgerTests
         Dim since As DateTime = DateTime.Now
         Answer(DialogResult.OK)
         Click(f, "Button1")
+        IO.File.AppendAllText("/tmp/tr23.txt", "Click(f, Button1)" & vbLf)
         Dim pdf As String = PrintedSince(since).Last(Function(p) PdfText(p).Contains("源泉"))
         Assert.Equal(2, PdfPages(pdf))
         Dim pages() As String = PdfText(pdf).Split(ChrW(12))

@@ -8,8 +8,15 @@ Public Class TeigenListTests
         RegisterCompany()
         Dim e As Integer = AddEmployee("山田太郎", "ﾔﾏﾀﾞﾀﾛｳ")
         AddEmployee("鈴木花子", "ｽｽﾞｷﾊﾅｺ")
-        EnterSalary(6, e, 300000)
-        EnterBonus(1, e, 600000)
+        ' In R7 no salary run lays out the reduction files (011 does it only in a reduction year):
+        ' the shared module's own start-of-year step does, and the employee's reduction is stored.
+        Lorretia.Gznyusen.Gzdatanyusen(0)
+        kojindata.shano = e
+        Lorretia.Gznyusen.Gzdatanyusen(2)
+        Lorretia.Gznyusen.teigendata.nyukakunin = 1
+        Lorretia.Gznyusen.teigendata.kazu = 3
+        Lorretia.Gznyusen.teigendata.genzeigaku = 90000
+        Lorretia.Gznyusen.Gzdatanyusen(3)
         Dim f As New Aprnteigen.PrintForm()
         f.Show()
         Application.DoEvents()
@@ -20,6 +27,7 @@ Public Class TeigenListTests
         Assert.Contains("定額減税", text)
         Assert.Contains("山田太郎", text)
         Assert.Contains("鈴木花子", text)
+        Assert.Contains("90,000", text)
         f.Dispose()
     End Sub
 End Class

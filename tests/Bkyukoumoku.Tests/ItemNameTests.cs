@@ -1,9 +1,12 @@
 using System.IO;
+using System.Linq;
 using System.Windows.Forms;
 using BkyuKoumoku;
 using Xunit;
 using static TestSupport.Suite;
 using static TestSupport.DratadorSupport;
+using static TestSupport.BkisonyuSupport;
+using static TestSupport.BkyuumeiSupport;
 
 namespace Bkyukoumoku.Tests
 {
@@ -35,6 +38,11 @@ namespace Bkyukoumoku.Tests
             Assert.Equal("住宅手当", datateigi.kyuyoteate[4].Trim());
             Assert.Equal("財形貯蓄", datateigi.kyuyoteate[23].Trim());
             Assert.Equal("住宅手当", Ctl(Open(), "Textmoji1").Text.Trim());
+            // The payslip grid of the salary entry (011) shows the new name.
+            string shown = "";
+            EnterSalary(4, AddEmployee("山田太郎", "ﾔﾏﾀﾞﾀﾛｳ"), 250000,
+                slip => shown = string.Join("|", slip.Controls.Find("FlowLayoutPanel1", true)[0].Controls.OfType<Label>().Select(l => l.Text)));
+            Assert.Contains("|住宅手当|", shown);
         }
 
         [Fact]

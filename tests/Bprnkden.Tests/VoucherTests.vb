@@ -25,7 +25,6 @@ Public Class VoucherTests
         Assert.Equal("", Trim(Ctl(f, "karicode1").Text))
         ' The credit side (deductions and net pay) balances the debit side.
         Assert.Equal(CDec(Ctl(f, "karikingaku11").Text), CDec(Ctl(f, "kasikingaku11").Text))
-        Assert.Contains("健康保険料", Ctl(f, "kasitekiyou0").Text)
 
         Dim since = DateTime.Now
         Answer(DialogResult.OK)

@@ -9,7 +9,6 @@ Public Class YearEndTests
         RegisterCompany()
         Dim no As Integer = AddEmployee("山田太郎", "ﾔﾏﾀﾞﾀﾛｳ")
         EnterBonus(1, no, bonus)
-        File.AppendAllText("/tmp/dbg18.txt", Environment.CurrentDirectory & vbLf)
         Return no
     End Function
 

@@ -47,8 +47,12 @@ Public Class BonusEntryTests
         NewWorkFolder()
         RegisterCompany()
         Dim e As Integer = AddEmployee("山田太郎", "ﾔﾏﾀﾞﾀﾛｳ")
+        EnterSalary(5, e, 300000)
         EnterBonus(1, e, 600000)
         Dim s = Saved(1, e)
+        dummytuki = 5
+        datanyusen(9)
+        Console.Error.WriteLine("DBG " & kyuyo.genkazei & " " & kyuyo.huyou & " " & s.gensen & " " & s.gensenritu & " " & s.huyou)
         Assert.Equal(1, s.nyukakunin)
         Assert.Equal("070630", s.shikyuhi)
         Assert.Equal(600000D, s.sougaku)

@@ -12,42 +12,21 @@ Public Module BkyuumeiSupport
     Public Sub EnterSalary(ByVal month As Integer, ByVal employee As Integer, ByVal basicPay As Long,
                            Optional ByVal onSlip As Action(Of Form) = Nothing, Optional ByVal answer As String = "Button1",
                            Optional ByVal keepOpen As Boolean = False)
-        IO.File.AppendAllText("/tmp/trace.txt", "start" & vbLf)
         Dim list As Form = OpenSalaryList(month)
-        IO.File.AppendAllText("/tmp/trace.txt", "list" & vbLf)
         Dim pos As Integer = Array.FindIndex(datateigi.namae, Function(n) n.shano = employee)
         Fill(list, "suutinyu", CStr(pos))
         PressKey(list, "suutinyu", Keys.Enter)
-        IO.File.AppendAllText("/tmp/trace.txt", "enter" & vbLf)
         Dim kihon As Form = OpenBkyuumeiForm("BasicPayFormA", "BasicPayForm")
         Fill(kihon, "suutinyu0", "20")
         Fill(kihon, "suutinyu1", CStr(basicPay))
         Ctl(kihon, "suutinyu2").Focus()
         Application.DoEvents()
         Click(kihon, "Button1")
-        IO.File.AppendAllText("/tmp/trace.txt", "kihon" & vbLf)
         Click(OpenBkyuumeiForm("OvertimeInputForm"), "Button2")
-        IO.File.AppendAllText("/tmp/trace.txt", "zangyo" & vbLf)
-        ' The holiday screen opens the payslip grid modally: it is answered from a timer.
-        Dim done As Boolean = False
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick,
-            Sub()
-                Dim slip As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Name = "frmkyuuyo" AndAlso x.Visible)
-                If slip Is Nothing OrElse done Then Return
-                done = True
-                IO.File.AppendAllText("/tmp/trace.txt", "slip" & vbLf)
-                t.Stop()
-                Try
-                If onSlip IsNot Nothing Then onSlip(slip)
-                Click(slip, answer)
-                Catch ex As Exception
-                IO.File.AppendAllText("/tmp/trace.txt", ex.ToString() & vbLf)
-                End Try
-            End Sub
-        t.Start()
         Click(OpenBkyuumeiForm("HolidayPayForm"), "Button1")
-        t.Dispose()
+        Dim slip As Form = OpenBkyuumeiForm("frmkyuuyo")
+        If onSlip IsNot Nothing Then onSlip(slip)
+        Click(slip, answer)
         If Not keepOpen Then CloseBkyuumei()
     End Sub
 

@@ -8,7 +8,10 @@ Public Module DnentyouSupport
     ''' </summary>
     Public Sub AdjustYearEnd(ByVal employee As Integer)
         Dim f As Form = OpenNentyou(employee)
-        ' As a person clicks: the box left recomputes the tax before the button runs.
+        ' As a person goes through the boxes: leaving box 35 sets the basic deduction, and the box
+        ' left last recomputes the tax before the button runs.
+        Ctl(f, "Textex35").Focus()
+        Application.DoEvents()
         Ctl(f, "kakunin1").Focus()
         Application.DoEvents()
         Click(f, "kakunin1")

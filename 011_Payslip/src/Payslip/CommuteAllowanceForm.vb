@@ -20,8 +20,10 @@ Public Class frmtuukinhi
         kyuyo.hikazei1 = kyuryou.tuukinkeisan(kyuyo.tuukinku, kyuyo.tuukingaku, kyuyo.tuukintuki)
         ' Must follow hikazei1 so the total uses the new commute figure.
         kyuyo.hikazei0 = kyuyo.hikazei1 + kyuyo.hikazei2
+        ' Disposed once the dialog has returned: under Mono a modal form disposed inside its own
+        ' loop never returns from ShowDialog.
+        Me.BeginInvoke(New MethodInvoker(AddressOf Me.Dispose))
         Me.Close()
-        Me.Dispose()
     End Sub
 
     Private Sub CommuteFareInput_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CommuteFareInput.TextChanged

@@ -122,7 +122,9 @@ Public Class frmkyuujitu
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Call Me.Dispose()
-        Call frmkyuuyo.ShowDialog()
+        ' Shown like the other steps: under Mono a modal form that disposes itself (はい/いいえ/中止)
+        ' never returns from ShowDialog and leaves the hidden start form disabled.
+        Call frmkyuuyo.Show()
 
     End Sub
 

@@ -24,8 +24,10 @@ Public Class frmhikazei
         kyuyo.hikazei1 = Val(datanyu0.Value)
         kyuyo.hikazei2 = Val(datanyu1.Value)
         kyuyo.hikazei0 = Val(datanyu2.Value)
+        ' Disposed once the dialog has returned: under Mono a modal form disposed inside its own
+        ' loop never returns from ShowDialog.
+        BeginInvoke(New MethodInvoker(AddressOf Dispose))
         Close()
-        Dispose()
     End Sub
 
 End Class

@@ -14,8 +14,10 @@ Public Class frmgenkeisan
         Dim dummys As String = shikyuhi
         teigengaku.shikyuhi = shikyuhi
 
+        ' Disposed once the dialog has returned: under Mono a modal form disposed inside its own
+        ' loop never returns from ShowDialog.
+        Me.BeginInvoke(New MethodInvoker(AddressOf Me.Dispose))
         Me.Close()
-        Me.Dispose()
     End Sub
 
     Private Sub datanyu1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles datanyu1.KeyDown

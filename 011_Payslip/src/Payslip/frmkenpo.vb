@@ -40,8 +40,10 @@ Public Class frmkenpo
         Else
             frmkyuuyo.suutinyu14.Focus()
         End If
+        ' Disposed once the dialog has returned: under Mono a modal form disposed inside its own
+        ' loop never returns from ShowDialog.
+        Me.BeginInvoke(New MethodInvoker(AddressOf Me.Dispose))
         Me.Close()
-        Me.Dispose()
     End Sub
 End Class
 End Namespace

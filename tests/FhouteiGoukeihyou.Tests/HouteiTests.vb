@@ -1,0 +1,69 @@
+Imports Xunit
+
+''' <summary>032 FhouteiGoukeihyou: the statutory payment summary (法定調書合計表).</summary>
+Public Class HouteiTests
+    Private Function Open() As FhouteiGoukeihyou.Frmhoutei1
+        Dim f As New FhouteiGoukeihyou.Frmhoutei1()
+        f.Show()
+        Application.DoEvents()
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub OpeningShowsTheYearsCountPayAndTax()
+        NewWorkFolder()
+        RegisterCompany()
+        Dim no = AddEmployee("法定太郎", "ホウテイタロウ")
+        EnterSalary(1, no, 300000)
+        EnterSalary(2, no, 300000)
+        kojindata.shano = no
+        Dim pay As Decimal = 0, tax As Decimal = 0
+        For m = 1 To 2
+            dummytuki = m
+            nyusen.datanyusen(9)
+            pay += kyuyo.kazei
+            tax += kyuyo.gensen
+        Next
+        Dim f = Open()
+        Assert.Equal("1", Ctl(f, "Textex6").Text)
+        Assert.Equal(pay, CDec(Ctl(f, "Textex8").Text))
+        Assert.Equal(tax, CDec(Ctl(f, "Textex9").Text))
+        Assert.True(pay > 500000 And tax > 0)
+        f.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub SaveWritesTheHeaderAndReadBringsItBack()
+        NewWorkFolder()
+        RegisterCompany()
+        Dim f = Open()
+        Fill(f, "Textmoji4", "カブシキガイシャテストショウジ")
+        Fill(f, "Textmoji2", "卸売業")
+        DirectCast(Ctl(f, "ComboBox2"), ComboBox).SelectedIndex = 6
+        Click(f, "Button3")
+        f.Dispose()
+        Assert.True(IO.File.Exists(Fname & "\houteityou.kai"))
+        f = Open()
+        Assert.Equal("", Ctl(f, "Textmoji4").Text.Trim())
+        Click(f, "Button2")
+        Assert.Equal("カブシキガイシャテストショウジ", Ctl(f, "Textmoji4").Text.Trim())
+        Assert.Equal("卸売業", Ctl(f, "Textmoji2").Text.Trim())
+        Assert.Equal(6, DirectCast(Ctl(f, "ComboBox2"), ComboBox).SelectedIndex)
+        f.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub PrintPutsTheSummaryOnTheForm()
+        NewWorkFolder()
+        RegisterCompany()
+        Dim f = Open()
+        Fill(f, "Textmoji2", "卸売業")
+        Dim t = DateTime.Now
+        Answer(DialogResult.OK)
+        Click(f, "Button1")
+        Dim text = PdfText(PrintedSince(t).Single())
+        Assert.Contains("株式会社テスト商事", text)
+        Assert.Contains("卸売業", text)
+        f.Dispose()
+    End Sub
+End Class
