@@ -7,7 +7,7 @@ Public Class PaymentSlipTests
     Private Function OpenJune() As Anouhusho.RemunerationForm
         NewWorkFolder()
         RegisterCompany()
-        Dim e As Integer = AddEmployee("山田太郎", "ﾔﾏﾀﾞﾀﾛｳ")
+        Dim e As Integer = AddEmployee("納付太郎", "ﾉｳﾌﾀﾛｳ")
         EnterBonus(1, e, 600000)
         Dim f As New Anouhusho.RemunerationForm()
         f.Show()

@@ -2,21 +2,28 @@ Imports Xunit
 
 ''' <summary>023 Aprngensenbo: the withholding ledger, one landscape page per employee.</summary>
 Public Class LedgerTests
+    ''' <summary>The PDF printed since then that holds the text (other programs print to the same printer).</summary>
+    Private Function Printed(ByVal since As DateTime, ByVal text As String) As String
+        For i As Integer = 1 To 60
+            Dim pdf As String = PrintedSince(since).LastOrDefault(Function(p) PdfText(p).Contains(text))
+            If pdf IsNot Nothing Then Return pdf
+            Threading.Thread.Sleep(1000)
+        Next
+        Throw New Xunit.Sdk.XunitException("nothing printed with " & text)
+    End Function
+
     <Fact>
     Public Sub PrintsOnePagePerEmployeeOfTheRange()
         NewWorkFolder()
         RegisterCompany()
         Dim no As Integer = AddEmployee("山田太郎", "ﾔﾏﾀﾞﾀﾛｳ")
         AddEmployee("佐藤花子", "ｻﾄｳﾊﾅｺ")
+        EnterSalary(4, no, 300000)
+        EnterBonus(1, no, 500000)
+        AdjustYearEnd(no)
         For i As Integer = 3 To 11
             AddEmployee("社員" & i, "ｼｬｲﾝ" & i)
         Next
-        EnterSalary(4, no, 300000)
-        IO.File.AppendAllText("/tmp/tr23.txt", "EnterSalary(4, no, 300000)" & vbLf)
-        EnterBonus(1, no, 500000)
-        IO.File.AppendAllText("/tmp/tr23.txt", "EnterBonus(1, no, 500000)" & vbLf)
-        AdjustYearEnd(no)
-        IO.File.AppendAllText("/tmp/tr23.txt", "AdjustYearEnd(no)" & vbLf)
 
         Dim f As New Aprngensenbo.frmgensenbo()
         f.Show()
@@ -35,8 +42,7 @@ Public Class LedgerTests
         Dim since As DateTime = DateTime.Now
         Answer(DialogResult.OK)
         Click(f, "Button1")
-        IO.File.AppendAllText("/tmp/tr23.txt", "Click(f, Button1)" & vbLf)
-        Dim pdf As String = PrintedSince(since).Last(Function(p) PdfText(p).Contains("源泉"))
+        Dim pdf As String = Printed(since, "ﾔﾏﾀﾞﾀﾛｳ")
         Assert.Equal(2, PdfPages(pdf))
         Dim pages() As String = PdfText(pdf).Split(ChrW(12))
         Assert.Contains("山田太郎", pages(0))

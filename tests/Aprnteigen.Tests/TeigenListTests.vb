@@ -6,7 +6,7 @@ Public Class TeigenListTests
     Public Sub PrintsOneRowPerEmployee()
         NewWorkFolder()
         RegisterCompany()
-        Dim e As Integer = AddEmployee("山田太郎", "ﾔﾏﾀﾞﾀﾛｳ")
+        Dim e As Integer = AddEmployee("減税一郎", "ｹﾞﾝｾﾞｲｲﾁﾛｳ")
         AddEmployee("鈴木花子", "ｽｽﾞｷﾊﾅｺ")
         ' In R7 no salary run lays out the reduction files (011 does it only in a reduction year):
         ' the shared module's own start-of-year step does, and the employee's reduction is stored.
@@ -25,7 +25,7 @@ Public Class TeigenListTests
         Click(f, "insatukakunin1")
         Dim text = PdfText(PrintedSince(since).Last())
         Assert.Contains("定額減税", text)
-        Assert.Contains("山田太郎", text)
+        Assert.Contains("減税一郎", text)
         Assert.Contains("鈴木花子", text)
         Assert.Contains("90,000", text)
         f.Dispose()

@@ -1,14 +1,13 @@
-Imports System.IO
 Imports Xunit
 
 ''' <summary>018 Dnentyou: the year-end tax adjustment (frmnennamae, frmnentyou; nentyousei.kyu).</summary>
 Public Class YearEndTests
-    ''' <summary>A company with one employee paid the bonus; returns the employee number.</summary>
-    Private Function Employee(ByVal bonus As Long) As Integer
+    ''' <summary>A company with one employee paid a 5,000,000 bonus; returns the employee number.</summary>
+    Private Function Employee() As Integer
         NewWorkFolder()
         RegisterCompany()
         Dim no As Integer = AddEmployee("山田太郎", "ﾔﾏﾀﾞﾀﾛｳ")
-        EnterBonus(1, no, bonus)
+        EnterBonus(1, no, 5000000)
         Return no
     End Function
 
@@ -25,7 +24,8 @@ Public Class YearEndTests
 
     <Fact>
     Public Sub PickingAnEmployeeLoadsTheYearsPay()
-        Dim no As Integer = Employee(500000)
+        Dim no As Integer = Employee()
+        EnterSalary(4, no, 300000)
         For i As Integer = 2 To 11
             AddEmployee("社員" & i, "ｼｬｲﾝ" & i)
         Next
@@ -39,30 +39,25 @@ Public Class YearEndTests
             Assert.Contains("山田太郎", Ctl(list, "lblnamae1").Text)
             list.Dispose()
             Dim f As Form = OpenNentyou(no)
-            Assert.Equal(500000, Num(f, "suukin1"))
-            Assert.Equal(500000, Num(f, "suukin2"))
-            Assert.True(Num(f, "suuzei1") > 0)
-            Assert.Equal(Num(f, "suuzei1"), Num(f, "suuzei2"))
+            Assert.Equal(300000, Num(f, "suukin0"))
+            Assert.Equal(5000000, Num(f, "suukin1"))
+            Assert.Equal(5300000, Num(f, "suukin2"))
+            Assert.True(Num(f, "suuzei0") > 0)
+            Assert.Equal(Num(f, "suuzei0") + Num(f, "suuzei1"), Num(f, "suuzei2"))
         Finally
             CloseDnentyou()
         End Try
     End Sub
 
     <Fact>
-    Public Sub LeavingABoxRecomputesTheTax()
-        Dim f As Form = OpenNentyou(Employee(5000000))
+    Public Sub LeavingABoxRecomputesTheTaxAndTheHelpToggles()
+        Dim f As Form = OpenNentyou(Employee())
         Try
             Dim before As Long = Num(f, "suukin12")
             Fill(f, "Textex3", "100000")
             Fill(f, "Textex4", "0")
             Assert.Equal(40000, Num(f, "suukin7"))
             Assert.Equal(before + 40000, Num(f, "suukin12"))
-            Dim taxable As Long = Num(f, "suukin3") - Num(f, "suukin12")
-            Assert.Equal(taxable - taxable Mod 1000, Num(f, "suukin13"))
-            Dim tax As Long = Num(f, "suuzei5")
-            Assert.True(tax > 0)
-            Assert.Equal(Int(tax * 1.021 / 100) * 100, Num(f, "suuzei6"))
-            Assert.Equal(Num(f, "suuzei6") - Num(f, "suuzei2"), Num(f, "suuzei9"))
             Dim help As Control = Ctl(f, "Panel4")
             Dim shown As Boolean = help.Visible
             Click(f, "Button2")
@@ -74,7 +69,7 @@ Public Class YearEndTests
 
     <Fact>
     Public Sub ConfirmSavesItDoneCancelSavesItUndoneBackSavesNothing()
-        Dim no As Integer = Employee(5000000)
+        Dim no As Integer = Employee()
         AdjustYearEnd(no)
         Dim r As datateigi.TGnentyouteigi = Saved(no)
         Assert.Equal(1, r.nentyouku)
@@ -99,19 +94,41 @@ Public Class YearEndTests
     End Sub
 
     <Fact>
-    Public Sub SpouseAndDependantsRules()
-        Dim f As Form = OpenNentyou(Employee(5000000))
+    Public Sub TaxOfTheYear()
+        Dim f As Form = OpenNentyou(Employee())
         Try
-            ' spouse with no income: 380,000; spouse special deduction by the spouse's income band
-            Fill(f, "Textex13", "1")
-            Fill(f, "Textex16", "0")
-            Assert.Equal(380000, Num(f, "suukin9"))
-            Fill(f, "Textex13", "0")
+            ' pay 5,000,000: after the employment income deduction 5,000,000 \ 4,000 x 1,000 x 3.2 - 440,000
+            Assert.Equal(3560000, Num(f, "suukin14"))
+            Fill(f, "Textex35", "0")
+            Fill(f, "Textex2", "0")
+            Assert.Equal(480000, Num(f, "suukin11"))
+            ' taxable income in whole thousands, tax 10% - 97,500, then the 2.1% surtax down to the hundred
+            Dim taxable As Long = 3560000 - (Num(f, "suukin4") + 480000)
+            taxable -= taxable Mod 1000
+            Assert.Equal(taxable, Num(f, "suukin13"))
+            Assert.Equal(CLng(taxable * 0.1 - 97500), Num(f, "suuzei3"))
+            Assert.Equal(Int(Num(f, "suuzei5") * 1.021 / 100) * 100, Num(f, "suuzei6"))
+            Assert.Equal(Num(f, "suuzei6") - Num(f, "suuzei2"), Num(f, "suuzei9"))
+        Finally
+            CloseDnentyou()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SpouseAndDependantsRules()
+        Dim f As Form = OpenNentyou(Employee())
+        Try
+            ' spouse special deduction by the spouse's income band; spouse with no income: 380,000
             Fill(f, "Textex15", "1000000")
             Fill(f, "Textex14", "1")
-            Fill(f, "Textex16", "0")
+            Fill(f, "Textex12", "0")
             Assert.Equal(360000, Num(f, "suukin9"))
-            ' a breakdown above the total raises the total; other dependants are cut to theirs
+            Fill(f, "Textex15", "0")
+            Fill(f, "Textex13", "1")
+            Fill(f, "Textex12", "0")
+            Assert.Equal(380000D, nentyoudata.haiguugaku)
+            Assert.Equal(0D, nentyoudata.haitokugaku)
+            ' a breakdown above its total raises the total; other dependants are cut to theirs
             Fill(f, "Textex16", "1")
             Fill(f, "Textex17", "2")
             Fill(f, "Textex18", "0")
@@ -120,7 +137,7 @@ Public Class YearEndTests
             Fill(f, "Textex26", "3")
             Fill(f, "Textex27", "0")
             Assert.Equal(1, Num(f, "Textex26"))
-            ' 2 specified x 630,000 + 2 disabled x 270,000 + 1 other x 380,000
+            ' 2 specified x 630,000 + 2 of them disabled x 270,000 + 1 other x 380,000
             Assert.Equal(1260000 + 540000 + 380000, Num(f, "suukin10"))
         Finally
             CloseDnentyou()

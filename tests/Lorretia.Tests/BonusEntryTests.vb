@@ -47,19 +47,19 @@ Public Class BonusEntryTests
         NewWorkFolder()
         RegisterCompany()
         Dim e As Integer = AddEmployee("山田太郎", "ﾔﾏﾀﾞﾀﾛｳ")
-        EnterSalary(5, e, 300000)
+        EnterSalary(5, e, 280000)
         EnterBonus(1, e, 600000)
         Dim s = Saved(1, e)
-        dummytuki = 5
-        datanyusen(9)
-        Console.Error.WriteLine("DBG " & kyuyo.genkazei & " " & kyuyo.huyou & " " & s.gensen & " " & s.gensenritu & " " & s.huyou)
         Assert.Equal(1, s.nyukakunin)
         Assert.Equal("070630", s.shikyuhi)
         Assert.Equal(600000D, s.sougaku)
         Assert.Equal(54900D, s.kousei)
         Assert.Equal(29940D, s.kenpo)
         Assert.Equal(3600D, s.koyou)
-        Assert.Equal(600000D - 88440D - s.gensen, s.shikyukingaku)
+        ' May's pay after insurance (about 260,000) sets the rate: 6.126% of 511,560.
+        Assert.Equal(6126D, s.gensenritu)
+        Assert.Equal(31338D, s.gensen)
+        Assert.Equal(600000D - 88440D - 31338D, s.shikyukingaku)
     End Sub
 
     <Fact>

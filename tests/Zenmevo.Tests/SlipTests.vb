@@ -3,50 +3,77 @@ Imports Xunit
 
 ''' <summary>002 Zenmevo: withholding slips (源泉徴収票) and the e-filing CSVs, for the year's pay of the suite's own data.</summary>
 Public Class SlipTests
-    ''' <summary>A company with one employee, a bonus of 600,000 paid in June and the year-end adjustment done.</summary>
+    ''' <summary>A company with 徴収一郎 (pay of 300,000 in June, a bonus of 600,000, year-end adjustment done).</summary>
     Private Function MakeYear() As Integer
         NewWorkFolder()
         RegisterCompany()
-        Dim e As Integer = AddEmployee("山田太郎", "ﾔﾏﾀﾞﾀﾛｳ")
+        Dim e As Integer = AddEmployee("徴収一郎", "ﾁｮｳｼｭｳｲﾁﾛｳ")
+        EnterSalary(6, e, 300000)
         EnterBonus(1, e, 600000)
         AdjustYearEnd(e)
         Return e
     End Function
 
-    ''' <summary>Starts the program, picks the slip kind and the employee range 1 to 1.</summary>
-    Private Function Choose(ByVal kind As String) As Zenmevo.frmgensenhyou
+    ''' <summary>Starts the program, picks the slip kind and the employee range first to last.</summary>
+    Private Function Choose(ByVal kind As String, Optional ByVal last As Integer = 1) As Zenmevo.frmgensenhyou
         Dim f As New Zenmevo.frmgensenhyou()
         f.Show()
         Application.DoEvents()
         Click(f, kind)
         Fill(f, "suutinyu0", "1")
-        Fill(f, "suutinyu1", "1")
+        Fill(f, "suutinyu1", CStr(last))
         Ctl(f, "insatukaku1").Focus()
         Application.DoEvents()
         Return f
     End Function
 
+    ''' <summary>The text of the PDF printed since then that holds the marker (other programs may print meanwhile).</summary>
+    Private Function Printed(ByVal since As DateTime, ByVal marker As String) As String
+        For i As Integer = 1 To 60
+            Dim t = PrintedSince(since).Select(Function(p) PdfText(p)).FirstOrDefault(Function(x) x.Contains(marker))
+            If t IsNot Nothing Then Return t
+            Threading.Thread.Sleep(500)
+        Next
+        Return ""
+    End Function
+
     <Fact>
-    Public Sub PrintsTheEmployeeSlip()
+    Public Sub PreviewsAndPrintsTheEmployeeSlip()
         MakeYear()
         Dim f = Choose("senbtn0")
+        Answer(DialogResult.Cancel)
+        Click(f, "Button4")
         Dim since = DateTime.Now
         Answer(DialogResult.OK)
         Click(f, "insatukaku1")
-        Dim text = PdfText(PrintedSince(since).Last())
-        Assert.Contains("給与所得の源泉徴収票", text)
-        Assert.Contains("山田太郎", text)
-        Assert.Contains("600,000", text)
+        Dim text = Printed(since, "ﾁｮｳｼｭｳｲﾁﾛｳ")
+        Assert.Contains("徴収一郎", text)
+        Assert.Contains("900,000", text)
+        Assert.Contains("350,000", text)
         f.Dispose()
     End Sub
 
+    ''' <summary>国税 takes only pay over 5,000,000 (over 1,500,000 for officers); 地方税 takes everyone.</summary>
     <Fact>
-    Public Sub WritesTheNationalTaxCsv()
+    Public Sub WritesTheNationalAndLocalTaxCsv()
         MakeYear()
-        Dim f = Choose("senbtn6")
+        Dim e2 As Integer = AddEmployee("高橋次郎", "ﾀｶﾊｼｼﾞﾛｳ")
+        EnterSalary(6, e2, 5100000)
+        AdjustYearEnd(e2)
+        Dim f = Choose("senbtn6", 2)
         Click(f, "Button3")
-        Dim csv = File.ReadAllText(Fname & "\国税.csv", Text.Encoding.GetEncoding(932))
-        Assert.Contains("山田太郎", csv)
+        Click(f, "senbtn7")
+        Fill(f, "suutinyu0", "1")
+        Fill(f, "suutinyu1", "2")
+        Ctl(f, "Button3").Focus()
+        Click(f, "Button3")
+        Dim kokuzei = File.ReadAllText(Fname & "\国税.csv", Text.Encoding.GetEncoding(932))
+        Dim chihou = File.ReadAllText(Fname & "\地方税.csv", Text.Encoding.GetEncoding(932))
+        Assert.DoesNotContain("徴収一郎", kokuzei)
+        Assert.Contains("高橋次郎", kokuzei)
+        Assert.Contains("5100000", kokuzei)
+        Assert.Contains("徴収一郎", chihou)
+        Assert.Contains("高橋次郎", chihou)
         f.Dispose()
     End Sub
 
