@@ -320,6 +320,9 @@ Public Class frmnenprn
         Dim Flname As String
         Dim Fl As Integer
         Dim Ln As Integer
+        ' Mono's FileGet throws past the last record (Windows reads an empty record): such a read
+        ' is skipped with the record cleared before it.
+        On Error Resume Next
 
         datateigi.datashoki(10)
 
@@ -329,6 +332,7 @@ Public Class frmnenprn
             Fl = FreeFile()
             Flname = datateigi.Fname & "\tukikyuyo.t" & LTrim(Str(i))
             FileOpen(Fl, Flname, OpenMode.Random, , , Len(datateigi.kyuyo))
+            datateigi.datashoki(1)
             FileGet(Fl, datateigi.kyuyo, datateigi.kojindata.shano)
 
             If datateigi.kyuyo.nyukakunin = 1 Then
@@ -352,6 +356,7 @@ Public Class frmnenprn
                 Fl = FreeFile()
                 Flname = datateigi.Fname & "\shouyo.k" & LTrim(Str(i))
                 FileOpen(Fl, Flname, OpenMode.Random, , , Len(datateigi.shouyo))
+                datateigi.datashoki(2)
                 FileGet(Fl, datateigi.shouyo, datateigi.kojindata.shano)
                 If datateigi.shouyo.nyukakunin = 1 And Val(Mid(datateigi.shouyo.shikyuhi, 3, 2)) = tuki Then
                     Ln = Ln + 1

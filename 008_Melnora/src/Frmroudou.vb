@@ -104,7 +104,7 @@ Handles CsmDocument1.PrintPage
     pen.Dispose()
     brush.Dispose()
     sfont.Dispose()
-    g.Dispose()
+    ' e.Graphics belongs to the print controller: under Mono, disposing it here crashes the next print.
 
   End Sub
 

@@ -167,6 +167,7 @@ Public Class frmmeipr
             Next
 
             .setfont(sfont, 9, 0, 0, 0)
+            .setsuumoji(0, sdrawformat)
             Dim ss As Single = 0
             Dim ssy As Single = 0
             ' Fills the 5 x 5 caption grid row by row, from kyuyoteate(1) to kyuyoteate(25). For
@@ -197,10 +198,10 @@ Public Class frmmeipr
             hyo = "支給日　" & genshikyutuki & Mid(kyuyo.shikyuhi, 3, 2) & "月" & Mid(kyuyo.shikyuhi, 5, 2) & "日"
             .hyoujitext(150, 23 + row, hyo, kuchi, lm, tm, sfont, sdrawformat, 0, g)
 
-            ' The rate line prints only when all four tests hold. The year and month come from
+            ' The rate line prints only when all three tests hold. The month comes from
             ' shikyuhi, but the shahodata index uses keisantuki. With keisantuki 6 and shahoku 4
             ' it reads shahodata(3).
-            If Val(Mid(kyuyo.shikyuhi, 1, 2)) >= 15 And Val(Mid(kyuyo.shikyuhi, 3, 2)) - kaidata.shahoku + 1 >= 4 And
+            If Val(Mid(kyuyo.shikyuhi, 3, 2)) - kaidata.shahoku + 1 >= 4 And
               kaidata.shahoku <> 0 And
                 kojindata.shashahoku <> 2 Then
                 hyo = "厚生年金保険料率" & Str(shahodata(keisantuki - kaidata.shahoku + 1).kouseiritu) & "/1000" &
@@ -289,6 +290,7 @@ Public Class frmmeipr
             .hyoujinum(190, 98 + row, kyuyo.shikyugaku, warifont, 12, lm, tm, sfont, sdrawformat, 0, g)
 
             .setfont(sfont, 9, 0, 0, 0)
+            .setsuumoji(0, sdrawformat)
             ' The attendance captions depend on shakyuku. For any value other than 1, 2 or 3 no
             ' captions are printed in this box.
             Select Case kojindata.shakyuku
@@ -339,6 +341,7 @@ Public Class frmmeipr
                     .hyoujitext(145, 121 + row, "", kuhi, lm, tm, sfont, sdrawformat, 0, g)
 
             End Select
+            .setsuumoji(1, sdrawformat)
 
             Dim inum As Int64 = kyuyo.kinmuhi
             .hyoujinum(35, 116 + row, inum, warifont, 3, lm, tm, sfont, sdrawformat, 0, g)
@@ -533,7 +536,6 @@ Public Class frmmeipr
         spen.Dispose()
         sbrush.Dispose()
         sfont.Dispose()
-        g.Dispose()
 
     End Sub
 

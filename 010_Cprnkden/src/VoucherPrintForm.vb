@@ -538,6 +538,7 @@ Partial Public Class VoucherPrintForm
     ''' deduction memos) and the bonus voucher accounts.
     ''' </summary>
     Private Sub meisentaku_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles meisentaku.GotFocus
+        Panel5.Visible = True
         drvkakunin()
         kaidatanyusen(1)
         Label2.Text = "令和 " & kaidata.nen & " 年"
@@ -551,9 +552,11 @@ Partial Public Class VoucherPrintForm
     End Sub
 
     ''' <summary>
-    ''' The chosen bonus (0 counts as 1) is totalled by account and moved onto the form.
+    ''' The name list closes; the chosen bonus (0 counts as 1) is totalled by account and moved
+    ''' onto the form.
     ''' </summary>
     Private Sub meisentaku_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles meisentaku.LostFocus
+        Panel5.Visible = False
         keisantuki = meisentaku.Value
         If keisantuki = 0 Then keisantuki = 1
         Label3.Text = shomeishou(keisantuki)

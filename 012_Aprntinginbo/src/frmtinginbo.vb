@@ -917,7 +917,6 @@ Public Class frmtinginbo
             spen.Dispose()
             sbrush.Dispose()
             sfont.Dispose()
-            g.Dispose()
 
         End With
     End Sub

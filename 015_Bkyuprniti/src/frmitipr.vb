@@ -720,6 +720,5 @@ Public Class frmitipr
         spen.Dispose()
         sbrush.Dispose()
         sfont.Dispose()
-        g.Dispose()
     End Sub
 End Class

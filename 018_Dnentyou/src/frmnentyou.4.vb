@@ -30,7 +30,8 @@ Partial Public Class frmnentyou
                     freeno = FreeFile()
                     datatext = Fname & "\" & "tukikyuyo.t" & LTrim(Str(datano))
                     FileOpen(freeno, datatext, OpenMode.Random, , , Len(kyuyo))
-                    ' Cleared first: a month with no record (empty file) must not count the previous month again.
+                    ' Cleared first: Mono's FileGet throws past the last record (Windows reads an empty
+                    ' record), and a month without one must not count the previous month again.
                     datashoki(1)
                     FileGet(freeno, kyuyo, kojindata.shano)
                     If kyuyo.nyukakunin = 1 Then

@@ -801,7 +801,7 @@ Public Class frmkohokenprn
         portpen.Dispose()
         drawBrush.Dispose()
         drawFont.Dispose()
-        g.Dispose()
+        ' e.Graphics belongs to the print controller: under Mono, disposing it here crashes the next print.
     End Sub
     ''' <summary>
     ''' Draws the page frame, row lines and column titles. Row r of data sits at 25 + r * 15 +

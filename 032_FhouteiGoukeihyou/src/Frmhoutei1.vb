@@ -462,7 +462,7 @@ Public Class Frmhoutei1
         pens.Dispose()
         brush.Dispose()
         drawFont.Dispose()
-        g.Dispose()
+        ' e.Graphics belongs to the print controller: under Mono, disposing it here crashes the next print.
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click

@@ -79,7 +79,7 @@ Public Class KohyoujunTests
         Dim t = DateTime.Now
         Answer(DialogResult.OK)
         Click(p, "Button2")
-        Dim text = PdfText(PrintedSince(t).Single())
+        Dim text = PrintedWith(t, "標準一郎")
         Assert.Contains("標準一郎", text)
         Assert.Contains("22 等級", text)
         Assert.Contains("21 等級", text)
@@ -107,7 +107,7 @@ Public Class KohyoujunTests
         Dim t = DateTime.Now
         Answer(DialogResult.OK)
         Click(p, "Button2")
-        Dim text = PdfText(PrintedSince(t).Single())
+        Dim text = PrintedWith(t, "標準一郎")
         Assert.Contains("標準一郎", text)
         Assert.DoesNotContain("除外次郎", text)
         Assert.Contains("月より変更します", text)

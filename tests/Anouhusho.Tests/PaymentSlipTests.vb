@@ -65,6 +65,61 @@ Public Class PaymentSlipTests
         f.Dispose()
     End Sub
 
+    ''' <summary>The slip of the month (1-12, 13/14 for the half-years) for the data made so far.</summary>
+    Private Function OpenSlip(ByVal month As Integer) As Form
+        Dim f As New Anouhusho.RemunerationForm()
+        f.Show()
+        Application.DoEvents()
+        Fill(f, "MonthInput", CStr(month))
+        Ctl(f, "PayDate0").Focus()
+        Application.DoEvents()
+        Click(f, "Button1")
+        Return Application.OpenForms("frmnouhusho")
+    End Function
+
+    ''' <summary>Half-years add up the months' head counts, pay and tax; a bonus counts in its pay month.</summary>
+    <Fact>
+    Public Sub HalfYearAddsUpTheMonths()
+        NewWorkFolder()
+        RegisterCompany()
+        Dim e As Integer = AddEmployee("納付太郎", "ﾉｳﾌﾀﾛｳ")
+        EnterSalary(4, e, 300000)
+        EnterSalary(6, e, 300000)
+        EnterSalary(7, e, 300000)
+        EnterBonus(1, e, 600000)
+        Dim april = OpenSlip(4)
+        Dim aprilPay = Num(april, "siharaigaku0")
+        Dim aprilTax = Num(april, "gensen0")
+        Assert.Equal(0, Num(april, "BonusHeadcount"))
+        april.Dispose()
+        Dim slip = OpenSlip(13)
+        Assert.Equal(2, Num(slip, "SalaryHeadcount"))
+        Assert.Equal(2 * aprilPay, Num(slip, "siharaigaku0"))
+        Assert.Equal(2 * aprilTax, Num(slip, "gensen0"))
+        Assert.Equal(1, Num(slip, "BonusHeadcount"))
+        Assert.Equal(600000, Num(slip, "siharaigaku1"))
+        slip.Dispose()
+    End Sub
+
+    ''' <summary>December carries the year-end adjustment: tax withheld over the year's tax is the excess, taken off the total.</summary>
+    <Fact>
+    Public Sub DecemberShowsTheYearEndExcess()
+        NewWorkFolder()
+        RegisterCompany()
+        Dim e As Integer = AddEmployee("納付太郎", "ﾉｳﾌﾀﾛｳ")
+        EnterSalary(6, e, 300000)
+        AdjustYearEnd(e)
+        Dim june = OpenSlip(6)
+        Dim withheld = Num(june, "gensen0")
+        june.Dispose()
+        Assert.True(withheld > 0)
+        Dim slip = OpenSlip(12)
+        Assert.Equal(withheld, Num(slip, "gensen7"))
+        Assert.Equal(0, Num(slip, "gensen6"))
+        Assert.Equal(-withheld, Num(slip, "gensen10"))
+        slip.Dispose()
+    End Sub
+
     Private Function Num(ByVal f As Form, ByVal name As String) As Long
         Return CLng(Val(Ctl(f, name).Text.Replace(",", "")))
     End Function

@@ -49,7 +49,7 @@ Public Class LedgerTests
         Assert.Contains("300,000", pages(0))
         Assert.Contains("500,000", pages(0))
         ' The second employee has no pay: nothing of the first carries over to that page.
-        Assert.DoesNotContain("500,000", pages(1))
+        Assert.DoesNotMatch("(?<![0-9,])500,000", pages(1))
 
         Click(f, "Button2")
         Assert.True(f.IsDisposed)

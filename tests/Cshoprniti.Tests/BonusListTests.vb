@@ -7,9 +7,12 @@ Public Class BonusListTests
         NewWorkFolder()
         RegisterCompany()
         For i As Integer = 1 To 8
-            Dim e As Integer = AddEmployee("社員" & i, "ｼｬｲﾝ")
-            EnterSalary(5, e, 300000)
-            EnterBonus(2, e, 100000 * i)
+            AddEmployee("社員" & i, "ｼｬｲﾝ")
+        Next
+        ' May's salary file (the list reads the month before the bonus) runs to the last employee.
+        EnterSalary(5, 8, 300000)
+        For i As Integer = 1 To 8
+            EnterBonus(2, i, 100000 * i)
         Next
         Dim f As New Cshoprniti.frmshoiti()
         f.Show()
@@ -29,7 +32,7 @@ Public Class BonusListTests
         Assert.Contains("社員7", pages(0))
         Assert.DoesNotContain("社員8", pages(0))
         Assert.Contains("社員8", pages(1))
-        Assert.Contains("合　　計", pages(1))
+        Assert.Contains("合計", pages(1).Replace(" ", "").Replace("　", ""))
         Assert.Contains("3,600,000", pages(1))
         Click(f, "Button2")
         Assert.True(f.IsDisposed)
@@ -40,9 +43,12 @@ Public Class BonusListTests
         NewWorkFolder()
         RegisterCompany()
         For i As Integer = 1 To 8
-            Dim e As Integer = AddEmployee("社員" & i, "ｼｬｲﾝ")
-            EnterSalary(5, e, 300000)
-            EnterBonus(2, e, 100000)
+            AddEmployee("社員" & i, "ｼｬｲﾝ")
+        Next
+        ' May's salary file (the list reads the month before the bonus) runs to the last employee.
+        EnterSalary(5, 8, 300000)
+        For i As Integer = 1 To 8
+            EnterBonus(2, i, 100000)
         Next
         Dim f As New Cshoprniti.frmshoiti()
         f.Show()

@@ -33,6 +33,21 @@ Public Class HouteiTests
     End Sub
 
     <Fact>
+    Public Sub AnAdjustedEmployeeCountsWithTheYearEndTax()
+        NewWorkFolder()
+        RegisterCompany()
+        Dim no = AddEmployee("法定太郎", "ホウテイタロウ")
+        EnterSalary(1, no, 300000)
+        AdjustYearEnd(no)
+        Dim f = Open()
+        ' One month's pay is under the year's deductions: the withheld tax is all refunded.
+        Assert.Equal("1", Ctl(f, "Textex6").Text)
+        Assert.Equal("0", Ctl(f, "Textex9").Text)
+        Assert.Equal("1", Ctl(f, "Textex7").Text)
+        f.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub SaveWritesTheHeaderAndReadBringsItBack()
         NewWorkFolder()
         RegisterCompany()
@@ -61,7 +76,7 @@ Public Class HouteiTests
         Dim t = DateTime.Now
         Answer(DialogResult.OK)
         Click(f, "Button1")
-        Dim text = PdfText(PrintedSince(t).Single())
+        Dim text = PrintedWith(t, "卸売業")
         Assert.Contains("株式会社テスト商事", text)
         Assert.Contains("卸売業", text)
         f.Dispose()

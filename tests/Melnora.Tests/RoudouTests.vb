@@ -2,11 +2,25 @@ Imports Xunit
 
 ''' <summary>008 Melnora: the labour-insurance base-wage summary of the insurance year.</summary>
 Public Class RoudouTests
+    ''' <summary>Makes the (only) employee a regular employee (役職 4 社員) through 005's entry screen.</summary>
+    Private Sub MakeRegular(ByVal no As Integer)
+        Dim f As New Bkisonyu.frmnamae()
+        f.Show()
+        Application.DoEvents()
+        Fill(f, "suutinyu", CStr(no))
+        PressKey(f, "suutinyu", Keys.Enter)
+        Dim k As Form = Application.OpenForms("frmkiso")
+        Fill(k, "datanyu11", "4")
+        Click(k, "Button1")
+        CloseBkisonyu()
+    End Sub
+
     <Fact>
     Public Sub HaiPrintsTheYearWithItsPayAndTotals()
         NewWorkFolder()
         RegisterCompany()
         Dim no = AddEmployee("労働花子", "ロウドウハナコ")
+        MakeRegular(no)
         EnterSalary(1, no, 254321)
         Dim f As New Melnora.Frmroudou()
         f.Show()
@@ -15,10 +29,11 @@ Public Class RoudouTests
         Dim t = DateTime.Now
         Answer(DialogResult.OK)
         Click(f, "Button1")
-        Dim text = PdfText(PrintedSince(t).Single())
-        Console.WriteLine(text)
-        Assert.Contains("254,321", text)
-        Assert.Contains("製造経費", text)
-        f.Dispose()
+        Dim text = PrintedWith(t, "製造経費")
+        Assert.Matches("7年\s*1月\s+1\s+254,321", text)
+        Assert.Matches("合\s+計\s+1\s+254,321", text)
+        Assert.Contains("一般経費", text)
+        Click(f, "Button2")
+        Assert.True(f.IsDisposed)
     End Sub
 End Class

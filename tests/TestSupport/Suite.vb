@@ -88,6 +88,20 @@ Public Module Suite
         Return found
     End Function
 
+    ''' <summary>
+    ''' The text of the PDF written after the given time that holds the marker (other test assemblies
+    ''' print into the same folder at the same time); "" when none does within a minute or so.
+    ''' </summary>
+    Public Function PrintedWith(ByVal since As DateTime, ByVal marker As String) As String
+        For n As Integer = 1 To 4
+            For Each pdf As String In PrintedSince(since, n)
+                Dim s As String = PdfText(pdf)
+                If s.Contains(marker) Then Return s
+            Next
+        Next
+        Return ""
+    End Function
+
     ''' <summary>The text of a PDF, page by page in reading order (pdftotext -layout).</summary>
     Public Function PdfText(ByVal pdf As String) As String
         Dim p As New Process()

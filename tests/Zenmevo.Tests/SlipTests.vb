@@ -3,16 +3,21 @@ Imports Xunit
 
 ''' <summary>002 Zenmevo: withholding slips (源泉徴収票) and the e-filing CSVs, for the year's pay of the suite's own data.</summary>
 Public Class SlipTests
-    ''' <summary>A company with 徴収一郎 (pay of 300,000 in June, a bonus of 600,000, year-end adjustment done).</summary>
-    Private Function MakeYear() As Integer
+    ''' <summary>
+    ''' A company with 徴収一郎 (pay of 300,000 in June, a bonus of 600,000) and 高橋次郎 (pay of
+    ''' 5,100,000 in June), the year-end adjustment done for both.
+    ''' </summary>
+    Private Sub MakeYear()
         NewWorkFolder()
         RegisterCompany()
         Dim e As Integer = AddEmployee("徴収一郎", "ﾁｮｳｼｭｳｲﾁﾛｳ")
+        Dim e2 As Integer = AddEmployee("高橋次郎", "ﾀｶﾊｼｼﾞﾛｳ")
         EnterSalary(6, e, 300000)
+        EnterSalary(6, e2, 5100000)
         EnterBonus(1, e, 600000)
         AdjustYearEnd(e)
-        Return e
-    End Function
+        AdjustYearEnd(e2)
+    End Sub
 
     ''' <summary>Starts the program, picks the slip kind and the employee range first to last.</summary>
     Private Function Choose(ByVal kind As String, Optional ByVal last As Integer = 1) As Zenmevo.frmgensenhyou
@@ -57,9 +62,6 @@ Public Class SlipTests
     <Fact>
     Public Sub WritesTheNationalAndLocalTaxCsv()
         MakeYear()
-        Dim e2 As Integer = AddEmployee("高橋次郎", "ﾀｶﾊｼｼﾞﾛｳ")
-        EnterSalary(6, e2, 5100000)
-        AdjustYearEnd(e2)
         Dim f = Choose("senbtn6", 2)
         Click(f, "Button3")
         Click(f, "senbtn7")

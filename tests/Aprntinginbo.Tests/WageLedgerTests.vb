@@ -1,0 +1,61 @@
+Imports System.Drawing.Printing
+Imports Xunit
+
+''' <summary>012 Aprntinginbo: the wage ledger, one landscape page per employee with the year's months and bonuses.</summary>
+Public Class WageLedgerTests
+    ''' <summary>Two employees: 社員1 paid in April and May and a summer bonus, 社員2 paid in April.</summary>
+    Private Function OpenLedger() As Aprntinginbo.frmtinginbo
+        NewWorkFolder()
+        RegisterCompany()
+        Dim a As Integer = AddEmployee("社員1", "ｼｬｲﾝ")
+        Dim b As Integer = AddEmployee("社員2", "ｼｬｲﾝ")
+        EnterSalary(4, a, 250000)
+        EnterSalary(5, a, 260000)
+        EnterSalary(4, b, 230000)
+        EnterBonus(1, a, 400000)
+        Dim f As New Aprntinginbo.frmtinginbo()
+        f.Show()
+        Application.DoEvents()
+        Fill(f, "Textex2", "1")
+        Assert.Equal("2.社員2", Ctl(f, "lblnamae2").Text.Trim())
+        Fill(f, "Textex3", "2")
+        Ctl(f, "Button1").Focus()
+        Application.DoEvents()
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub PrintsAPagePerEmployeeWithMonthsAndBonuses()
+        Dim f = OpenLedger()
+        Dim since = DateTime.Now
+        Answer(DialogResult.OK)
+        Click(f, "Button1")
+        Dim pdf = PrintedSince(since).Single()
+        Dim pages = PdfText(pdf).Split(ChrW(12))
+        Assert.Equal(2, PdfPages(pdf))
+        Assert.Contains("賃金台帳", pages(0).Replace(" ", ""))
+        Assert.Contains("社員1", pages(0))
+        Assert.Contains("250,000", pages(0))
+        Assert.Contains("260,000", pages(0))
+        Assert.Contains("400,000", pages(0))
+        Assert.Contains("社員2", pages(1))
+        Assert.Contains("230,000", pages(1))
+        Assert.DoesNotContain("400,000", pages(1))
+        Click(f, "Button2")
+        Assert.True(f.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub PreviewShowsTheSamePages()
+        Dim f = OpenLedger()
+        Dim doc = DirectCast(f.GetType().GetProperty("CsmDocument1", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), PrintDocument)
+        Dim printed As New List(Of String)
+        AddHandler doc.PrintPage, Sub(s, e) printed.Add(Trim(kojindata.shanamae))
+        Dim since = DateTime.Now
+        Answer(DialogResult.Cancel)
+        Click(f, "Button3")
+        Assert.Equal({"社員1", "社員2"}, printed)
+        Assert.IsType(Of PreviewPrintController)(doc.PrintController)
+        Assert.Empty(PrintedSince(since).Where(Function(p) False))
+    End Sub
+End Class

@@ -1,0 +1,37 @@
+Imports Xunit
+
+''' <summary>015 Bkyuprniti: the month's salary list, seven employees a landscape page, with a totals column.</summary>
+Public Class SalaryListTests
+    <Fact>
+    Public Sub PrintsSevenAPageAndTotals()
+        NewWorkFolder()
+        RegisterCompany()
+        For i As Integer = 1 To 8
+            EnterSalary(4, AddEmployee("社員" & i, "ｼｬｲﾝ"), 300000)
+        Next
+        Dim f As New Bkyuprniti.frmitipr()
+        f.Show()
+        Application.DoEvents()
+        Fill(f, "Textex1", "4")
+        Fill(f, "Textex2", "1")
+        Assert.Equal("8.社員8", Ctl(f, "lblnamae8").Text.Trim())
+        Assert.Equal("2ページ", Ctl(f, "Label12").Text.Trim())
+        Fill(f, "Textex3", "2")
+        Ctl(f, "Button1").Focus()
+        Application.DoEvents()
+        Dim since = DateTime.Now
+        Answer(DialogResult.OK)
+        Click(f, "Button1")
+        Dim pdf = PrintedSince(since).Single()
+        Dim pages = PdfText(pdf).Split(ChrW(12))
+        Assert.Equal(2, PdfPages(pdf))
+        Assert.Contains("給料明細一覧表", pages(0).Replace(" ", ""))
+        Assert.Contains("社員7", pages(0))
+        Assert.DoesNotContain("社員8", pages(0))
+        Assert.Contains("社員8", pages(1))
+        Assert.Contains("合計", pages(1).Replace(" ", "").Replace("　", ""))
+        Assert.Contains("2,400,000", pages(1))
+        Click(f, "Button2")
+        Assert.True(f.IsDisposed)
+    End Sub
+End Class

@@ -1,0 +1,40 @@
+Imports Xunit
+
+''' <summary>009 Bprnkyumei: the month's payslips, two a page, for the employees with a saved record.</summary>
+Public Class PayslipPrintTests
+    <Fact>
+    Public Sub PrintsTwoSlipsAPageWithRates()
+        NewWorkFolder()
+        RegisterCompany()
+        For i As Integer = 1 To 3
+            EnterSalary(4, AddEmployee("社員" & i, "ｼｬｲﾝ"), 250000)
+        Next
+        AddEmployee("未入力", "ﾐﾆｭｳﾘｮｸ")
+        Dim f As New Bprnkyumei.frmmeipr()
+        f.Show()
+        Application.DoEvents()
+        Fill(f, "Textex1", "4")
+        Fill(f, "Textex2", "1")
+        ' Only the three employees with a saved April record are listed.
+        Assert.Equal("3.社員3", Ctl(f, "lblnamae3").Text.Trim())
+        Assert.Equal("", Ctl(f, "lblnamae4").Text)
+        Fill(f, "Textex3", "3")
+        Ctl(f, "Button1").Focus()
+        Application.DoEvents()
+        Dim since = DateTime.Now
+        Answer(DialogResult.OK)
+        Click(f, "Button1")
+        Dim pdf = PrintedSince(since).Single()
+        Dim pages = PdfText(pdf).Split(ChrW(12))
+        Assert.Equal(2, PdfPages(pdf))
+        Assert.Contains("社員1", pages(0))
+        Assert.Contains("社員2", pages(0))
+        Assert.Contains("社員3", pages(1))
+        Assert.Contains("給料明細書", pages(1).Replace(" ", ""))
+        Assert.Contains("250,000", pages(1))
+        Assert.Contains("勤務日数", pages(1))
+        Assert.Contains("健康保険料率", pages(1))
+        Click(f, "Button2")
+        Assert.True(f.IsDisposed)
+    End Sub
+End Class

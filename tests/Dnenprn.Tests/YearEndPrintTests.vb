@@ -1,0 +1,98 @@
+Imports Xunit
+
+''' <summary>007 Dnenprn: the year-end adjustment prints (list, calculation sheets, next year's resident tax).</summary>
+Public Class YearEndPrintTests
+    ''' <summary>
+    ''' 18 employees: 山田太郎 (salary and bonus) and 佐藤花子 (salary) adjusted, the others not.
+    ''' Returns frmnenprn open with the range 1 to 18 chosen.
+    ''' </summary>
+    Private Function Open() As Dnenprn.frmnenprn
+        NewWorkFolder()
+        RegisterCompany()
+        Dim yamada As Integer = AddEmployee("山田太郎", "ﾔﾏﾀﾞﾀﾛｳ")
+        Dim sato As Integer = AddEmployee("佐藤花子", "ｻﾄｳﾊﾅｺ")
+        For i As Integer = 3 To 18
+            AddEmployee(Worker(i), "ｼｬｲﾝ")
+        Next
+        EnterSalary(4, yamada, 300000)
+        EnterSalary(4, sato, 250000)
+        EnterBonus(1, yamada, 500000)
+        AdjustYearEnd(yamada)
+        AdjustYearEnd(sato)
+        Dim f As New Dnenprn.frmnenprn()
+        f.Show()
+        Application.DoEvents()
+        Fill(f, "Textex2", "1")
+        Fill(f, "Textex3", "18")
+        Return f
+    End Function
+
+    ''' <summary>The name of employee i (no digits: the PDF text of digits is not reliable).</summary>
+    Private Function Worker(ByVal i As Integer) As String
+        Return "社員" & "アイウエオカキクケコサシスセソタチツテト".Substring(i - 1, 1)
+    End Function
+
+    ''' <summary>Prints with the button and returns the text of the PDF pages (other programs print to the same printer).</summary>
+    Private Function Print(ByVal f As Form, ByVal button As String, ByVal marker As String) As String()
+        Dim since As DateTime = DateTime.Now
+        Answer(DialogResult.OK)
+        Click(f, button)
+        For i As Integer = 1 To 60
+            Dim pdf As String = PrintedSince(since).LastOrDefault(Function(p) PdfText(p).Contains(marker))
+            If pdf IsNot Nothing Then Return PdfText(pdf).Split(ChrW(12)).Where(Function(pg) pg.Trim().Length > 0).ToArray()
+            Threading.Thread.Sleep(1000)
+        Next
+        Throw New Xunit.Sdk.XunitException("nothing printed with " & marker)
+    End Function
+
+    <Fact>
+    Public Sub ArrowKeysPageTheListAndTheListPrintsSeventeenAPageWithTotals()
+        Dim f As Form = Open()
+        Try
+            Ctl(f, "Textex2").Focus()
+            Application.DoEvents()
+            PressKey(f, "Textex2", Keys.Right)
+            Assert.StartsWith(" 11.", Ctl(f, "lblnamae1").Text)
+            PressKey(f, "Textex2", Keys.Left)
+            Assert.Contains("山田太郎", Ctl(f, "lblnamae1").Text)
+            Fill(f, "Textex2", "1")
+            Fill(f, "Textex3", "18")
+            Dim pages() As String = Print(f, "insatukakunin1", "年末調整一覧表")
+            Assert.Equal(2, pages.Length)
+            Assert.Contains("山田太郎", pages(0))
+            Assert.Contains(Worker(17), pages(0))
+            Assert.DoesNotContain(Worker(18), pages(0))
+            Assert.Contains(Worker(18), pages(1))
+            Assert.Matches("合\s*計", pages(1))
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CalculationSheetsOfTheAdjustedTwoAPage()
+        Dim f As Form = Open()
+        Try
+            Dim pages() As String = Print(f, "insatukakunin2", "年分年末調整計算書")
+            Assert.Single(pages)
+            Assert.Contains("山田太郎", pages(0))
+            Assert.Contains("佐藤花子", pages(0))
+            Assert.DoesNotContain(Worker(3), pages(0))
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub NextYearsResidentTaxSheetsOfTheAdjustedTwoAPage()
+        Dim f As Form = Open()
+        Try
+            Dim pages() As String = Print(f, "insatukakunin3", "住民税計算書")
+            Assert.Single(pages)
+            Assert.Contains("山田太郎", pages(0))
+            Assert.Contains("佐藤花子", pages(0))
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+End Class
