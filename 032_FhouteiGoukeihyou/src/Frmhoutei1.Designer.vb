@@ -820,7 +820,7 @@ Partial Class Frmhoutei1
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(140, 24)
         Me.Label29.TabIndex = 86
-        Me.Label29.Text = "源泉徴収税額"
+        Me.Label29.Text = "支払金額"
         Me.Label29.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'Label30
@@ -832,7 +832,7 @@ Partial Class Frmhoutei1
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(134, 24)
         Me.Label30.TabIndex = 87
-        Me.Label30.Text = "支払金額"
+        Me.Label30.Text = "源泉徴収税額"
         Me.Label30.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'Label35

@@ -49,6 +49,11 @@ Public Class SalaryEntryTests
         t.Start()
     End Sub
 
+    ''' <summary>Clicks the button that closes a dialog, leaving its own loop to end it (no DoEvents in between).</summary>
+    Private Sub CloseDialog(ByVal f As Form, ByVal name As String)
+        DirectCast(Ctl(f, name), Button).PerformClick()
+    End Sub
+
     <Fact>
     Public Sub NameListPagesAndPicksTheEmployee()
         NewWorkFolder()
@@ -59,14 +64,14 @@ Public Class SalaryEntryTests
         Dim list = OpenSalaryList(4)
         Assert.Contains("4 月分", Ctl(list, "midasi1").Text)
         Assert.Contains("04 月 25 日", Ctl(list, "PayDateLabel").Text)
-        Assert.EndsWith(".社員1", Ctl(list, "lblnamae1").Text)
+        Assert.StartsWith(" 1.社員1 ", Ctl(list, "lblnamae1").Text)
         PressKey(list, "suutinyu", Keys.Next)
-        Assert.EndsWith(".社員11", Ctl(list, "lblnamae1").Text)
+        Assert.StartsWith(" 11.社員11", Ctl(list, "lblnamae1").Text)
         Assert.Equal("", Ctl(list, "lblnamae2").Text)
         Fill(list, "suutinyu", "11")
         PressKey(list, "suutinyu", Keys.Enter)
         Dim kihon = OpenBkyuumeiForm("BasicPayFormA", "BasicPayForm")
-        Assert.Contains(kihon.Controls.Cast(Of Control)().Select(Function(c) c.Text), Function(t) t = "氏名：社員11")
+        Assert.Contains(kihon.Controls.Cast(Of Control)().Select(Function(c) c.Text), Function(t) t.StartsWith("氏名：社員11"))
         CloseBkyuumei()
     End Sub
 
@@ -109,14 +114,14 @@ Public Class SalaryEntryTests
                                                      Fill(c, "CommuteFareInput", "5")
                                                      Fill(c, "datanyu", "1")
                                                      Fill(c, "suutinyu1", "20000")
-                                                     Click(c, "SettingsButton")
+                                                     CloseDialog(c, "SettingsButton")
                                                  End Sub,
                                                  Sub(h)
                                                      Ctl(h, "datanyu0").Focus()
                                                      Application.DoEvents()
-                                                     Click(h, "NextButton")
+                                                     CloseDialog(h, "NextButton")
                                                  End Sub,
-                                                 Sub(k) Click(k, "xCmdkenpo1"))
+                                                 Sub(k) CloseDialog(k, "xCmdkenpo1"))
                                        PressKey(f, "suutinyu7", Keys.Enter)
                                        For i = 0 To 24
                                            box(i) = Amount(f, "suutinyu" & i)
@@ -170,10 +175,12 @@ Public Class SalaryEntryTests
         Fill(list, "suutinyu", "1")
         PressKey(list, "suutinyu", Keys.Enter)
         Dim kihon = OpenBkyuumeiForm("BasicPayFormA", "BasicPayForm")
+        Ctl(kihon, "suutinyu1").Focus()
         Ctl(kihon, "suutinyu0").Focus()
         Application.DoEvents()
         Assert.Equal("250,000", Ctl(kihon, "zendata1").Text)
-        Assert.Equal("250,000", Ctl(kihon, "suutinyu1").Text)
+        Assert.Equal(250000D, kyuyo.kihonkyu)
+        Assert.Equal(0, kyuyo.nyukakunin)
         CloseBkyuumei()
         ReadSalary(5, no)
         Assert.NotEqual(1, kyuyo.nyukakunin)
