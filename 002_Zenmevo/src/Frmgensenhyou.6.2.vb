@@ -446,7 +446,10 @@ pageend:
         shainbangou = shano1
         CsmDocument1.DefaultPageSettings.Landscape = True
         PrintPreviewDialog1.Document = CsmDocument1
+        ' The preview swaps in its own print controller (Mono keeps it); give the document its own back for 印刷.
+        Dim controller As PrintController = CsmDocument1.PrintController
         PrintPreviewDialog1.ShowDialog()
+        CsmDocument1.PrintController = controller
     End Sub
 
 
