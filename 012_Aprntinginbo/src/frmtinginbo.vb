@@ -627,6 +627,7 @@ Public Class frmtinginbo
 
             .setfont(sfont, 8, 0, 0, 0)
 
+            .setsuumoji(0, sdrawformat)
             .hyoujitext(22, y, datateigi.shomeishou(datateigi.dummytuki), mojishu, lm, tm, sfont, sdrawformat, 0, g)
             .setsuumoji(1, sdrawformat)
 
@@ -662,6 +663,7 @@ Public Class frmtinginbo
 
             msg = "H" & Mid(datateigi.shouyo.shikyuhi, 1, 2) & "." & Mid(datateigi.shouyo.shikyuhi, 3, 2) & "." & Mid(datateigi.shouyo.shikyuhi, 5, 2)
 
+            .setsuumoji(0, sdrawformat)
             .hyoujitext(x + 198 - 8, y + 4.5, msg, mojishu, lm, tm, sfont, sdrawformat, 0, g)
 
 
@@ -697,6 +699,7 @@ Public Class frmtinginbo
 
             .setfont(sfont, 8, 0, 0, 0)
 
+            .setsuumoji(0, sdrawformat)
             .hyoujitext(x, y, Trim(Str(datateigi.dummytuki)) & "月", mojishu, lm, tm, sfont, sdrawformat, 0, g)
 
             .setsuumoji(1, sdrawformat)
@@ -797,6 +800,7 @@ Public Class frmtinginbo
 
             msg = "H" & Mid(datateigi.kyuyo.shikyuhi, 1, 2) & "." & Mid(datateigi.kyuyo.shikyuhi, 3, 2) & "." & Mid(datateigi.kyuyo.shikyuhi, 5, 2)
 
+            .setsuumoji(0, sdrawformat)
             .hyoujitext(x + 234 - 12, y + 4.5, msg, mojishu, lm, tm, sfont, sdrawformat, 0, g)
 
 
@@ -901,13 +905,14 @@ Public Class frmtinginbo
             ' so the count reaches that value.
             If datateigi.shainbangou = datateigi.shano2 Then
                 e.HasMorePages = False
+                datateigi.shainbangou = datateigi.shano1 - 1
             Else
                 e.HasMorePages = True
             End If
 
             ' These counters live in datateigi and advance after each page. Button1 and Button3
-            ' reset them before every run, so a preview followed by a print starts again at
-            ' shano1.
+            ' reset them before every run, and after the last page shainbangou goes back to
+            ' shano1, so a preview that renders the pages again starts again at shano1.
             datateigi.page = datateigi.page + 1
             datateigi.shainbangou = datateigi.shainbangou + 1
 
