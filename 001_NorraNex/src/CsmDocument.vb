@@ -33,7 +33,7 @@ Public Class CsmDocument
         spen.DashStyle = CType(shu, Drawing2D.DashStyle)
     End Sub
 
-    '文字の揃え 0:左 1:右 2:中央
+    '数字の揃え 0:左 1:右 2:中央（hyoujinum が使う。文字は左揃え）
     Public Sub setsuumoji(ByVal a As Integer, ByRef sdrawformat As StringFormat)
         Select Case a
             Case 1
@@ -47,13 +47,16 @@ Public Class CsmDocument
 
     '横書きの文字
     Public Sub hyoujitext(ByVal x As Single, ByVal y As Single, ByVal moji As String, ByVal shu As Integer, ByVal lm As Single, ByVal tm As Single, ByVal sfont As Font, ByVal sdrawformat As StringFormat, ByVal sen As Single, ByRef g As Graphics)
-        moji_kaku(moji, sfont, lm + x, tm + y, sdrawformat, g)
+        Dim hidari As New StringFormat(sdrawformat)
+        hidari.Alignment = StringAlignment.Near
+        moji_kaku(moji, sfont, lm + x, tm + y, hidari, g)
     End Sub
 
     '縦書きの文字
     Public Sub hyoujitate(ByVal x As Single, ByVal y As Single, ByVal moji As String, ByVal shu As Integer, ByVal lm As Single, ByVal tm As Single, ByVal sfont As Font, ByVal sdrawformat As StringFormat, ByVal sen As Single, ByRef g As Graphics)
         Dim tate As New StringFormat(sdrawformat)
         tate.FormatFlags = tate.FormatFlags Or StringFormatFlags.DirectionVertical
+        tate.Alignment = StringAlignment.Near
         moji_kaku(moji, sfont, lm + x, tm + y, tate, g)
     End Sub
 

@@ -167,7 +167,6 @@ Public Class frmmeipr
             Next
 
             .setfont(sfont, 9, 0, 0, 0)
-            .setsuumoji(0, sdrawformat)
             Dim ss As Single = 0
             Dim ssy As Single = 0
             ' Fills the 5 x 5 caption grid row by row, from kyuyoteate(1) to kyuyoteate(25). For
@@ -290,7 +289,6 @@ Public Class frmmeipr
             .hyoujinum(190, 98 + row, kyuyo.shikyugaku, warifont, 12, lm, tm, sfont, sdrawformat, 0, g)
 
             .setfont(sfont, 9, 0, 0, 0)
-            .setsuumoji(0, sdrawformat)
             ' The attendance captions depend on shakyuku. For any value other than 1, 2 or 3 no
             ' captions are printed in this box.
             Select Case kojindata.shakyuku
@@ -341,7 +339,6 @@ Public Class frmmeipr
                     .hyoujitext(145, 121 + row, "", kuhi, lm, tm, sfont, sdrawformat, 0, g)
 
             End Select
-            .setsuumoji(1, sdrawformat)
 
             Dim inum As Int64 = kyuyo.kinmuhi
             .hyoujinum(35, 116 + row, inum, warifont, 3, lm, tm, sfont, sdrawformat, 0, g)

@@ -627,7 +627,6 @@ Public Class frmtinginbo
 
             .setfont(sfont, 8, 0, 0, 0)
 
-            .setsuumoji(0, sdrawformat)
             .hyoujitext(22, y, datateigi.shomeishou(datateigi.dummytuki), mojishu, lm, tm, sfont, sdrawformat, 0, g)
             .setsuumoji(1, sdrawformat)
 
@@ -663,7 +662,6 @@ Public Class frmtinginbo
 
             msg = "H" & Mid(datateigi.shouyo.shikyuhi, 1, 2) & "." & Mid(datateigi.shouyo.shikyuhi, 3, 2) & "." & Mid(datateigi.shouyo.shikyuhi, 5, 2)
 
-            .setsuumoji(0, sdrawformat)
             .hyoujitext(x + 198 - 8, y + 4.5, msg, mojishu, lm, tm, sfont, sdrawformat, 0, g)
 
 
@@ -699,7 +697,6 @@ Public Class frmtinginbo
 
             .setfont(sfont, 8, 0, 0, 0)
 
-            .setsuumoji(0, sdrawformat)
             .hyoujitext(x, y, Trim(Str(datateigi.dummytuki)) & "月", mojishu, lm, tm, sfont, sdrawformat, 0, g)
 
             .setsuumoji(1, sdrawformat)
@@ -800,7 +797,6 @@ Public Class frmtinginbo
 
             msg = "H" & Mid(datateigi.kyuyo.shikyuhi, 1, 2) & "." & Mid(datateigi.kyuyo.shikyuhi, 3, 2) & "." & Mid(datateigi.kyuyo.shikyuhi, 5, 2)
 
-            .setsuumoji(0, sdrawformat)
             .hyoujitext(x + 234 - 12, y + 4.5, msg, mojishu, lm, tm, sfont, sdrawformat, 0, g)
 
 

@@ -186,7 +186,6 @@ Public Class frmshomeiprn
 
         With CsmDocument1
             flag = 0
-            .setsuumoji(0, sdrawformat)
             .hyouRectangle(10, 10 + row, 200, 135 + row, flag, atutu, lm, tm, spen, sbrush, g)
             .hyouRectangle(20, 30 + row, 195, 90 + row, flag, atutu, lm, tm, spen, sbrush, g)
             For hyouji = 1 To 3
