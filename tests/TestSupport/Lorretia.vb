@@ -4,16 +4,17 @@ Public Module LorretiaSupport
     ''' <summary>
     ''' Enters and saves a bonus through 019's forms: bonus 1-4 paid on 令和7年6月30日, the employee
     ''' (by employee number) picked from the list, base amount = amount at rate 1, はい on the
-    ''' bonus slip screen. shouyo.k{bonus} then holds the employee's computed record.
+    ''' bonus slip screen. shouyo.k{bonus} then holds the employee's computed record. payDate, when
+    ''' given, is the pay date entered instead (its Reiwa year, month and day).
     ''' </summary>
-    Public Sub EnterBonus(ByVal bonus As Integer, ByVal employee As Integer, ByVal amount As Long)
+    Public Sub EnterBonus(ByVal bonus As Integer, ByVal employee As Integer, ByVal amount As Long, Optional ByVal payDate As Date = #6/30/2025#)
         Dim start As New Lorretia.frmshomidasi()
         start.Show()
         Application.DoEvents()
         Fill(start, "meisentaku", CStr(bonus))
-        Fill(start, "datanyu1", "7")
-        Fill(start, "datanyu2", "6")
-        Fill(start, "datanyu3", "30")
+        Fill(start, "datanyu1", CStr(payDate.Year - 2018))
+        Fill(start, "datanyu2", CStr(payDate.Month))
+        Fill(start, "datanyu3", CStr(payDate.Day))
         Ctl(start, "xCmdBtn1").Focus()
         Click(start, "xCmdBtn1")
         Dim list As Form = OpenLorretiaForm("frmnamae")
