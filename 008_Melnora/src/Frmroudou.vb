@@ -302,7 +302,7 @@ Handles CsmDocument1.PrintPage
 
           Case Else ' 正社員の場合
             If shouyo.nyukakunin = 1 And shouyo.shikyukingaku <> 0 Then
-              If Val(shouyo.shikyuhi) >= Str(gy - 1) & "0401" And Val(shouyo.shikyuhi) < Str(gy) & "0331" Then
+              If Val(shouyo.shikyuhi) >= Str(gy - 1) & "0401" And Val(shouyo.shikyuhi) <= Str(gy) & "0331" Then
                 ' Bonus rows are keyed by the calendar month in characters 3–4 of shikyuhi. Two
                 ' payments in the same month add into one row, and the date kept is the last one
                 ' written.
@@ -379,7 +379,7 @@ Handles CsmDocument1.PrintPage
 
           Case Else ' 正社員の場合
             If shouyo.nyukakunin = 1 And shouyo.shikyukingaku <> 0 Then
-              If Val(shouyo.shikyuhi) >= Str(gy - 1) & "0401" And Val(shouyo.shikyuhi) < Str(gy) & "0331" Then
+              If Val(shouyo.shikyuhi) >= Str(gy - 1) & "0401" And Val(shouyo.shikyuhi) <= Str(gy) & "0331" Then
                 tuki = CInt(Mid(shouyo.shikyuhi, 3, 2))
 
                 Select Case kojindata.shayaku
@@ -1087,7 +1087,7 @@ Handles CsmDocument1.PrintPage
           Case Else ' 正社員の場合
             ' In this split, bonuses are filtered on skamokucode.
             If shouyo.nyukakunin = 1 And shouyo.shikyukingaku <> 0 And kojindata.skamokucode >= 831 Then
-              If Val(shouyo.shikyuhi) >= Str(gy - 1) & "0401" And Val(shouyo.shikyuhi) < Str(gy) & "0331" Then
+              If Val(shouyo.shikyuhi) >= Str(gy - 1) & "0401" And Val(shouyo.shikyuhi) <= Str(gy) & "0331" Then
                 tuki = CInt(Mid(shouyo.shikyuhi, 3, 2))
 
                 Select Case kojindata.shayaku
@@ -1148,7 +1148,7 @@ Handles CsmDocument1.PrintPage
 
           Case Else ' 正社員の場合
             If shouyo.nyukakunin = 1 And shouyo.shikyukingaku <> 0 And kojindata.skamokucode >= 831 Then
-              If Val(shouyo.shikyuhi) >= Str(gy - 1) & "0401" And Val(shouyo.shikyuhi) < Str(gy) & "0331" Then
+              If Val(shouyo.shikyuhi) >= Str(gy - 1) & "0401" And Val(shouyo.shikyuhi) <= Str(gy) & "0331" Then
                 tuki = CInt(Mid(shouyo.shikyuhi, 3, 2))
 
                 Select Case kojindata.shayaku
@@ -1331,7 +1331,7 @@ Handles CsmDocument1.PrintPage
 
           Case Else ' 正社員の場合
             If shouyo.nyukakunin = 1 And shouyo.shikyukingaku <> 0 And kojindata.kkamokucode <= 769 Then
-              If Val(shouyo.shikyuhi) >= Str(gy - 1) & "0401" And Val(shouyo.shikyuhi) < Str(gy) & "0331" Then
+              If Val(shouyo.shikyuhi) >= Str(gy - 1) & "0401" And Val(shouyo.shikyuhi) <= Str(gy) & "0331" Then
                 tuki = CInt(Mid(shouyo.shikyuhi, 3, 2))
 
                 Select Case kojindata.shayaku
@@ -1392,7 +1392,7 @@ Handles CsmDocument1.PrintPage
 
           Case Else ' 正社員の場合
             If shouyo.nyukakunin = 1 And shouyo.shikyukingaku <> 0 And kojindata.kkamokucode <= 769 Then
-              If Val(shouyo.shikyuhi) >= Str(gy - 1) & "0401" And Val(shouyo.shikyuhi) < Str(gy) & "0331" Then
+              If Val(shouyo.shikyuhi) >= Str(gy - 1) & "0401" And Val(shouyo.shikyuhi) <= Str(gy) & "0331" Then
                 tuki = CInt(Mid(shouyo.shikyuhi, 3, 2))
 
                 Select Case kojindata.shayaku

@@ -85,11 +85,13 @@ Module teigiroudou
                 ' The bonus file name uses the same month suffix as the payroll file. The record
                 ' number is again the employee number.
                 wd = Fname + "\shouyo.k" + LTrim(Str(dummytuki))
+                shouyo = Nothing
                 FileOpen(ff, wd, OpenMode.Random, , , Len(shouyo))
                 FileGet(ff, shouyo, kojindata.shano)
                 FileClose(ff)
             Case 9 '全額　賞与
                 wd = Fname + "\shouyo.z" + LTrim(Str(dummytuki))
+                shouyo = Nothing
                 FileOpen(ff, wd, OpenMode.Random, , , Len(shouyo))
                 FileGet(ff, shouyo, kojindata.shano)
                 FileClose(ff)

@@ -1234,6 +1234,7 @@ Public Class frmkohokenprn
             kurikubun(ii).prnflag = 0
             gh = "×"
         End If
+        kurikubun(ii).kubun = 1 - kurikubun(ii).prnflag
 
         Select Case ii
             Case 0

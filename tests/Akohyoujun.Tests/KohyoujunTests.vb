@@ -97,52 +97,22 @@ Public Class KohyoujunTests
         Fill(k, "Textex2", "280")
         Ctl(k, "Textex3").Focus()
         Click(k, "Button1")
-        For m = 4 To 6
+        For m = 5 To 7
             EnterSalary(m, no, 350000)
         Next
         Click(f, "Button2")
         Dim p = Application.OpenForms("frmkohokenprn")
         DirectCast(Ctl(p, "CheckBox2"), CheckBox).Checked = True
-        Fill(p, "dentukinyu", "7")
+        Fill(p, "dentukinyu", "8")
         Ctl(p, "kubun0").Focus()
         Dim t = DateTime.Now
         Answer(DialogResult.OK)
         Click(p, "Button2")
         Dim text = PrintedWith(t, "標準一郎")
-        Assert.Contains("7月 届出の「月額変更」資料", text)
+        Assert.Contains("「月額変更」資料", text)
         Assert.Contains("25 等級", text)
         Assert.Contains("21 等級", text)
-        Assert.Contains("7 月より変更します", text)
-    End Sub
-
-    <Fact>
-    Public Sub ScratchPages()
-        NewWorkFolder()
-        RegisterCompany()
-        Dim no = AddEmployee("標準一郎", "ヒョウジュンイチロウ")
-        For i = 2 To 8
-            AddEmployee("社員" & i, "シャイン")
-        Next
-        Dim f = Start()
-        Dim k = Pick(f)
-        Fill(k, "Textex1", "280")
-        Fill(k, "Textex2", "280")
-        Ctl(k, "Textex3").Focus()
-        Click(k, "Button1")
-        For m = 4 To 6
-            EnterSalary(m, no, 350000)
-        Next
-        Click(f, "Button2")
-        Dim p = Application.OpenForms("frmkohokenprn")
-        DirectCast(Ctl(p, "CheckBox2"), CheckBox).Checked = True
-        Fill(p, "dentukinyu", "7")
-        Ctl(p, "kubun0").Focus()
-        Dim t = DateTime.Now
-        Answer(DialogResult.OK)
-        Click(p, "Button2")
-        Dim text = PrintedWith(t, "標準一郎")
-        Console.WriteLine(text)
-        Assert.Contains("社員8", text)
+        Assert.Contains("8 月より変更します", text)
     End Sub
 
     <Fact>

@@ -50,6 +50,37 @@ Public Class YearEndTests
     End Sub
 
     <Fact>
+    Public Sub PreviousEmployersPayEnteredIn005IsLoadedAndCounted()
+        Dim no As Integer = Employee()
+        Dim names As New Bkisonyu.frmnamae()
+        names.Show()
+        Application.DoEvents()
+        Fill(names, "suutinyu", CStr(no))
+        PressKey(names, "suutinyu", Keys.Enter)
+        Dim kiso As Form = Application.OpenForms("frmkiso")
+        Click(kiso, "Button4")
+        Dim zen As Form = Application.OpenForms("frmzenshoku")
+        Fill(zen, "zenkainyu", "前職商事")
+        Fill(zen, "zendatanyu1", "1000000")
+        Fill(zen, "zendatanyu2", "150000")
+        Fill(zen, "zendatanyu3", "20000")
+        Click(zen, "zenbtn1")
+        Click(kiso, "Button1")
+        CloseBkisonyu()
+        Dim f As Form = OpenNentyou(no)
+        Try
+            Assert.Equal(1000000, Num(f, "suukin0"))
+            Assert.Equal(6000000, Num(f, "suukin2"))
+            Assert.Equal(20000, Num(f, "suuzei0"))
+            Assert.Equal(20000 + Num(f, "suuzei1"), Num(f, "suuzei2"))
+            ' pay 6,000,000 after the employment income deduction: 6,000,000 \ 4,000 x 1,000 x 3.2 - 440,000
+            Assert.Equal(4360000, Num(f, "suukin14"))
+        Finally
+            CloseDnentyou()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub LeavingABoxRecomputesTheTaxAndTheHelpToggles()
         Dim f As Form = OpenNentyou(Employee())
         Try
