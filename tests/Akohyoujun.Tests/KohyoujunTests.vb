@@ -58,8 +58,8 @@ Public Class KohyoujunTests
         Assert.NotEqual(410000D, StoredHealth(no, 1))
     End Sub
 
-    <Fact>
-    Public Sub SanteiKisoPrintsTheNewGradesFromAprilToJunePay()
+    ''' <summary>One employee with standard amounts of 280 and three months' pay from firstMonth on; the print screen opened from the list.</summary>
+    Private Function PrintScreenAfterPay(ByVal firstMonth As Integer, ByVal pay As Long) As Form
         NewWorkFolder()
         RegisterCompany()
         Dim no = AddEmployee("標準一郎", "ヒョウジュンイチロウ")
@@ -69,11 +69,16 @@ Public Class KohyoujunTests
         Fill(k, "Textex2", "280")
         Ctl(k, "Textex3").Focus()
         Click(k, "Button1")
-        For m = 4 To 6
-            EnterSalary(m, no, 305000)
+        For m = firstMonth To firstMonth + 2
+            EnterSalary(m, no, pay)
         Next
         Click(f, "Button2")
-        Dim p = Application.OpenForms("frmkohokenprn")
+        Return Application.OpenForms("frmkohokenprn")
+    End Function
+
+    <Fact>
+    Public Sub SanteiKisoPrintsTheNewGradesFromAprilToJunePay()
+        Dim p = PrintScreenAfterPay(4, 305000)
         Assert.Equal("○", Ctl(p, "kubun0").Text)
         DirectCast(Ctl(p, "CheckBox1"), CheckBox).Checked = True
         Dim t = DateTime.Now
@@ -88,20 +93,7 @@ Public Class KohyoujunTests
 
     <Fact>
     Public Sub GetsugakuHenkoPrintsTheGradesFromTheThreeMonthsBeforeItsMonth()
-        NewWorkFolder()
-        RegisterCompany()
-        Dim no = AddEmployee("標準一郎", "ヒョウジュンイチロウ")
-        Dim f = Start()
-        Dim k = Pick(f)
-        Fill(k, "Textex1", "280")
-        Fill(k, "Textex2", "280")
-        Ctl(k, "Textex3").Focus()
-        Click(k, "Button1")
-        For m = 5 To 7
-            EnterSalary(m, no, 350000)
-        Next
-        Click(f, "Button2")
-        Dim p = Application.OpenForms("frmkohokenprn")
+        Dim p = PrintScreenAfterPay(5, 350000)
         DirectCast(Ctl(p, "CheckBox2"), CheckBox).Checked = True
         Fill(p, "dentukinyu", "8")
         Ctl(p, "kubun0").Focus()
