@@ -232,13 +232,13 @@ Public Class frmkyukuri
 
     End Sub
     ''' <summary>
-    ''' Overwrite path. It saves the data, then records Fname in 7kyuyo\databasho.txt. Write puts the
+    ''' Overwrite path. It saves the data, then records Fname in 7kyuyodatabasho.txt. Write puts the
     ''' string in quotes.
     ''' </summary>
     Private Sub Button50_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button50.Click
         Dim ffname As String = ""
         Call kakikomi()
-        ffname = HDdrv & "\Ginkyuyo\7kyuyo\databasho.txt"
+        ffname = HDdrv & "\Ginkyuyo\7kyuyodatabasho.txt"
         FileOpen(1, ffname, OpenMode.Output)
         Write(1, Fname)
         FileClose(1)

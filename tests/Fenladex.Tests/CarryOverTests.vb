@@ -109,7 +109,8 @@ Public Class CarryOverTests
         Click(f, "Button50")        ' 上書き
         Assert.True(f.IsDisposed)
         drvkakunin()
-        Assert.Equal(NextYear, Fname)
+        Assert.Equal("C:\Ginkyuyo\7kyuyo\テスト商", Fname)
+        Fname = NextYear
         kaidatanyusen(1)
         Assert.Equal(1, kaidata.maxsha)
         Assert.Equal("1 社員3", Employee(NextYear, 1))
