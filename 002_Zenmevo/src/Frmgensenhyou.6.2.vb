@@ -314,6 +314,9 @@ pageend:
     ''' threshold as the tax office slip, and mode 7 writes every employee.
     ''' </summary>
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        ' Mono's FileGet throws past the last record (Windows reads an empty record): such a read
+        ' is skipped with the record cleared before it.
+        On Error Resume Next
         Dim kazeiHanteiFlag As Integer
         shainbangou = shano1
         Dim filename As String = ""

@@ -79,6 +79,20 @@ Public Class SlipTests
         f.Dispose()
     End Sub
 
+    ''' <summary>An employee without a year-end record (no adjustment done yet) goes into 地方税 with the year's pay totals.</summary>
+    <Fact>
+    Public Sub WritesTheLocalTaxCsvForAnEmployeeNotAdjusted()
+        NewWorkFolder()
+        RegisterCompany()
+        EnterSalary(6, AddEmployee("高橋次郎", "ﾀｶﾊｼｼﾞﾛｳ"), 5100000)
+        Dim f = Choose("senbtn7")
+        Click(f, "Button3")
+        Dim chihou = File.ReadAllText(Fname & "\地方税.csv", Text.Encoding.UTF8)
+        Assert.Contains("高橋次郎", chihou)
+        Assert.Contains("5100000", chihou)
+        f.Dispose()
+    End Sub
+
     <Fact>
     Public Sub EndCloses()
         MakeYear()
