@@ -633,6 +633,7 @@ end1:
                 kin2 = kin2 + nentyoudata.tokuitushougai * 270000
                 kin2 = kin2 + nentyoudata.tokutokushougai * 400000
                 kin2 = kin2 + nentyoudata.tokudoutokushougai * 350000
+                kin2 = kin2 + nentyoudata.roujin * 480000
                 kin2 = kin2 + nentyoudata.douroujin * 100000
                 kin2 = kin2 + nentyoudata.rouitushougai * 270000
                 kin2 = kin2 + nentyoudata.routokushougai * 400000

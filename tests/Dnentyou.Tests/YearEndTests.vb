@@ -174,4 +174,19 @@ Public Class YearEndTests
             CloseDnentyou()
         End Try
     End Sub
+
+    <Fact>
+    Public Sub AnElderlyDependantLowersTheTaxableIncomeBy480000()
+        Dim f As Form = OpenNentyou(Employee())
+        Try
+            Fill(f, "Textex35", "0")
+            Fill(f, "Textex20", "0")
+            Dim before As Long = Num(f, "suukin13")
+            Fill(f, "Textex20", "1")
+            Fill(f, "Textex21", "0")
+            Assert.Equal(before - 480000, Num(f, "suukin13"))
+        Finally
+            CloseDnentyou()
+        End Try
+    End Sub
 End Class
