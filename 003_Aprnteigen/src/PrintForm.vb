@@ -40,6 +40,7 @@ Public Class PrintForm
         Dim shanamae As String
         Dim dummy As Int32
 
+        On Error Resume Next
         num = 0
         shanamae = ""
         fname = datateigi.Fname + "\kyuteigenzei.kyu"
@@ -53,6 +54,7 @@ Public Class PrintForm
             datateigi.kojindata.shano = datateigi.namae(dummy).shano
             datateigi.sentakushano = datateigi.namae(dummy).shano
             datateigi.kojindata.shanamae = datateigi.namae(dummy).shanamae
+            Gznyusen.Gzdatashoki(0)
             FileGet(1, Gznyusen.teigendata, datateigi.kojindata.shano)
             shanamae = Gznyusen.teigendata.shanamae
             num = Gznyusen.teigendata.genzeigaku
@@ -80,6 +82,7 @@ Public Class PrintForm
                 Gznyusen.tate = Gznyusen.tate + 1
                 datateigi.kojindata.shano = datateigi.namae(kaisu).shano
                 datateigi.kojindata.shanamae = datateigi.namae(kaisu).shanamae
+                Gznyusen.Gzdatashoki(1)
                 FileGet(2, Gznyusen.teigengaku, datateigi.kojindata.shano)
                 ' Records whose nyukakunin is not 1 leave their cell blank, but tate has already
                 ' advanced, so rows stay aligned with the employee rows.
@@ -115,6 +118,7 @@ Public Class PrintForm
                 Gznyusen.tate = Gznyusen.tate + 1
                 datateigi.kojindata.shano = datateigi.namae(kaisu).shano
                 datateigi.kojindata.shanamae = datateigi.namae(kaisu).shanamae
+                Gznyusen.Gzdatashoki(1)
                 FileGet(2, Gznyusen.teigengaku, datateigi.kojindata.shano)
                 If Gznyusen.teigengaku.nyukakunin = 1 Then
                     prnteigengaku(col, lm, ww, inpfont, strformat, P, sbrush, g)

@@ -23,11 +23,30 @@ Public Class TeigenListTests
         Dim since = DateTime.Now
         Answer(DialogResult.OK)
         Click(f, "insatukakunin1")
-        Dim text = PdfText(PrintedSince(since).Last())
+        Dim text = PrintedWith(since, "減税一郎")
         Assert.Contains("定額減税", text)
         Assert.Contains("減税一郎", text)
         Assert.Contains("鈴木花子", text)
         Assert.Contains("90,000", text)
+        f.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub PrintsTheNamesWhenNoReductionIsStored()
+        NewWorkFolder()
+        RegisterCompany()
+        AddEmployee("無減太郎", "ﾑｹﾞﾝﾀﾛｳ")
+        AddEmployee("鈴木花子", "ｽｽﾞｷﾊﾅｺ")
+        AddEmployee("佐藤次郎", "ｻﾄｳｼﾞﾛｳ")
+        Dim f As New Aprnteigen.PrintForm()
+        f.Show()
+        Application.DoEvents()
+        Dim since = DateTime.Now
+        Answer(DialogResult.OK)
+        Click(f, "insatukakunin1")
+        Dim text = PrintedWith(since, "無減太郎")
+        Assert.Contains("鈴木花子", text)
+        Assert.Contains("佐藤次郎", text)
         f.Dispose()
     End Sub
 End Class
