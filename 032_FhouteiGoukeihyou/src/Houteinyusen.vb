@@ -120,6 +120,7 @@ Public Module Houteinyusen
                 d = 13
                 For i = 1 To 12
                     For j = 1 To 4
+                        Call Datashoki(2)
                         f = FreeFile()
                         S1 = Fname & "\shouyo.k" & Trim(Str(j))
                         FileOpen(f, S1, OpenMode.Random, , , Len(shouyo))

@@ -48,6 +48,27 @@ Public Class HouteiTests
     End Sub
 
     <Fact>
+    Public Sub ABonusInTheThirdFileCountsOnce()
+        NewWorkFolder()
+        RegisterCompany()
+        Dim no = AddEmployee("法定太郎", "ホウテイタロウ")
+        EnterSalary(5, no, 300000)
+        EnterBonus(3, no, 500000)
+        kojindata.shano = no
+        dummytuki = 5
+        nyusen.datanyusen(9)
+        dummytuki = 3
+        nyusen.datanyusen(19)
+        Dim pay As Decimal = kyuyo.kazei + shouyo.sougaku, tax As Decimal = kyuyo.gensen + shouyo.gensen
+        Assert.True(shouyo.sougaku = 500000 And shouyo.gensen > 0)
+        Dim f = Open()
+        Assert.Equal("1", Ctl(f, "Textex6").Text)
+        Assert.Equal(pay, CDec(Ctl(f, "Textex8").Text))
+        Assert.Equal(tax, CDec(Ctl(f, "Textex9").Text))
+        f.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub SaveWritesTheHeaderAndReadBringsItBack()
         NewWorkFolder()
         RegisterCompany()
