@@ -63,6 +63,27 @@ Public Class BonusEntryTests
     End Sub
 
     <Fact>
+    Public Sub HeiseiBornEmployeePaysInsuranceOnTheBonus()
+        NewWorkFolder()
+        RegisterCompany()
+        Dim e As Integer = AddEmployee("鈴木花子", "ｽｽﾞｷﾊﾅｺ")
+        Dim names As New Bkisonyu.frmnamae()
+        names.Show()
+        Application.DoEvents()
+        Fill(names, "suutinyu", CStr(e))
+        PressKey(names, "suutinyu", Keys.Enter)
+        Dim kiso As Form = Application.OpenForms("frmkiso")
+        Fill(kiso, "datanyu5", "4")
+        Fill(kiso, "datanyu6", "050415")
+        Click(kiso, "Button1")
+        CloseBkisonyu()
+        EnterBonus(1, e, 375000)
+        Dim s = Saved(1, e)
+        Assert.Equal(34312D, s.kousei)
+        Assert.Equal(18712D, s.kenpo)
+    End Sub
+
+    <Fact>
     Public Sub NoAndCancelLeaveItUnsaved()
         NewWorkFolder()
         RegisterCompany()
