@@ -69,6 +69,14 @@ Public Class frmnenprn
         datateigi.drvkakunin()
 
         datateigi.kaidatanyusen(1)
+        ' nen values of 31 and above are reduced by 30 before display; lower values are used as
+        ' stored. A nen of "33" gives keisannen " 3", with the leading space Str adds, while "5"
+        ' stays "5".
+        If Val(kaidata.nen) >= 31 Then
+            keisannen = Str(Val(kaidata.nen) - 30)
+        Else
+            keisannen = kaidata.nen
+        End If
         nyusen.datanyusen(6)
         namaeno = 1
         Label7.Text = "令和" & datateigi.keisannen & "年"
@@ -1230,7 +1238,7 @@ Public Class frmnenprn
             .hyoujinum(110, 22 + (row * 10), datateigi.goukeinentyoudata.tyou_mae_kyukoujogo, hyoumoji, 12, lm, tm, sfont, sdrawformat, 0.0, g)
             .hyoujinum(110, 26 + (row * 10), datateigi.goukeinentyoudata.kyu_tyou_koujo, hyoumoji, 12, lm, tm, sfont, sdrawformat, 0.0, g)
             .hyoujinum(130, 22 + (row * 10), datateigi.goukeinentyoudata.kyukoujogo, hyoumoji, 12, lm, tm, sfont, sdrawformat, 0.0, g)
-            .hyoujinum(130, 26 + (row * 10), datateigi.goukeinentyoudata.kyushaho + datateigi.goukeinentyoudata.sinkokushaho, hyoumoji, 12, lm, tm, sfont, sdrawformat, 0.0, g)
+            .hyoujinum(130, 26 + (row * 10), datateigi.goukeinentyoudata.kyushaho + datateigi.goukeinentyoudata.sinkokushaho + datateigi.goukeinentyoudata.shoukibo, hyoumoji, 12, lm, tm, sfont, sdrawformat, 0.0, g)
             .hyoujinum(150, 22 + (row * 10), datateigi.goukeinentyoudata.seimeikoujo, hyoumoji, 12, lm, tm, sfont, sdrawformat, 0.0, g)
             .hyoujinum(150, 26 + (row * 10), datateigi.goukeinentyoudata.sontankikoujo + datateigi.goukeinentyoudata.sontyoukikoujo, hyoumoji, 12, lm, tm, sfont, sdrawformat, 0.0, g)
 
@@ -1340,17 +1348,6 @@ Public Class frmnenprn
         Me.Height = goheight
         Me.Width = gowidth
         kakudai(Me, maewidth, maeheight, gowidth, goheight, 0)
-
-        ' nen values of 31 and above are reduced by 30 before display; lower values are used as
-        ' stored. A nen of "33" gives keisannen " 3", with the leading space Str adds, while "5"
-        ' stays "5".
-        If Val(kaidata.nen) >= 31 Then
-            keisannen = Str(Val(kaidata.nen) - 30)
-        Else
-            keisannen = kaidata.nen
-        End If
-
-        Label7.Text = "令和" & keisannen & "年"
 
     End Sub
 

@@ -3,7 +3,7 @@ Imports Xunit
 ''' <summary>007 Dnenprn: the year-end adjustment prints (list, calculation sheets, next year's resident tax).</summary>
 Public Class YearEndPrintTests
     ''' <summary>
-    ''' 18 employees: 山田太郎 (salary and bonus) and 佐藤花子 (salary) adjusted, the others not.
+    ''' 18 employees: 山田太郎 (salary and bonus, 200,000 小規模共済等掛金) and 佐藤花子 (salary) adjusted, the others not.
     ''' Returns frmnenprn open with the range 1 to 18 chosen.
     ''' </summary>
     Private Function Open() As Dnenprn.frmnenprn
@@ -17,8 +17,14 @@ Public Class YearEndPrintTests
         EnterSalary(4, yamada, 300000)
         EnterSalary(4, sato, 250000)
         EnterBonus(1, yamada, 500000)
-        AdjustYearEnd(yamada)
+        Dim nen As Form = OpenNentyou(yamada)
+        Fill(nen, "Textex2", "200000")
+        Ctl(nen, "Textex35").Focus()
+        Ctl(nen, "kakunin1").Focus()
+        Click(nen, "kakunin1")
+        CloseDnentyou()
         AdjustYearEnd(sato)
+        datateigi.datashoki(0) ' no company in memory, as when Dnenprn starts
         Dim f As New Dnenprn.frmnenprn()
         f.Show()
         Application.DoEvents()
@@ -64,6 +70,9 @@ Public Class YearEndPrintTests
             Assert.DoesNotContain(Worker(18), pages(0))
             Assert.Contains(Worker(18), pages(1))
             Assert.Matches("合\s*計", pages(1))
+            Assert.Matches("令和\s*7\s*年分", pages(0))
+            ' 社会保険料控除額 of the totals row: 山田太郎 275,500 (with the 小規模) + 佐藤花子 1,500
+            Assert.Contains("277,000", pages(1))
         Finally
             f.Dispose()
         End Try
@@ -89,6 +98,7 @@ Public Class YearEndPrintTests
         Try
             Dim pages() As String = Print(f, "insatukakunin3", "住民税計算書")
             Assert.Single(pages)
+            Assert.Matches("令和\s*8\s*年分", pages(0))
             Assert.Contains("山田太郎", pages(0))
             Assert.Contains("佐藤花子", pages(0))
         Finally
