@@ -418,6 +418,11 @@ Partial Public Class VoucherPrintForm
         ' instead of adding to them.
         datateigi.karitoutal = 0
         datateigi.kasitoutal = 0
+        ' Rows left from the bonus chosen before are cleared first.
+        For i = 0 To 10
+            kariokikae(0, i, 0, 0, "")
+            kasiokikae(0, i, 0, 0, "")
+        Next
         '1番目は給与領域をコピー
 
         syoz = 0

@@ -490,7 +490,6 @@ Partial Public Class frmprnden
         gajib1.Dispose()
         hogoka10.Dispose()
         fontb.Dispose()
-        ququ.Dispose()
     End Sub
 
     ''' <summary>

@@ -29,12 +29,17 @@ Public Class VoucherTests
         Dim since = DateTime.Now
         Answer(DialogResult.OK)
         Click(f, "Button1")
-        Dim pdfs = PrintedSince(since)
-        Assert.Single(pdfs)
-        Dim text = PdfText(pdfs(0))
+        Dim text = PrintedWith(since, "月分 給 料 伝 票")
         Assert.Contains("月分 給 料 伝 票", text)
         Assert.Contains("給与手当", text)
         Assert.Contains("商号：株式会社テスト商事", text)
+        ' A second print in the same window is written too.
+        Fill(f, "hinyu", "29")
+        Ctl(f, "Button1").Focus()
+        since = DateTime.Now
+        Answer(DialogResult.OK)
+        Click(f, "Button1")
+        Assert.Contains("月分 給 料 伝 票", PrintedWith(since, "4月 29日"))
         Click(f, "Button2")
         Assert.True(f.IsDisposed)
     End Sub

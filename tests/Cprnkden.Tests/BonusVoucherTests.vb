@@ -26,11 +26,17 @@ Public Class BonusVoucherTests
         Dim since = DateTime.Now
         Answer(DialogResult.OK)
         Click(f, "Button1")
-        Dim text = PdfText(PrintedSince(since).Single())
+        Dim text = PrintedWith(since, "夏期賞与 伝 票")
         Assert.Contains("夏期賞与", text)
         Assert.Contains("1,000,000", text)
         Assert.Contains("852,600", text)
         Assert.Contains("健康保険料", text)
+        ' Choosing next a bonus with no data leaves none of the first one's rows on the form.
+        Fill(f, "meisentaku", "2")
+        Ctl(f, "Button1").Focus()
+        Application.DoEvents()
+        Assert.Equal("", Ctl(f, "karicode0").Text)
+        Assert.Equal("", Ctl(f, "kasicode0").Text)
         Click(f, "Button2")
         Assert.True(f.IsDisposed)
     End Sub
