@@ -203,6 +203,8 @@ Public Class frmtinginbo
 
         CsmDocument1.DefaultPageSettings.Landscape = True
         PrintDialog1.Document = CsmDocument1
+        ' The print dialog wraps the document's print controller in its own (Mono keeps it); give the document its own back for プレビュー.
+        Dim controller As System.Drawing.Printing.PrintController = CsmDocument1.PrintController
         Dim result As DialogResult = PrintDialog1.ShowDialog()
         If result = DialogResult.OK Then
             Dim pname As String = PrintDialog1.PrinterSettings.PrinterName
@@ -210,6 +212,7 @@ Public Class frmtinginbo
             ' CsmDocument1's own printer settings.
             CsmDocument1.PrinterSettings.PrinterName = pname
             CsmDocument1.Print()
+            CsmDocument1.PrintController = controller
         End If
 
         Button2.Focus()
@@ -931,7 +934,10 @@ Public Class frmtinginbo
 
         CsmDocument1.DefaultPageSettings.Landscape = True
         PrintPreviewDialog1.Document = CsmDocument1
+        ' The preview swaps in its own print controller (Mono keeps it); give the document its own back for 印刷.
+        Dim controller As System.Drawing.Printing.PrintController = CsmDocument1.PrintController
         PrintPreviewDialog1.ShowDialog()
+        CsmDocument1.PrintController = controller
 
 
     End Sub

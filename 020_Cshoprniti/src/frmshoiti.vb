@@ -58,7 +58,6 @@ Public Class frmshoiti
         If keisantuki = 0 Then
             keisantuki = 1
         End If
-        shomei.Text = shomeishou(keisantuki)
         ' Only bonus types 1 to 4 load the name list; anything else beeps and falls back to 1.
         If Val(meisentaku.Value) >= 1 And Val(meisentaku.Value) <= 4 Then
             keisantuki = Val(meisentaku.Value)
@@ -72,6 +71,7 @@ Public Class frmshoiti
             Beep()
             keisantuki = 1
         End If
+        shomei.Text = shomeishou(keisantuki)
         ' With no employees there is no page range to enter, so focus jumps to the exit button.
         If namaemax <= 0 Then
             Button2.Focus()

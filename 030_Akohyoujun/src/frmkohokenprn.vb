@@ -691,7 +691,10 @@ Public Class frmkohokenprn
 
         PrintPreviewDialog1.Document = CsmDocument1
 
+        ' The preview swaps in its own print controller (Mono keeps it); give the document its own back for 印刷.
+        Dim controller As PrintController = CsmDocument1.PrintController
         PrintPreviewDialog1.ShowDialog()
+        CsmDocument1.PrintController = controller
     End Sub
 
     Private Sub CsmDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles CsmDocument1.PrintPage

@@ -57,4 +57,35 @@ Public Class WageLedgerTests
         Assert.NotEmpty(printed)
         Assert.Equal(Enumerable.Repeat({"社員1", "社員2"}, printed.Count \ 2).SelectMany(Function(p) p), printed)
     End Sub
+
+    <Fact>
+    Public Sub PrintsAfterPreview()
+        Dim f = OpenLedger()
+        Answer(DialogResult.Cancel)
+        Click(f, "Button3")
+        Dim since = DateTime.Now
+        Answer(DialogResult.OK)
+        Click(f, "Button1")
+        Assert.Contains("260,000", PrintedWith(since, "社員1"))
+    End Sub
+
+    <Fact>
+    Public Sub PreviewAfterPrintDrawsOnScreen()
+        Dim f = OpenLedger()
+        ' OK pressed on the print dialog itself, as a person does (Answer only closes it): Mono's dialog wraps the document's controller then.
+        Dim t As New Timer With {.Interval = 150}
+        AddHandler t.Tick, Sub()
+                               Dim d = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Modal)
+                               If d IsNot Nothing Then t.Stop() : DirectCast(d.AcceptButton, Button).PerformClick()
+                           End Sub
+        t.Start()
+        Click(f, "Button1")
+        Dim doc = DirectCast(f.GetType().GetProperty("CsmDocument1", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), PrintDocument)
+        Dim previewed As New List(Of Boolean)
+        AddHandler doc.PrintPage, Sub(s, e) previewed.Add(doc.PrintController.IsPreview)
+        Answer(DialogResult.Cancel)
+        Click(f, "Button3")
+        Assert.NotEmpty(previewed)
+        Assert.DoesNotContain(False, previewed)
+    End Sub
 End Class

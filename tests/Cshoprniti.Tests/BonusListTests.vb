@@ -65,4 +65,19 @@ Public Class BonusListTests
         Assert.Contains("社員8", PdfText(pdf))
         Assert.DoesNotContain("社員2", PdfText(pdf))
     End Sub
+
+    ''' <summary>Only bonus numbers 1 to 4 exist: 5 beeps and falls back to 1.</summary>
+    <Fact>
+    Public Sub NumberFiveFallsBackToOne()
+        NewWorkFolder()
+        RegisterCompany()
+        Dim f As New Cshoprniti.frmshoiti()
+        f.Show()
+        Application.DoEvents()
+        Fill(f, "meisentaku", "5")
+        Fill(f, "suutinyu1", "1")
+        Assert.Equal(1, keisantuki)
+        Assert.Equal(shomeishou(1), Ctl(f, "shomei").Text)
+        f.Dispose()
+    End Sub
 End Class
