@@ -22,7 +22,7 @@ Public Module RatesServer
 
     ''' <summary>Serves the folder on the port from a background thread (for tests); returns the listener to Stop.</summary>
     Public Function Start(Optional ByVal port As Integer = DefaultPort, Optional ByVal folder As String = Nothing) As TcpListener
-        If folder Is Nothing Then folder = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "rates")
+        If folder Is Nothing Then folder = Path.Combine(Path.GetDirectoryName(GetType(RatesServer).Assembly.Location), "rates")
         Dim l As TcpListener = Listen(port)
         Dim t As New Thread(Sub() Serve(l, folder)) With {.IsBackground = True}
         t.Start()

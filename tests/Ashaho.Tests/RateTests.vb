@@ -52,6 +52,8 @@ Public Class RateTests
         NewWorkFolder()
         RegisterCompany()
         Dim server = RatesServer.RatesServer.Start()
+        ' The proxy that Ashaho.exe.config (028_Ashaho/src/App.config) gives the program: the stand-in on this machine.
+        Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://localhost:8780")
         Try
             Dim f = Open()
             Answer(DialogResult.OK)

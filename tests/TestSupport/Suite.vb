@@ -10,7 +10,7 @@ Public Module Suite
         Dim d As String = Path.Combine(Path.GetTempPath(), "suite-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(d)
         For Each pattern As String In {"*.csv", "*.bmp"}
-            For Each f As String In Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory, pattern)
+            For Each f As String In Directory.GetFiles(Path.GetDirectoryName(GetType(Suite).Assembly.Location), pattern)
                 File.Copy(f, Path.Combine(d, Path.GetFileName(f)))
             Next
         Next
