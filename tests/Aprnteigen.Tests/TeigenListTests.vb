@@ -2,6 +2,19 @@ Imports Xunit
 
 ''' <summary>003 Aprnteigen: the 定額減税 list (kyuteigenzei.kyu, gztukikyuyogenzei.tN, gzshouyogenzei.kN).</summary>
 Public Class TeigenListTests
+    ''' <summary>Prints the list (定額減税の一覧表の印刷): the text of the PDF that holds the marker.</summary>
+    Private Function PrintList(ByVal marker As String) As String
+        Dim f As New Aprnteigen.PrintForm()
+        f.Show()
+        Application.DoEvents()
+        Dim since = DateTime.Now
+        Answer(DialogResult.OK)
+        Click(f, "insatukakunin1")
+        Dim text = PrintedWith(since, marker)
+        f.Dispose()
+        Return text
+    End Function
+
     <Fact>
     Public Sub PrintsOneRowPerEmployee()
         NewWorkFolder()
@@ -17,18 +30,11 @@ Public Class TeigenListTests
         Lorretia.Gznyusen.teigendata.kazu = 3
         Lorretia.Gznyusen.teigendata.genzeigaku = 90000
         Lorretia.Gznyusen.Gzdatanyusen(3)
-        Dim f As New Aprnteigen.PrintForm()
-        f.Show()
-        Application.DoEvents()
-        Dim since = DateTime.Now
-        Answer(DialogResult.OK)
-        Click(f, "insatukakunin1")
-        Dim text = PrintedWith(since, "減税一郎")
+        Dim text = PrintList("減税一郎")
         Assert.Contains("定額減税", text)
         Assert.Contains("減税一郎", text)
         Assert.Contains("鈴木花子", text)
         Assert.Contains("90,000", text)
-        f.Dispose()
     End Sub
 
     <Fact>
@@ -38,15 +44,8 @@ Public Class TeigenListTests
         AddEmployee("無減太郎", "ﾑｹﾞﾝﾀﾛｳ")
         AddEmployee("鈴木花子", "ｽｽﾞｷﾊﾅｺ")
         AddEmployee("佐藤次郎", "ｻﾄｳｼﾞﾛｳ")
-        Dim f As New Aprnteigen.PrintForm()
-        f.Show()
-        Application.DoEvents()
-        Dim since = DateTime.Now
-        Answer(DialogResult.OK)
-        Click(f, "insatukakunin1")
-        Dim text = PrintedWith(since, "無減太郎")
+        Dim text = PrintList("無減太郎")
         Assert.Contains("鈴木花子", text)
         Assert.Contains("佐藤次郎", text)
-        f.Dispose()
     End Sub
 End Class

@@ -9,14 +9,6 @@ Public Class EmployeeEntryTests
         Return f
     End Function
 
-    ''' <summary>The list, the number typed and Enter: the entry screen it opens.</summary>
-    Private Function OpenEmployee(ByVal no As Integer) As Form
-        Dim f = OpenList()
-        Fill(f, "suutinyu", CStr(no))
-        PressKey(f, "suutinyu", Keys.Enter)
-        Return Application.OpenForms("frmkiso")
-    End Function
-
     Private Sub ReadEmployee(ByVal no As Integer)
         kaidatanyusen(1)
         sentakushano = no

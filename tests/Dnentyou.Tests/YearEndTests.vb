@@ -52,12 +52,7 @@ Public Class YearEndTests
     <Fact>
     Public Sub PreviousEmployersPayEnteredIn005IsLoadedAndCounted()
         Dim no As Integer = Employee()
-        Dim names As New Bkisonyu.frmnamae()
-        names.Show()
-        Application.DoEvents()
-        Fill(names, "suutinyu", CStr(no))
-        PressKey(names, "suutinyu", Keys.Enter)
-        Dim kiso As Form = Application.OpenForms("frmkiso")
+        Dim kiso As Form = OpenEmployee(no)
         Click(kiso, "Button4")
         Dim zen As Form = Application.OpenForms("frmzenshoku")
         Fill(zen, "zenkainyu", "前職商事")

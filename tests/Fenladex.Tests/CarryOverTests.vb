@@ -13,17 +13,11 @@ Public Class CarryOverTests
             AddEmployee("社員" & i, "ｼｬｲﾝ")
         Next
         If employees < 2 Then Return
-        Dim f As New Bkisonyu.frmnamae()
-        f.Show()
-        Application.DoEvents()
-        Fill(f, "suutinyu", "2")
-        PressKey(f, "suutinyu", Keys.Enter)
-        Dim k As Form = Application.OpenForms("frmkiso")
+        Dim k As Form = OpenEmployee(2)
         Fill(k, "datanyu19", "5")
         Fill(k, "datanyu20", "070331")
         Click(k, "Button1")
         CloseBkisonyu()
-        f.Dispose()
     End Sub
 
     Private Function Open() As Fenladex.frmkyukuri

@@ -4,12 +4,7 @@ Imports Xunit
 Public Class RoudouTests
     ''' <summary>Makes the (only) employee a regular employee (役職 4 社員) through 005's entry screen.</summary>
     Private Sub MakeRegular(ByVal no As Integer)
-        Dim f As New Bkisonyu.frmnamae()
-        f.Show()
-        Application.DoEvents()
-        Fill(f, "suutinyu", CStr(no))
-        PressKey(f, "suutinyu", Keys.Enter)
-        Dim k As Form = Application.OpenForms("frmkiso")
+        Dim k As Form = OpenEmployee(no)
         Fill(k, "datanyu11", "4")
         Click(k, "Button1")
         CloseBkisonyu()

@@ -8,13 +8,8 @@ Public Module BkisonyuSupport
     ''' Returns the employee number. Needs a registered company (RegisterCompany).
     ''' </summary>
     Public Function AddEmployee(ByVal name As String, ByVal kana As String) As Integer
-        Dim f As New Bkisonyu.frmnamae()
-        f.Show()
-        Application.DoEvents()
-        Fill(f, "suutinyu", "0")
-        PressKey(f, "suutinyu", Keys.Enter)
+        Dim k As Form = OpenEmployee(0)
         Dim no As Integer = sentakushano
-        Dim k As Form = Application.OpenForms("frmkiso")
         Fill(k, "datanyu1", CStr(no))
         Fill(k, "datanyu3", name)
         Fill(k, "datanyu4", kana)
@@ -29,8 +24,17 @@ Public Module BkisonyuSupport
         Fill(k, "datanyu22", "834")
         Click(k, "Button1")
         CloseBkisonyu()
-        f.Dispose()
         Return no
+    End Function
+
+    ''' <summary>005's list (frmnamae), the number typed and Enter: the entry screen (frmkiso) it opens (0: a new employee).</summary>
+    Public Function OpenEmployee(ByVal no As Integer) As Form
+        Dim f As New Bkisonyu.frmnamae()
+        f.Show()
+        Application.DoEvents()
+        Fill(f, "suutinyu", CStr(no))
+        PressKey(f, "suutinyu", Keys.Enter)
+        Return Application.OpenForms("frmkiso")
     End Function
 
     ''' <summary>Closes the screens of 005 still open (the list is hidden, not closed, by the program).</summary>
