@@ -839,6 +839,7 @@ namespace symetra
 			{
 				Close();
 				Dispose();
+				return;
 			}
 			Cltsize = this.ClientSize;
 			datateigi.maeheight = Cltsize.Height;
@@ -985,8 +986,11 @@ namespace symetra
 					FileSystem.FileClose(8);
 				}
 			}
-			Close();
-			Dispose();
+			if (e.KeyCode == Keys.F3)
+			{
+				Close();
+				Dispose();
+			}
 		}
 
 		private void Button1_LostFocus(object sender, EventArgs e)
