@@ -22,6 +22,7 @@ namespace symetra
 			if (Information.UBound(localAll, 1) > 0) {
 				this.Close();
 				this.Dispose();
+				return;
 			}
 
 			//画面の退避
