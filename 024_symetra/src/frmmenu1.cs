@@ -973,8 +973,11 @@ namespace symetra
                 }
             }
 
-            Close();
-            Dispose();
+            if (e.KeyCode == Keys.F3)
+            {
+                Close();
+                Dispose();
+            }
         }
 
         private void frmmenu1_Load(object sender, EventArgs e)
@@ -992,6 +995,7 @@ namespace symetra
             {
                 Close();
                 Dispose();
+                return;
             }
 
             // 倍率設定
