@@ -3121,6 +3121,7 @@ namespace FhouteiGoukeihyou
 			this.PrintDialog1.PrinterSettings = new PrinterSettings();
 			if (this.PrintDialog1.ShowDialog() == DialogResult.OK)
 			{
+				this.CsmDocument1.PrinterSettings = this.PrintDialog1.PrinterSettings;
 				this.CsmDocument1.DefaultPageSettings.Landscape = false;
 				this.CsmDocument1.Print();
 			}
