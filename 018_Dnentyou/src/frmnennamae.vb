@@ -10,6 +10,7 @@ Public Class frmnennamae
         If UBound(t_name) > 0 Then
             Me.Close()
             Me.Dispose()
+            Exit Sub
         End If
 
         maeheight = Me.ClientSize.Height

@@ -219,6 +219,7 @@ Public Class frmkaisha
         If UBound(procs) > 0 Then
             Me.Close()
             Me.Dispose()
+            Exit Sub
         End If
         ' The design size must be read before maximizing, because kakudai scales the controls from
         ' the design size to the maximized size.
