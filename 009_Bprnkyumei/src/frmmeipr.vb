@@ -545,6 +545,7 @@ Public Class frmmeipr
         PrintDialog1.PrinterSettings = New Printing.PrinterSettings
         Dim dlgResult As DialogResult = PrintDialog1.ShowDialog
         If dlgResult = DialogResult.OK Then
+            CsmDocument1.PrinterSettings = PrintDialog1.PrinterSettings
             CsmDocument1.Print()
         End If
         Button2.Focus()

@@ -35,6 +35,7 @@ Public Class frmitipr
         PrintDialog1.PrinterSettings = New System.Drawing.Printing.PrinterSettings()
         Dim result As DialogResult = Me.PrintDialog1.ShowDialog()
         If result = DialogResult.OK Then
+            CsmDocument1.PrinterSettings = PrintDialog1.PrinterSettings
             '用紙の向きを指定
             CsmDocument1.DefaultPageSettings.Landscape = True
             'ユーザーが用紙で"OK"を押せば印刷

@@ -699,6 +699,7 @@ Public Class frmshoiti
 
         res = PrintDialog1.ShowDialog()
         If res = System.Windows.Forms.DialogResult.OK Then
+            CsmDocument1.PrinterSettings = PrintDialog1.PrinterSettings
             ' Landscape is set before every print because the seven-column layout needs the wide
             ' page.
             CsmDocument1.DefaultPageSettings.Landscape = True

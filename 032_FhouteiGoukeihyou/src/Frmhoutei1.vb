@@ -470,6 +470,7 @@ Public Class Frmhoutei1
         ' choice.
         Me.PrintDialog1.PrinterSettings = New System.Drawing.Printing.PrinterSettings()
         If Me.PrintDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Me.CsmDocument1.PrinterSettings = Me.PrintDialog1.PrinterSettings
             ' Portrait is set on each print because the field coordinates assume that orientation.
             Me.CsmDocument1.DefaultPageSettings.Landscape = False
             Me.CsmDocument1.Print()
