@@ -29,10 +29,10 @@ namespace symetra.Tests
             return opened;
         }
 
-        private static void PressF3(Form menu)
+        private static void Press(Form menu, Keys key)
         {
             typeof(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic | BindingFlags.Instance)
-                .Invoke(Ctl(menu, "Button1"), new object[] { new KeyEventArgs(Keys.F3) });
+                .Invoke(Ctl(menu, "Button1"), new object[] { new KeyEventArgs(key) });
             Application.DoEvents();
         }
 
@@ -77,13 +77,17 @@ namespace symetra.Tests
             var m1 = new frmmenu1();
             m1.Show();
             Application.DoEvents();
-            PressF3(m1);
+            Press(m1, Keys.Space);
+            Assert.False(m1.IsDisposed);
+            Press(m1, Keys.F3);
             Assert.True(m1.IsDisposed);
             Assert.Equal("frmmenu0", Start());
             var m0 = new frmmenu0();
             m0.Show();
             Application.DoEvents();
-            PressF3(m0);
+            Press(m0, Keys.Space);
+            Assert.False(m0.IsDisposed);
+            Press(m0, Keys.F3);
             Assert.Equal("frmmenu1", Start());
         }
 
