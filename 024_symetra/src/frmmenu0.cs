@@ -951,14 +951,9 @@ namespace symetra
 				if (File.Exists(fname))
 				{
 					datateigi.datashoki(50);
-					string tempF = fname;
-					FileSystem.FileOpen(9, tempF, OpenMode.Input, OpenAccess.Default, OpenShare.Default, -1);
-					int argValue = datateigi.menusentaku.passkakunin;
-					FileSystem.Input(9, ref argValue);
-					datateigi.menusentaku.passkakunin = argValue;
-					string argValue1 = datateigi.menusentaku.kyupass;
-					FileSystem.Input(9, ref argValue1);
-					datateigi.menusentaku.kyupass = argValue1;
+					FileSystem.FileOpen(9, fname, OpenMode.Input, OpenAccess.Default, OpenShare.Default, -1);
+					FileSystem.Input(9, ref datateigi.menusentaku.passkakunin);
+					FileSystem.Input(9, ref datateigi.menusentaku.kyupass);
 					FileSystem.Input(9, ref datateigi.menusentaku.tansentaku);
 					FileSystem.Input(9, ref datateigi.menusentaku.menubangou);
 					FileSystem.Input(9, ref datateigi.menusentaku.henbangou);
@@ -975,8 +970,7 @@ namespace symetra
 							datateigi.menusentaku.menubangou = 0;
 						}
 					}
-					string tempF1 = fname;
-					FileSystem.FileOpen(8, tempF1, OpenMode.Output, OpenAccess.Default, OpenShare.Default, -1);
+					FileSystem.FileOpen(8, fname, OpenMode.Output, OpenAccess.Default, OpenShare.Default, -1);
 					FileSystem.Write(8, datateigi.menusentaku.passkakunin);
 					FileSystem.Write(8, datateigi.menusentaku.kyupass);
 					FileSystem.Write(8, datateigi.menusentaku.tansentaku);
