@@ -249,35 +249,35 @@ Public Class textex
 
                 End Try
             End If
-            Dim kurasu As Long
+            Dim lngstr As Long
             If Me.hyozero = True And Me.zeroketa >= 4 And Me.zeroketa <= 13 Then
                 '0表示を使用する場合
                 Try
                     ' This keeps the width fixed, so new digits shift in from the right. With
                     ' zeroketa 4, typing a fifth digit gives "00123", which becomes "0123".
                     If Len(str) > Me.zeroketa Then str = Mid(str, 2, Me.zeroketa)
-                    kurasu = CLng(Val(str)) '最大数をこえていたらエラー
+                    lngstr = CLng(Val(str)) '最大数をこえていたらエラー
                     Select Case Me.zeroketa
                         Case 4
-                            Me.Text = kurasu.ToString("D4")
+                            Me.Text = lngstr.ToString("D4")
                         Case 5
-                            Me.Text = kurasu.ToString("D5")
+                            Me.Text = lngstr.ToString("D5")
                         Case 6
-                            Me.Text = kurasu.ToString("D6")
+                            Me.Text = lngstr.ToString("D6")
                         Case 7
-                            Me.Text = kurasu.ToString("D7")
+                            Me.Text = lngstr.ToString("D7")
                         Case 8
-                            Me.Text = kurasu.ToString("D8")
+                            Me.Text = lngstr.ToString("D8")
                         Case 9
-                            Me.Text = kurasu.ToString("D9")
+                            Me.Text = lngstr.ToString("D9")
                         Case 10
-                            Me.Text = kurasu.ToString("D10")
+                            Me.Text = lngstr.ToString("D10")
                         Case 11
-                            Me.Text = kurasu.ToString("D11")
+                            Me.Text = lngstr.ToString("D11")
                         Case 12
-                            Me.Text = kurasu.ToString("D12")
+                            Me.Text = lngstr.ToString("D12")
                         Case 13
-                            Me.Text = kurasu.ToString("D13")
+                            Me.Text = lngstr.ToString("D13")
                     End Select
                     Me.SelectionStart = Me.TextLength + 1
                 Catch ex As Exception
