@@ -158,12 +158,12 @@ Public Module nyusen
                 Case 13
                     '補助科目の記憶
                     Dim hojomax As Integer
-                    Dim tha As String
-                    Dim thb As String
-                    tha = Fname & "\siwake.hoj"
-                    FileOpen(1, tha, OpenMode.Random, , , Len(filehojo))
-                    thb = Fname & "\dummy.hoj"
-                    FileOpen(2, thb, OpenMode.Random, , , Len(filehojo))
+                    Dim hojofile As String
+                    Dim dummyfile As String
+                    hojofile = Fname & "\siwake.hoj"
+                    FileOpen(1, hojofile, OpenMode.Random, , , Len(filehojo))
+                    dummyfile = Fname & "\dummy.hoj"
+                    FileOpen(2, dummyfile, OpenMode.Random, , , Len(filehojo))
                     hojomax = 0
                     ' Copies only the subsidiary records of the current salary account into
                     ' dummy.hoj, packed from record 1. If none match, senhojomax is 0 and hojo is
@@ -177,7 +177,7 @@ Public Module nyusen
                     FileClose(1) : FileClose(2) : senhojomax = hojomax
                     ' dummy.hoj is reopened so the packed records can be loaded into
                     ' hojo(1..senhojomax).
-                    FileOpen(2, thb, OpenMode.Random, , , Len(filehojo))
+                    FileOpen(2, dummyfile, OpenMode.Random, , , Len(filehojo))
 
                     For j = 1 To senhojomax : FileGet(2, filehojo, j) : hojo(j) = filehojo : Next
                     FileClose(2)
