@@ -9,7 +9,7 @@ Public Class PrintForm
     Private Sub CsmDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles CsmDocument1.PrintPage
 
 
-        Dim i, kensu, fontsize, reidefault As Int32
+        Dim fontsize As Int32
         Dim fname As String
 
         Dim g As Graphics = e.Graphics
@@ -20,21 +20,18 @@ Public Class PrintForm
         Dim inpfont As Font
         fontsize = 8
         inpfont = New Font("ＭＳ Ｐ明朝", fontsize, FontStyle.Regular)
-        Dim ww As Single
-        reidefault = 0
-        i = 0
-        kensu = 0
+        Dim tm As Single
 
         'プリンターの設定
-        CsmDocument1.kihonsettei(lm, ww, g)
-        CsmDocument1.setfont(inpfont, fontsize, reidefault, i, kensu)
+        CsmDocument1.kihonsettei(lm, tm, g)
+        CsmDocument1.setfont(inpfont, fontsize, 0, 0, 0)
         CsmDocument1.DefaultPageSettings.Landscape = True
 
 
         col = 0
 
 
-        itiranwaku(col, lm, ww, inpfont, strformat, P, sbrush, g)
+        itiranwaku(col, lm, tm, inpfont, strformat, P, sbrush, g)
 
         Dim num, tuki, kaisu As Int32
         Dim shanamae As String
@@ -58,7 +55,7 @@ Public Class PrintForm
             FileGet(1, Gznyusen.teigendata, datateigi.kojindata.shano)
             shanamae = Gznyusen.teigendata.shanamae
             num = Gznyusen.teigendata.genzeigaku
-            prnteigendata(col, lm, ww, inpfont, strformat, P, sbrush, g)
+            prnteigendata(col, lm, tm, inpfont, strformat, P, sbrush, g)
         Next
 
         FileClose(1)
@@ -87,7 +84,7 @@ Public Class PrintForm
                 ' Records whose nyukakunin is not 1 leave their cell blank, but tate has already
                 ' advanced, so rows stay aligned with the employee rows.
                 If Gznyusen.teigengaku.nyukakunin = 1 Then
-                    prnteigengaku(col, lm, ww, inpfont, strformat, P, sbrush, g)
+                    prnteigengaku(col, lm, tm, inpfont, strformat, P, sbrush, g)
 
                 End If
             Next
@@ -98,7 +95,7 @@ Public Class PrintForm
             ' printed.
             col = 1
 
-            itiranwaku(col, lm, ww, inpfont, strformat, P, sbrush, g)
+            itiranwaku(col, lm, tm, inpfont, strformat, P, sbrush, g)
 
             datateigi.dummytuki = datateigi.dummytuki + 1
             ' yoko moves on only after data and heading are drawn, so both land in the same
@@ -121,14 +118,14 @@ Public Class PrintForm
                 Gznyusen.Gzdatashoki(1)
                 FileGet(2, Gznyusen.teigengaku, datateigi.kojindata.shano)
                 If Gznyusen.teigengaku.nyukakunin = 1 Then
-                    prnteigengaku(col, lm, ww, inpfont, strformat, P, sbrush, g)
+                    prnteigengaku(col, lm, tm, inpfont, strformat, P, sbrush, g)
                 End If
             Next
 
             FileClose(2)
 
             col = 1
-            itiranwaku(col, lm, ww, inpfont, strformat, P, sbrush, g)
+            itiranwaku(col, lm, tm, inpfont, strformat, P, sbrush, g)
 
             datateigi.dummytuki = datateigi.dummytuki + 1
             Gznyusen.yoko = Gznyusen.yoko + 1
@@ -147,7 +144,7 @@ Public Class PrintForm
     End Sub
     Public Sub itiranwaku(ByVal row As Single, ByVal lm As Single, ByVal tm As Single, ByVal sfont As Font, ByVal sdrawformat As StringFormat, ByVal spen As Pen, ByVal sbrush As SolidBrush, ByVal g As Graphics)
 
-        Dim sysnen, last As String
+        Dim shogo, hi As String
         Dim reidefault As Int32
         Dim syotime As String
         Dim dummy As Int32
@@ -180,8 +177,8 @@ Public Class PrintForm
 
                 Call cDoc.setfont(sfont, 10, 1, 0, 0)
 
-                sysnen = "商号:" + Trim(datateigi.kaidata.shogo)
-                Call cDoc.hyoujitext(20, 13, sysnen, 0, lm, tm, sfont, sdrawformat, 0, g)
+                shogo = "商号:" + Trim(datateigi.kaidata.shogo)
+                Call cDoc.hyoujitext(20, 13, shogo, 0, lm, tm, sfont, sdrawformat, 0, g)
 
                 Call cDoc.setfont(sfont, 12, 1, 0, 0)
 
@@ -210,9 +207,9 @@ Public Class PrintForm
                 gg = "令"
                 tt = Mid(sdate, 1, 2)
                 nn = Mid(sdate, 3, 2)
-                last = Mid(sdate, 5, 2)
+                hi = Mid(sdate, 5, 2)
 
-                syotime = gg + tt + "年" + nn + "月" + last + "日"
+                syotime = gg + tt + "年" + nn + "月" + hi + "日"
 
                 Call cDoc.hyoujitext(78 + Gznyusen.yoko * 18, 19, syotime, 0, lm, tm, sfont, sdrawformat, 0, g)
 
@@ -264,10 +261,8 @@ Public Class PrintForm
             ' landscape.
             CsmDocument1.DefaultPageSettings.Landscape = True
 
-            'プリンタ名で文字列オブジェクトを作成
-            Dim P As String = PrintDialog1.PrinterSettings.PrinterName
             'PrintDocumentのプリンタ名に設定する
-            CsmDocument1.PrinterSettings.PrinterName = P
+            CsmDocument1.PrinterSettings.PrinterName = PrintDialog1.PrinterSettings.PrinterName
             CsmDocument1.Print()
         End If
 
