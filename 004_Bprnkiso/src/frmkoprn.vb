@@ -120,14 +120,11 @@ Public Class frmkoprn
     Private Sub hyoujidata(ByVal row As Single, ByVal lm As Single, ByVal tm As Single, ByVal sfont As Font, ByVal sdrawformat As StringFormat, ByVal g As Graphics)
         '印刷データ
         Dim i As Integer = 0
-        Dim j As Long
         Dim moji As String
         With CsmDocument1
             .setfont(sfont, 9, 0, 0, 0)
-            j = kojindata.shacode
-            .hyoujinum(23, 25 + row * 15, j, i, 3, lm, tm, sfont, sdrawformat, 0, g)
-            j = kojindata.shakubun
-            .hyoujinum(33, 25 + row * 15, j, i, 3, lm, tm, sfont, sdrawformat, 0, g)
+            .hyoujinum(23, 25 + row * 15, kojindata.shacode, i, 3, lm, tm, sfont, sdrawformat, 0, g)
+            .hyoujinum(33, 25 + row * 15, kojindata.shakubun, i, 3, lm, tm, sfont, sdrawformat, 0, g)
             .hyoujitext(40, 23 + row * 15, kojindata.shahuri, i, lm, tm, sfont, sdrawformat, 0, g)
             .hyoujitext(40, 28 + row * 15, kojindata.shanamae, i, lm, tm, sfont, sdrawformat, 0, g)
             ' shaseinen is read as six characters, year, month and day. For example, code 3 with
@@ -290,14 +287,10 @@ Public Class frmkoprn
         sbrush = New SolidBrush(Color.Green)     '緑塗りつぶし
         fontsize = 10
         sfont = New Font("ＭＳ Ｐ明朝", fontsize, FontStyle.Regular)
-        Dim go, ma As Integer
-        ma = 0
-        go = 0
         row = 0
-        Dim bc As Integer = 0           '0黒色
         'フォントの設定　その他
         CsmDocument1.kihonsettei(lm, tm, g)
-        CsmDocument1.setfont(sfont, fontsize, bc, ma, go)
+        CsmDocument1.setfont(sfont, fontsize, 0, 0, 0)
         CsmDocument1.DefaultPageSettings.Landscape = True   '横印刷 
         hyoujiwaku(row, lm, tm, sfont, sdrawformat, spen, sbrush, g)
         '印刷
