@@ -11,11 +11,11 @@ Partial Public Class Frmgensenhyou
     ''' </summary>
     Private Sub CsmDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles CsmDocument1.PrintPage
         Dim i As Single
-        Dim high As Single
         Dim leftPos As Single
-        Dim kinteikin As Integer
-        Dim x As Single
-        Dim y As Single
+        Dim topPos As Single
+        Dim kazeiHanteiFlag As Integer
+        Dim lm As Single
+        Dim tm As Single
 
         Dim g As Graphics = e.Graphics
         Dim sf As New StringFormat()
@@ -27,7 +27,7 @@ Partial Public Class Frmgensenhyou
         Dim kyotai As Integer
         Dim kyotaiu As Integer
         Dim kyotaib As Integer
-        CsmDocument1.kihonsettei(x, y, g)
+        CsmDocument1.kihonsettei(lm, tm, g)
         CsmDocument1.setfont(myFont, pointFontz, kyotai, kyotaiu, kyotaib)
 
         ' From here on, a runtime error does not stop the page. Execution continues with the next
@@ -54,11 +54,11 @@ pagectr:
             ' i counts the slips already on this page. The first is drawn at offset 0 and the
             ' second at 148.5.
             If i = 0 Then
-                high = 0
-                leftPos = 3
+                leftPos = 0
+                topPos = 3
             Else
-                high = 148.5
-                leftPos = 3
+                leftPos = 148.5
+                topPos = 3
             End If
 
             tekiyougyou = 0
@@ -83,8 +83,8 @@ pagectr:
                     sentakushano = kojindata.shano
                     Call Datanyusen(32) '店データ入力
 
-                    Call Hyoujiwaku(high, leftPos, insatuflag, i, x, y, myFont, sf, myPen, myBrush, g)
-                    Call Prnnentyoudata(high, leftPos, i, x, y, myFont, sf, myPen, myBrush, g)
+                    Call Hyoujiwaku(leftPos, topPos, insatuflag, i, lm, tm, myFont, sf, myPen, myBrush, g)
+                    Call Prnnentyoudata(leftPos, topPos, i, lm, tm, myFont, sf, myPen, myBrush, g)
                     i += 1
 
 
@@ -102,23 +102,23 @@ pagectr:
                     Select Case kojindata.shayaku
                         Case 1, 2, 3
                             If nentyoudata.kyukei > 1500000 Then
-                                kinteikin = 1
+                                kazeiHanteiFlag = 1
                             Else
-                                kinteikin = 0
+                                kazeiHanteiFlag = 0
                             End If
                         Case Else
                             If nentyoudata.kyukei > 5000000 Then
-                                kinteikin = 1
+                                kazeiHanteiFlag = 1
                             Else
-                                kinteikin = 0
+                                kazeiHanteiFlag = 0
                             End If
                     End Select
                     sentakushano = kojindata.shano
                     Call Datanyusen(32) '店データ入力
-                    If kinteikin = 1 Then
+                    If kazeiHanteiFlag = 1 Then
                         zeimuflag = 1
-                        Call Hyoujiwaku(high, leftPos, insatuflag, i, x, y, myFont, sf, myPen, myBrush, g)
-                        Call Prnnentyoudata(high, leftPos, i, x, y, myFont, sf, myPen, myBrush, g)
+                        Call Hyoujiwaku(leftPos, topPos, insatuflag, i, lm, tm, myFont, sf, myPen, myBrush, g)
+                        Call Prnnentyoudata(leftPos, topPos, i, lm, tm, myFont, sf, myPen, myBrush, g)
                         i += 1
                     End If
 
@@ -129,8 +129,8 @@ pagectr:
                     Call Genhyounyusen()
                     sentakushano = kojindata.shano
                     Call Datanyusen(32) '店データ入力
-                    Call Hyoujiwaku(high, leftPos, insatuflag, i, x, y, myFont, sf, myPen, myBrush, g)
-                    Call Prnnentyoudata(high, leftPos, i, x, y, myFont, sf, myPen, myBrush, g)
+                    Call Hyoujiwaku(leftPos, topPos, insatuflag, i, lm, tm, myFont, sf, myPen, myBrush, g)
+                    Call Prnnentyoudata(leftPos, topPos, i, lm, tm, myFont, sf, myPen, myBrush, g)
                     i += 1
 
                 Case 3 '受給者・税務署
@@ -142,29 +142,29 @@ pagectr:
                     End If
                     sentakushano = kojindata.shano
                     Call Datanyusen(32) '店データ入力
-                    Call Hyoujiwaku(high, leftPos, insatuflag, i, x, y, myFont, sf, myPen, myBrush, g)
-                    Call Prnnentyoudata(high, leftPos, i, x, y, myFont, sf, myPen, myBrush, g)
+                    Call Hyoujiwaku(leftPos, topPos, insatuflag, i, lm, tm, myFont, sf, myPen, myBrush, g)
+                    Call Prnnentyoudata(leftPos, topPos, i, lm, tm, myFont, sf, myPen, myBrush, g)
                     i += 1
                     zeimuflag = 1
-                    high = 148.5
-                    leftPos = 3
+                    leftPos = 148.5
+                    topPos = 3
                     Select Case kojindata.shayaku
                         Case 1, 2, 3
                             If nentyoudata.kyukei > 1500000 Then
-                                kinteikin = 1
+                                kazeiHanteiFlag = 1
                             Else
-                                kinteikin = 0
+                                kazeiHanteiFlag = 0
                             End If
                         Case Else
                             If nentyoudata.kyukei > 5000000 Then
-                                kinteikin = 1
+                                kazeiHanteiFlag = 1
                             Else
-                                kinteikin = 0
+                                kazeiHanteiFlag = 0
                             End If
                     End Select
-                    If kinteikin = 1 Then
-                        Call Hyoujiwaku(high, leftPos, insatuflag, i, x, y, myFont, sf, myPen, myBrush, g)
-                        Call Prnnentyoudata(high, leftPos, i, x, y, myFont, sf, myPen, myBrush, g)
+                    If kazeiHanteiFlag = 1 Then
+                        Call Hyoujiwaku(leftPos, topPos, insatuflag, i, lm, tm, myFont, sf, myPen, myBrush, g)
+                        Call Prnnentyoudata(leftPos, topPos, i, lm, tm, myFont, sf, myPen, myBrush, g)
                     End If
                     ' i rises even when no tax office copy was drawn. One employee therefore
                     ' always fills the whole page, and the lower slip stays blank below the
@@ -173,8 +173,8 @@ pagectr:
                 ' Both slips carry the same employee, so every page here is one employee in two
                 ' copies.
                 Case 4, 5 ' 市区町村提出用   普通徴収提出用
-                    high = 0
-                    leftPos = 3
+                    leftPos = 0
+                    topPos = 3
                     zeimuflag = 1
                     nentyoudata.nentyouku = 0
 
@@ -185,13 +185,13 @@ pagectr:
                     End If
                     sentakushano = kojindata.shano
                     Call Datanyusen(32) '店データ入力
-                    Call Hyoujiwaku(high, leftPos, insatuflag, i, x, y, myFont, sf, myPen, myBrush, g)
-                    Call Prnnentyoudata(high, leftPos, i, x, y, myFont, sf, myPen, myBrush, g)
+                    Call Hyoujiwaku(leftPos, topPos, insatuflag, i, lm, tm, myFont, sf, myPen, myBrush, g)
+                    Call Prnnentyoudata(leftPos, topPos, i, lm, tm, myFont, sf, myPen, myBrush, g)
                     i += 1
-                    high = 148.5
-                    leftPos = 3
-                    Call Hyoujiwaku(high, leftPos, insatuflag, i, x, y, myFont, sf, myPen, myBrush, g)
-                    Call Prnnentyoudata(high, leftPos, i, x, y, myFont, sf, myPen, myBrush, g)
+                    leftPos = 148.5
+                    topPos = 3
+                    Call Hyoujiwaku(leftPos, topPos, insatuflag, i, lm, tm, myFont, sf, myPen, myBrush, g)
+                    Call Prnnentyoudata(leftPos, topPos, i, lm, tm, myFont, sf, myPen, myBrush, g)
                     i += 1
             End Select
             ' A page ends after two slips or after the last employee in the range. In mode 1 an

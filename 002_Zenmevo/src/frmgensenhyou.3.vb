@@ -17,9 +17,9 @@ Partial Public Class frmgensenhyou
         Dim shahuri11, shakun11, shakubun11, shamynumber11 As Object
         Dim shahuri12, shakun12, shakubun12, shamynumber12 As Object
         Dim shahuri13, shakun13, postid, shakubun13, shamynumber13 As Object
-        Dim tekiyou1, tekiyou2, codehousiki, codehaba, codetakasa, nowhuri, leftdan, metadata, shaName, yokomoji As Object
-        Dim kahukubun, kyutyoukoujo, hitorioya, matsubi, kamei, jutyoyupulldata, kazeikinyuyuhi, yobi1, kyukoujogo As Object
-        Dim shafuyou14, koujokei, gensen, yobi2, tekiyoutuki_shiteki, tekiyoubi_shiteki As Object
+        Dim tekiyou1, tekiyou2, codehousiki, codehaba, codetakasa, shahuri, leftdan, shikuchousoncode, shaName, shiteibangou As Object
+        Dim kahukubun, kyutyoukoujo, hitorioya, matsubi, yakumei, shubetu, shiharaikingaku, yobi1, kyukoujogo As Object
+        Dim shafuyou14, koujokei, gensen, yobi2, haiguuumu, haiguukubun As Object
         ' Fields are Object so one variable can carry either text or a number. Write encloses
         ' strings in quotes and writes numbers bare, so a field left at "" comes out as an
         ' empty quoted value, while one set to 0 comes out as 0.
@@ -42,28 +42,28 @@ Partial Public Class frmgensenhyou
         Dim kinyusyaAdress As Object
         Dim jyutakukoujo As Object = ""
         Dim kyu_seinenkinsisyutu As Object
-        Dim haitokuu As Object = ""
+        Dim haiguushotoku As Object = ""
         kyu_seinenkinsisyutu = ""
         Dim sontyoukisisyutu As Object = ""
-        Dim seinengengou, seiritunen, seiritutuki, seiritubi As Object
+        Dim seinengengou, seinen, seituki, seibi As Object
         Dim yobi6 As Object = ""
-        Dim rousai, kinyusyaName, hikoutei, hongenfunonzei, hongenfuzei As Object
+        Dim rousai, kinyusyaName, otsuran, honnintokushougai, honninippanshougai As Object
         Dim yobi7 As Object = ""
-        Dim tekikahu, koufukin, kinkyuroudoukin As Object
+        Dim tekikahu, koufukin, kinrougakusei As Object
         Dim kyuyo_diff As Object = ""
         Dim kazeikinyuyuhi_diff As Object = ""
         Dim kouzerysyu_diff As Object = ""
         Dim souhuatena As Object
-        Dim hittypeA As Object = ""
+        Dim nyutaikubun As Object = ""
         Dim idounen As Object = ""
         Dim idoutuki As Object = ""
         Dim idoubi As Object = ""
         Dim zenshokushatena As Object = ""
         Dim zenshokushaindai As Object = ""
         Dim zenshokushame As Object = ""
-        Dim kazeikinyuyuhi_zenshoku As Object = ""
-        Dim tokutei_zenshoku As Object = ""
-        Dim kyuyo_zenshoku As Object = ""
+        Dim kazei_zenshoku As Object = ""
+        Dim gensen_zenshoku As Object = ""
+        Dim shakei_zenshoku As Object = ""
         Dim dosuryou As Object
         Dim yobi8 As Object = ""
         Dim yobi9 As Object = ""
@@ -89,12 +89,12 @@ Partial Public Class frmgensenhyou
         Dim syuugouti As Object
         Dim sin_seinenkinsisyutu As Object = ""
         Dim tahuyou As Object = ""
-        Dim utikokunenkin, yobi23, hakkouNo, haraisaki1, shahuri2, shakun2, shakubun2, shamynumber2 As Object
+        Dim utikokunenkin, yobi23, houjinbangou, haraisaki1, shahuri2, shakun2, shakubun2, shamynumber2 As Object
         Dim moji, suuti, setarinen, setarituki, setaribi As String
         Dim kingaku As Long = nentyoudata.utikokunenkin
         utikokunenkin = kingaku
         yobi23 = ""
-        hakkouNo = ""
+        houjinbangou = ""
         setarinen = ""
         ' tekiyougyou is a shared counter for the "(n)" labels and is reset before each
         ' numbered list.
@@ -135,7 +135,7 @@ Partial Public Class frmgensenhyou
         ' genzeibikou starts from setarinen, which is "" at this point. It is written as ""
         ' unless a note is built below.
         genzeibikou = setarinen
-        ' Zero or a negative value leaves hakkouNo as "". The value written is the unpadded
+        ' Zero or a negative value leaves houjinbangou as "". The value written is the unpadded
         ' digits with T in front.
         If kaidata.mynumber >= 1 Then
             suuti = Trim(Str(kaidata.mynumber))
@@ -147,7 +147,7 @@ Partial Public Class frmgensenhyou
             End Select
 
             moji = Trim(Str(kaidata.mynumber))
-            hakkouNo = "T" & moji
+            houjinbangou = "T" & moji
         End If
         '支払先
         'NO－1
@@ -498,7 +498,7 @@ Partial Public Class frmgensenhyou
             Case Else
                 moji = ""
         End Select
-        kamei = moji
+        yakumei = moji
         shaName = Trim(kojindata.shanamae)
         suuti = Trim(kojindata.shatokoro1) & Trim(kojindata.shatokoro2)
         moji = suuti
@@ -508,15 +508,15 @@ Partial Public Class frmgensenhyou
         End If
         shaAdress = StrConv(moji, VbStrConv.Wide, 0)
         postid = 0
-        jutyoyupulldata = "給与・賞与"
-        kazeikinyuyuhi = ""
+        shubetu = "給与・賞与"
+        shiharaikingaku = ""
         yobi1 = ""
         kyukoujogo = ""
         koujokei = ""
         gensen = ""
         yobi2 = ""
-        tekiyoutuki_shiteki = ""
-        tekiyoubi_shiteki = ""
+        haiguuumu = ""
+        haiguukubun = ""
         ' Maps shaseigen to the code written in seinengengou. 1 and 3 swap, 2, 4 and 5 keep
         ' their value, and anything else becomes 9.
         Select Case kojindata.shaseigen
@@ -538,16 +538,16 @@ Partial Public Class frmgensenhyou
         setarinen = Mid(kojindata.shaseinen, 1, 2)
         setarituki = Mid(kojindata.shaseinen, 3, 2)
         setaribi = Mid(kojindata.shaseinen, 5, 2)
-        seiritunen = setarinen
-        seiritutuki = setarituki
-        seiritubi = setaribi
+        seinen = setarinen
+        seituki = setarituki
+        seibi = setaribi
         ' A hire counts only when shanyugen is 4, the first two characters of shanyusha equal
         ' the current year, and the month characters are at least 1. Both inner branches set
         ' the same values; the split only records the case.
         If kojindata.shanyugen = 4 And Val(Mid(kojindata.shanyusha, 1, 2)) = Val(kaidata.nen) And Val(Mid(kojindata.shanyusha, 3, 2)) >= 1 Then
             If kojindata.shataigen = 4 And Val(Mid(kojindata.shataisha, 1, 2)) = Val(kaidata.nen) And Val(Mid(kojindata.shataisha, 3, 2)) >= 1 Then
                 '同年に入社と退社
-                hittypeA = 1
+                nyutaikubun = 1
                 ' Mid returns text, and the assignment to Long converts it, so "04" becomes 4.
                 ' Characters that are not a number make the conversion throw. Only the month
                 ' is tested with Val above, not the day.
@@ -558,7 +558,7 @@ Partial Public Class frmgensenhyou
                 idoubi = atai
             Else
                 '入社のみ
-                hittypeA = 1
+                nyutaikubun = 1
                 atai = Mid(kojindata.shanyusha, 3, 2)
                 idounen = kaidata.nen
                 idoutuki = atai
@@ -567,12 +567,12 @@ Partial Public Class frmgensenhyou
             End If
         End If
         ' This check runs after the hire check. When an employee both joins and leaves in the
-        ' year, hittypeA ends as 2 and the leave month and day overwrite the hire date. Moving
+        ' year, nyutaikubun ends as 2 and the leave month and day overwrite the hire date. Moving
         ' this block above the hire check would change that result.
         If kojindata.shataigen = 4 And Val(Mid(kojindata.shataisha, 1, 2)) = Val(kaidata.nen) And Val(Mid(kojindata.shataisha, 3, 2)) >= 1 Then
             If kojindata.shanyugen = 4 And Val(Mid(kojindata.shanyusha, 1, 2)) = Val(kaidata.nen) And Val(Mid(kojindata.shanyusha, 3, 2)) >= 1 Then
                 '同年に入社と退社
-                hittypeA = 2
+                nyutaikubun = 2
                 atai = Mid(kojindata.shataisha, 3, 2)
                 idounen = kaidata.nen
                 idoutuki = atai
@@ -580,7 +580,7 @@ Partial Public Class frmgensenhyou
                 idoubi = atai
             Else
                 '退社のみ
-                hittypeA = 2
+                nyutaikubun = 2
                 atai = Mid(kojindata.shataisha, 3, 2)
                 idounen = kaidata.nen
                 idoutuki = atai
@@ -605,7 +605,7 @@ Partial Public Class frmgensenhyou
                 genzeibikou = moji.ToUpper
             End If
             kingaku = nentyoudata.kyukei
-            kazeikinyuyuhi = kingaku
+            shiharaikingaku = kingaku
             kingaku = nentyoudata.kyukoujogo
             kyukoujogo = kingaku
             kingaku = nentyoudata.koujokei
@@ -616,24 +616,24 @@ Partial Public Class frmgensenhyou
             ' and 0.
             Select Case nentyoudata.haiguu
                 Case 1, 3
-                    tekiyoutuki_shiteki = 1
-                    tekiyoubi_shiteki = 0
+                    haiguuumu = 1
+                    haiguukubun = 0
                 Case 2, 4
-                    tekiyoutuki_shiteki = 1
-                    tekiyoubi_shiteki = 1
+                    haiguuumu = 1
+                    haiguukubun = 1
                 Case Else
-                    tekiyoutuki_shiteki = 2
-                    tekiyoubi_shiteki = 0
+                    haiguuumu = 2
+                    haiguukubun = 0
             End Select
             kingaku = nentyoudata.haiguugaku
             haiguusya = kingaku
             ' When haitokuku is 1, the spouse column carries haitokugaku in place of
-            ' haiguugaku, and haisyotoku fills haitokuu. Otherwise haitokuu stays "".
+            ' haiguugaku, and haisyotoku fills haiguushotoku. Otherwise haiguushotoku stays "".
             If nentyoudata.haitokuku = 1 Then
                 kingaku = nentyoudata.haitokugaku
                 haiguusya = kingaku
                 kingaku = nentyoudata.haisyotoku
-                haitokuu = kingaku
+                haiguushotoku = kingaku
             End If
             ' shoukibo is included in this total and is also written on its own in the next
             ' column.
@@ -689,24 +689,24 @@ Partial Public Class frmgensenhyou
             kingaku = nentyoudata.tahuyou - nentyoudata.sonotahuyou
             tahuyou = kingaku
             rousai = 0
-            ' shazeiku 2 is written as 1 in hikoutei, anything else as 0.
+            ' shazeiku 2 is written as 1 in otsuran, anything else as 0.
             If kojindata.shazeiku = 2 Then
-                hikoutei = 1
+                otsuran = 1
             Else
-                hikoutei = 0
+                otsuran = 0
             End If
-            ' honsyougai 1 sets hongenfuzei, 2 sets hongenfunonzei, and other values leave
+            ' honsyougai 1 sets honninippanshougai, 2 sets honnintokushougai, and other values leave
             ' both at 0.
             Select Case nentyoudata.honsyougai
                 Case 1
-                    hongenfunonzei = 0
-                    hongenfuzei = 1
+                    honnintokushougai = 0
+                    honninippanshougai = 1
                 Case 2
-                    hongenfunonzei = 1
-                    hongenfuzei = 0
+                    honnintokushougai = 1
+                    honninippanshougai = 0
                 Case Else
-                    hongenfunonzei = 0
-                    hongenfuzei = 0
+                    honnintokushougai = 0
+                    honninippanshougai = 0
             End Select
             koufukin = ""
             Select Case nentyoudata.honkahu
@@ -717,9 +717,9 @@ Partial Public Class frmgensenhyou
             End Select
             Select Case nentyoudata.honkinrou
                 Case 1
-                    kinkyuroudoukin = 1
+                    kinrougakusei = 1
                 Case Else
-                    kinkyuroudoukin = 0
+                    kinrougakusei = 0
             End Select
             ' The full housing amount gets its own column only when it exceeds the annual tax.
             ' In the example above that column receives 120000; otherwise zyuutakugaku stays
@@ -749,20 +749,20 @@ Partial Public Class frmgensenhyou
                     genzeibikou = moji.ToUpper
                 End If
             End If
-            tekiyoutuki_shiteki = 2
-            tekiyoubi_shiteki = 0
+            haiguuumu = 2
+            haiguukubun = 0
             rousai = 0
-            hikoutei = 0
-            hongenfunonzei = 0
-            hongenfuzei = 0
+            otsuran = 0
+            honnintokushougai = 0
+            honninippanshougai = 0
             tekikahu = 0
             koufukin = ""
-            kinkyuroudoukin = 0
+            kinrougakusei = 0
             ' The three diff columns are 0 in this path but stay "" in the year-end path.
             kyuyo_diff = 0
             kazeikinyuyuhi_diff = 0
             kouzerysyu_diff = 0
-            kazeikinyuyuhi = dummykyuyo.kazei
+            shiharaikingaku = dummykyuyo.kazei
             gensen = dummykyuyo.gensen
             shahokei = dummykyuyo.shakei
         End If
@@ -773,11 +773,11 @@ Partial Public Class frmgensenhyou
             zenshokushatena = StrConv(Trim(zenshokudata.tokoro), VbStrConv.Wide, 0)
             zenshokushaindai = 0
             atai = zenshokudata.kazei
-            kazeikinyuyuhi_zenshoku = atai
+            kazei_zenshoku = atai
             atai = zenshokudata.gensen
-            tokutei_zenshoku = atai
+            gensen_zenshoku = atai
             atai = zenshokudata.shakei
-            kyuyo_zenshoku = atai
+            shakei_zenshoku = atai
         End If
         Write(5, tourokukeitai)
         Write(5, shafuyou14)
@@ -793,16 +793,16 @@ Partial Public Class frmgensenhyou
         Write(5, shaAdress)
         Write(5, postid)
         Write(5, shaName)
-        Write(5, kamei)
-        Write(5, jutyoyupulldata)
-        Write(5, kazeikinyuyuhi)
+        Write(5, yakumei)
+        Write(5, shubetu)
+        Write(5, shiharaikingaku)
         Write(5, yobi1)
         Write(5, kyukoujogo)
         Write(5, koujokei)
         Write(5, gensen)
         Write(5, yobi2)
-        Write(5, tekiyoutuki_shiteki)
-        Write(5, tekiyoubi_shiteki)
+        Write(5, haiguuumu)
+        Write(5, haiguukubun)
         Write(5, haiguusya)
         Write(5, tokutei)
         Write(5, yobi3)
@@ -820,34 +820,34 @@ Partial Public Class frmgensenhyou
         Write(5, sonpokoujo)
         Write(5, jyutakukoujo)
         Write(5, kyu_seinenkinsisyutu)
-        Write(5, haitokuu)
+        Write(5, haiguushotoku)
         Write(5, sontyoukisisyutu)
         Write(5, seinengengou)
-        Write(5, seiritunen)
-        Write(5, seiritutuki)
-        Write(5, seiritubi)
+        Write(5, seinen)
+        Write(5, seituki)
+        Write(5, seibi)
         Write(5, yobi6)
         Write(5, rousai)
-        Write(5, hikoutei)
-        Write(5, hongenfunonzei)
-        Write(5, hongenfuzei)
+        Write(5, otsuran)
+        Write(5, honnintokushougai)
+        Write(5, honninippanshougai)
         Write(5, yobi7)
         Write(5, tekikahu)
         Write(5, koufukin)
-        Write(5, kinkyuroudoukin)
+        Write(5, kinrougakusei)
         Write(5, kyuyo_diff)
         Write(5, kazeikinyuyuhi_diff)
         Write(5, kouzerysyu_diff)
-        Write(5, hittypeA)
+        Write(5, nyutaikubun)
         Write(5, idounen)
         Write(5, idoutuki)
         Write(5, idoubi)
         Write(5, zenshokushatena)
         Write(5, zenshokushaindai)
         Write(5, zenshokushame)
-        Write(5, kazeikinyuyuhi_zenshoku)
-        Write(5, tokutei_zenshoku)
-        Write(5, kyuyo_zenshoku)
+        Write(5, kazei_zenshoku)
+        Write(5, gensen_zenshoku)
+        Write(5, shakei_zenshoku)
         Write(5, yobi8)
         Write(5, yobi9)
         Write(5, yobi10)
@@ -872,7 +872,7 @@ Partial Public Class frmgensenhyou
         Write(5, tahuyou)
         Write(5, utikokunenkin)
         Write(5, yobi23)
-        Write(5, hakkouNo)
+        Write(5, houjinbangou)
         Write(5, haraisaki1)
         Write(5, shahuri2)
         Write(5, shakun2)
@@ -941,22 +941,22 @@ Partial Public Class frmgensenhyou
             ' Narrow converts to half-width characters, unlike the other name fields, which
             ' are widened.
             moji = StrConv(Trim(moji), VbStrConv.Narrow, 0)
-            nowhuri = moji
+            shahuri = moji
             leftdan = 0
             moji = "T市区町村コード"
-            metadata = moji
+            shikuchousoncode = moji
             moji = "指定番号"
             moji = "T" & moji
-            yokomoji = moji
+            shiteibangou = moji
             matsubi = 2
             Write(5, tekiyou2)
             Write(5, codehousiki)
             Write(5, codehaba)
             Write(5, codetakasa)
-            Write(5, nowhuri)
+            Write(5, shahuri)
             Write(5, leftdan)
-            Write(5, metadata)
-            Write(5, yokomoji)
+            Write(5, shikuchousoncode)
+            Write(5, shiteibangou)
             kahukubun = ""
             kahukubun = ""
             kyutyoukoujo = ""

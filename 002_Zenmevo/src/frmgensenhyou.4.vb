@@ -35,7 +35,7 @@ Partial Public Class frmgensenhyou
         Dim namae10 As Object
         Dim kubun10 As Object
         Dim furi11 As Object
-        Dim simo As Object
+        Dim shajuusyo As Object
         Dim namae11 As Object
         Dim kubun11 As Object
         Dim furi12 As Object
@@ -46,19 +46,19 @@ Partial Public Class frmgensenhyou
         Dim kubun13 As Object
         Dim bangouretu As Object
         Dim insatu128 As Object
-        Dim sita As Object
+        Dim insatu13 As Object
         Dim tyouseikoujo As Object
         Dim hitorioya As Object
-        Dim kami As Object
-        Dim tamei As Object
+        Dim shamei As Object
+        Dim yakumei As Object
         Dim kubun As Object
         Dim kyuyo As Object
-        Dim kyotai As Object
+        Dim insatu18 As Object
         Dim kyuyosagaku As Object
         Dim insatu2 As Object
         Dim koujokei As Object
         Dim nenzei As Object
-        Dim seikyu As Object
+        Dim insatu22 As Object
         Dim haiguu As Object
         Dim haiguu2 As Object
         Dim haiguugaku As Object = ""
@@ -91,12 +91,12 @@ Partial Public Class frmgensenhyou
         Dim insatu49 As Object
         Dim shogo As Object
         Dim zeikubun As Object
-        Dim songaihon As Object
-        Dim izihon As Object
+        Dim honnintokushougai As Object
+        Dim honninippanshougai As Object
         Dim insatu53 As Object = ""
-        Dim saimutou As Object
-        Dim saimu As Object
-        Dim kouri As Object
+        Dim honninkahu As Object
+        Dim insatu55 As Object
+        Dim kinrougakusei As Object
         Dim insatu57 As Object = ""
         Dim insatu58 As Object = ""
         Dim insatu59 As Object = ""
@@ -107,7 +107,7 @@ Partial Public Class frmgensenhyou
         Dim shanyuhi As Object = ""
         Dim zenbasyo As Object = ""
         Dim nenmatudate As Object = ""
-        Dim zenkyotai As Object = ""
+        Dim zensyokumei As Object = ""
         Dim zenkyuyo As Object = ""
         Dim zengensenn As Object = ""
         Dim zenshakeiten As Object = ""
@@ -474,8 +474,8 @@ Partial Public Class frmgensenhyou
                 denden = ""
 
         End Select
-        tamei = denden
-        kami = Trim(datateigi.kojindata.shanamae)
+        yakumei = denden
+        shamei = Trim(datateigi.kojindata.shanamae)
 
         ii = Trim(datateigi.kojindata.shatokoro1) + Trim(datateigi.kojindata.shatokoro2)
         denden = ii
@@ -484,16 +484,16 @@ Partial Public Class frmgensenhyou
         If Len(denden) >= 60 Then
             denden = Trim(Mid(denden, 1, 60))
         End If
-        simo = StrConv(denden, VbStrConv.Wide)
-        sita = 0
+        shajuusyo = StrConv(denden, VbStrConv.Wide)
+        insatu13 = 0
         kubun = "給与・賞与"
 
         kyuyo = ""
-        kyotai = ""
+        insatu18 = ""
         kyuyosagaku = ""
         koujokei = ""
         nenzei = ""
-        seikyu = ""
+        insatu22 = ""
         haiguu = ""
         haiguu2 = ""
 
@@ -681,30 +681,30 @@ Partial Public Class frmgensenhyou
                 zeikubun = 0
             End If
 
-            ' honsyougai 1 sets izihon and 2 sets songaihon. Any other value leaves both at 0.
+            ' honsyougai 1 sets honninippanshougai and 2 sets honnintokushougai. Any other value leaves both at 0.
             Select Case datateigi.nentyoudata.honsyougai
                 Case 1
-                    songaihon = 0
-                    izihon = 1
+                    honnintokushougai = 0
+                    honninippanshougai = 1
                 Case 2
-                    songaihon = 1
-                    izihon = 0
+                    honnintokushougai = 1
+                    honninippanshougai = 0
                 Case Else
-                    songaihon = 0
-                    izihon = 0
+                    honnintokushougai = 0
+                    honninippanshougai = 0
             End Select
-            saimu = ""
+            insatu55 = ""
             Select Case datateigi.nentyoudata.honkahu
                 Case 1
-                    saimutou = 1
+                    honninkahu = 1
                 Case Else
-                    saimutou = 0
+                    honninkahu = 0
             End Select
             Select Case datateigi.nentyoudata.honkinrou
                 Case 1
-                    kouri = 1
+                    kinrougakusei = 1
                 Case Else
-                    kouri = 0
+                    kinrougakusei = 0
             End Select
             ' zyuutakuzan is set only when zyuutaku exceeds nenzei, and then it holds the full
             ' zyuutaku. In the example above that is 80000, not 30000. Otherwise it stays "".
@@ -738,11 +738,11 @@ Partial Public Class frmgensenhyou
             haiguu2 = 0
             insatu49 = 0
             zeikubun = 0
-            songaihon = 0
-            izihon = 0
-            saimutou = 0
-            saimu = ""
-            kouri = 0
+            honnintokushougai = 0
+            honninippanshougai = 0
+            honninkahu = 0
+            insatu55 = ""
+            kinrougakusei = 0
             insatu57 = 0
             insatu58 = 0
             insatu59 = 0
@@ -755,7 +755,7 @@ Partial Public Class frmgensenhyou
         ' Previous-employer fields are filled only when nyukakunin is 1. Otherwise they are
         ' written as "".
         If datateigi.zenshokudata.nyukakunin = 1 Then
-            zenkyotai = StrConv(Trim(datateigi.zenshokudata.shogo), VbStrConv.Wide)
+            zensyokumei = StrConv(Trim(datateigi.zenshokudata.shogo), VbStrConv.Wide)
             zenbasyo = StrConv(Trim(datateigi.zenshokudata.tokoro), VbStrConv.Wide)
             nenmatudate = 0
             shanyuku = datateigi.zenshokudata.kazei
@@ -784,17 +784,17 @@ Partial Public Class frmgensenhyou
 
         Write(5, insatu10)
         Write(5, nen)
-        Write(5, simo)
-        Write(5, sita)
-        Write(5, kami)
-        Write(5, tamei)
+        Write(5, shajuusyo)
+        Write(5, insatu13)
+        Write(5, shamei)
+        Write(5, yakumei)
         Write(5, kubun)
         Write(5, kyuyo)
-        Write(5, kyotai)
+        Write(5, insatu18)
         Write(5, kyuyosagaku)
         Write(5, koujokei)
         Write(5, nenzei)
-        Write(5, seikyu)
+        Write(5, insatu22)
         Write(5, haiguu)
         Write(5, haiguu2)
 
@@ -825,12 +825,12 @@ Partial Public Class frmgensenhyou
         Write(5, insatu48)
         Write(5, insatu49)
         Write(5, zeikubun)
-        Write(5, songaihon)
-        Write(5, izihon)
+        Write(5, honnintokushougai)
+        Write(5, honninippanshougai)
         Write(5, insatu53)
-        Write(5, saimutou)
-        Write(5, saimu)
-        Write(5, kouri)
+        Write(5, honninkahu)
+        Write(5, insatu55)
+        Write(5, kinrougakusei)
         Write(5, insatu57)
         Write(5, insatu58)
         Write(5, insatu59)
@@ -841,7 +841,7 @@ Partial Public Class frmgensenhyou
         Write(5, shanyuhi)
         Write(5, zenbasyo)
         Write(5, nenmatudate)
-        Write(5, zenkyotai)
+        Write(5, zensyokumei)
         Write(5, zenkyuyo)
         Write(5, zengensenn)
         Write(5, zenshakeiten)

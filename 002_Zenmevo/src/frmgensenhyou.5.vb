@@ -140,15 +140,15 @@ Partial Public Class frmgensenhyou
         Dim i As Integer
         Dim moji23 As String
         Dim moji30 As String
-        Dim define_v As Integer
+        Dim shu As Integer
 
         With CsmDocument1
 
             ' Only the title, postal code and address lines are shifted by x and y. All other
             ' fields print at fixed positions.
             .setfont(sfont, 5, 0, 0, 0)
-            .hyoujitext(112, 15, Str(kojindata.shacode), define_v, lm, tm, sfont, sdrawformat, 0, g)
-            .hyoujitext(107, 20, kojindata.shahuri, define_v, lm, tm, sfont, sdrawformat, 0, g)
+            .hyoujitext(112, 15, Str(kojindata.shacode), shu, lm, tm, sfont, sdrawformat, 0, g)
+            .hyoujitext(107, 20, kojindata.shahuri, shu, lm, tm, sfont, sdrawformat, 0, g)
             Select Case kojindata.shayaku
                 Case 1
                     moji20 = "代表取締役"
@@ -159,10 +159,10 @@ Partial Public Class frmgensenhyou
                 Case Else
                     moji20 = ""
             End Select
-            .hyoujitext(104 + x, 24 + y, moji20, define_v, lm, tm, sfont, sdrawformat, 0, g)
+            .hyoujitext(104 + x, 24 + y, moji20, shu, lm, tm, sfont, sdrawformat, 0, g)
 
             .setfont(sfont, 7, 0, 0, 0)
-            .hyoujitext(102, 27, kojindata.shanamae, define_v, lm, tm, sfont, sdrawformat, 0, g)
+            .hyoujitext(102, 27, kojindata.shanamae, shu, lm, tm, sfont, sdrawformat, 0, g)
 
             moji20 = kojindata.shayuu
             ' Val reads leading digits, so a blank postal code, or one starting with a non-digit,
@@ -170,7 +170,7 @@ Partial Public Class frmgensenhyou
             If Val(Trim(moji20)) = 0 Then
             Else
                 moji20 = "〒" + kojindata.shayuu
-                .hyoujitext(29 + x, 16 + y, moji20, define_v, lm, tm, sfont, sdrawformat, 0, g)
+                .hyoujitext(29 + x, 16 + y, moji20, shu, lm, tm, sfont, sdrawformat, 0, g)
             End If
 
             moji20 = Trim(kojindata.shatokoro1) + Trim(kojindata.shatokoro2)
@@ -185,8 +185,8 @@ Partial Public Class frmgensenhyou
                 moji21 = moji20
                 moji22 = ""
             End If
-            .hyoujitext(29 + x, 20 + y, moji21, define_v, lm, tm, sfont, sdrawformat, 0, g)
-            .hyoujitext(29 + x, 25 + y, moji22, define_v, lm, tm, sfont, sdrawformat, 0, g)
+            .hyoujitext(29 + x, 20 + y, moji21, shu, lm, tm, sfont, sdrawformat, 0, g)
+            .hyoujitext(29 + x, 25 + y, moji22, shu, lm, tm, sfont, sdrawformat, 0, g)
 
             ' Only era codes 1 to 4 print a name. Any other code leaves the era blank.
             Select Case kojindata.shaseigen
@@ -201,30 +201,30 @@ Partial Public Class frmgensenhyou
                 Case Else
                     moji21 = ""
             End Select
-            .hyoujitext(115, 83, moji21, define_v, lm, tm, sfont, sdrawformat, 0, g)
+            .hyoujitext(115, 83, moji21, shu, lm, tm, sfont, sdrawformat, 0, g)
 
             .setsuumoji(1, sdrawformat)
             ' shaseinen is read as three two-character fields, e.g. "630412" prints 63, 4 and 12.
             moji21 = Mid(kojindata.shaseinen, 1, 2)
             moji22 = Mid(kojindata.shaseinen, 3, 2)
             moji23 = Mid(kojindata.shaseinen, 5, 2)
-            .hyoujinum(132.5, 83, Val(moji21), define_v, 2, lm, tm, sfont, sdrawformat, 0, g)
-            .hyoujinum(138.5, 83, Val(moji22), define_v, 2, lm, tm, sfont, sdrawformat, 0, g)
-            .hyoujinum(145, 83, Val(moji23), define_v, 2, lm, tm, sfont, sdrawformat, 0, g)
+            .hyoujinum(132.5, 83, Val(moji21), shu, 2, lm, tm, sfont, sdrawformat, 0, g)
+            .hyoujinum(138.5, 83, Val(moji22), shu, 2, lm, tm, sfont, sdrawformat, 0, g)
+            .hyoujinum(145, 83, Val(moji23), shu, 2, lm, tm, sfont, sdrawformat, 0, g)
             '課税対象額　源泉
-            .hyoujinum(64, 40, dummykyuyo.kazei, define_v, 12, lm, tm, sfont, sdrawformat, 0, g)
-            .hyoujinum(145, 40, dummykyuyo.gensen, define_v, 12, lm, tm, sfont, sdrawformat, 0, g)
+            .hyoujinum(64, 40, dummykyuyo.kazei, shu, 12, lm, tm, sfont, sdrawformat, 0, g)
+            .hyoujinum(145, 40, dummykyuyo.gensen, shu, 12, lm, tm, sfont, sdrawformat, 0, g)
             .setfont(sfont, 5, 0, 0, 0)
-            .hyoujinum(105, 57, dummykyuyo.shakei, define_v, 12, lm, tm, sfont, sdrawformat, 0, g)
+            .hyoujinum(105, 57, dummykyuyo.shakei, shu, 12, lm, tm, sfont, sdrawformat, 0, g)
             '徴収猶予
             moji30 = prngensen.taitukihi
             ' The mark and both dates print only when characters 3–4 are non-zero, e.g. "000512"
             ' prints "05" and "12".
             If Val(Trim(Mid(moji30, 3, 2))) = 0 Then
             Else
-                .hyoujitext(85.0!, 83, "○", define_v, lm, tm, sfont, sdrawformat, 0.0!, g)
-                .hyoujitext(103.0!, 83, Mid(moji30, 3, 2), define_v, lm, tm, sfont, sdrawformat, 0.0!, g)
-                .hyoujitext(110.0!, 83, Mid(moji30, 5, 2), define_v, lm, tm, sfont, sdrawformat, 0.0!, g)
+                .hyoujitext(85.0!, 83, "○", shu, lm, tm, sfont, sdrawformat, 0.0!, g)
+                .hyoujitext(103.0!, 83, Mid(moji30, 3, 2), shu, lm, tm, sfont, sdrawformat, 0.0!, g)
+                .hyoujitext(110.0!, 83, Mid(moji30, 5, 2), shu, lm, tm, sfont, sdrawformat, 0.0!, g)
             End If
 
 
