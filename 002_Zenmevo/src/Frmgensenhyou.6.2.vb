@@ -24,11 +24,8 @@ Partial Public Class Frmgensenhyou
         Dim myBrush As SolidBrush = New SolidBrush(Color.Green)
         Dim pointFontz As Integer = 10
         Dim myFont As Font = New Font("ＭＳ Ｐ明朝", pointFontz, FontStyle.Regular)
-        Dim kyotai As Integer
-        Dim kyotaiu As Integer
-        Dim kyotaib As Integer
         CsmDocument1.kihonsettei(lm, tm, g)
-        CsmDocument1.setfont(myFont, pointFontz, kyotai, kyotaiu, kyotaib)
+        CsmDocument1.setfont(myFont, pointFontz, 0, 0, 0)
 
         ' From here on, a runtime error does not stop the page. Execution continues with the next
         ' statement.

@@ -66,7 +66,6 @@ Partial Public Class frmgensenhyou
     Private Sub suutinyu0_GotFocus(sender As Object, e As System.EventArgs) Handles suutinyu0.GotFocus
 
 
-        Dim index As Integer = 1
-        namaehyouji(index)
+        namaehyouji(1)
     End Sub
 End Class

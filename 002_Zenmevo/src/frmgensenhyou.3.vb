@@ -90,7 +90,7 @@ Partial Public Class frmgensenhyou
         Dim sin_seinenkinsisyutu As Object = ""
         Dim tahuyou As Object = ""
         Dim utikokunenkin, yobi23, houjinbangou, haraisaki1, shahuri2, shakun2, shakubun2, shamynumber2 As Object
-        Dim moji, suuti, setarinen, setarituki, setaribi As String
+        Dim moji, suuti, setarinen As String
         Dim kingaku As Long = nentyoudata.utikokunenkin
         utikokunenkin = kingaku
         yobi23 = ""
@@ -500,8 +500,7 @@ Partial Public Class frmgensenhyou
         End Select
         yakumei = moji
         shaName = Trim(kojindata.shanamae)
-        suuti = Trim(kojindata.shatokoro1) & Trim(kojindata.shatokoro2)
-        moji = suuti
+        moji = Trim(kojindata.shatokoro1) & Trim(kojindata.shatokoro2)
         ' The joined address is cut to its first 60 characters before widening.
         If Len(moji) >= 60 Then
             moji = Trim(Mid(moji, 1, 60))
@@ -535,12 +534,9 @@ Partial Public Class frmgensenhyou
         End Select
         ' shaseinen is read as three two-character parts. Example: "451231" gives year "45",
         ' month "12" and day "31". These stay text, so leading zeros are kept.
-        setarinen = Mid(kojindata.shaseinen, 1, 2)
-        setarituki = Mid(kojindata.shaseinen, 3, 2)
-        setaribi = Mid(kojindata.shaseinen, 5, 2)
-        seinen = setarinen
-        seituki = setarituki
-        seibi = setaribi
+        seinen = Mid(kojindata.shaseinen, 1, 2)
+        seituki = Mid(kojindata.shaseinen, 3, 2)
+        seibi = Mid(kojindata.shaseinen, 5, 2)
         ' A hire counts only when shanyugen is 4, the first two characters of shanyusha equal
         ' the current year, and the month characters are at least 1. Both inner branches set
         ' the same values; the split only records the case.

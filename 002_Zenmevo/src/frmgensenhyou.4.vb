@@ -477,8 +477,7 @@ Partial Public Class frmgensenhyou
         yakumei = denden
         shamei = Trim(datateigi.kojindata.shanamae)
 
-        ii = Trim(datateigi.kojindata.shatokoro1) + Trim(datateigi.kojindata.shatokoro2)
-        denden = ii
+        denden = Trim(datateigi.kojindata.shatokoro1) + Trim(datateigi.kojindata.shatokoro2)
         ' The address is cut to 60 characters before widening. Length is counted in characters,
         ' and Trim then drops any trailing spaces left at the cut.
         If Len(denden) >= 60 Then
@@ -515,23 +514,12 @@ Partial Public Class frmgensenhyou
             Case Else
                 kyuyoseigen = 9
         End Select
-        Dim han1 As String
 
         ' shaseinen is split into three two-character parts. For example, "450312" gives "45",
         ' "03", "12". These stay strings and are written quoted.
-        han1 = Mid(datateigi.kojindata.shaseinen, 1, 2)
-
-        Dim han2 As String
-
-        han2 = Mid(datateigi.kojindata.shaseinen, 3, 2)
-
-
-        Dim han3 As String
-
-        han3 = Mid(datateigi.kojindata.shaseinen, 5, 2)
-        shouwa = han1
-        getu = han2
-        hi = han3
+        shouwa = Mid(datateigi.kojindata.shaseinen, 1, 2)
+        getu = Mid(datateigi.kojindata.shaseinen, 3, 2)
+        hi = Mid(datateigi.kojindata.shaseinen, 5, 2)
 
         Dim shanyuku As Long
 

@@ -25,7 +25,6 @@ Partial Public Class frmgensenhyou
         Dim moji As Long
         Dim shiftmoji As Double
         Dim wari As Integer
-        Dim honin As Long
         Dim kurai As Integer
         Dim nenrei As String
 
@@ -378,16 +377,14 @@ Partial Public Class frmgensenhyou
                             FileName1 = ""
                     End Select
                     .hyoujitext(55 + x, 176 + y, FileName1, kurai, lm, tm, sfont, sdrawformat, 0, g)
-                    honin = nentyoudata.honhitorioya
-                    If honin = 1 Then
+                    If nentyoudata.honhitorioya = 1 Then
                         FileName1 = "○"
                     Else
                         FileName1 = ""
                     End If
                     .hyoujitext(60 + x, 176 + y, FileName1, kurai, lm, tm, sfont, sdrawformat, 0, g)
                     '勤労学生
-                    honin = nentyoudata.honkinrou
-                    If honin = 1 Then
+                    If nentyoudata.honkinrou = 1 Then
                         FileName1 = "○"
                     Else
                         FileName1 = ""
