@@ -183,22 +183,22 @@ Public Class frmkamoku
         End Select
     End Sub
     Private Sub kamocodenyu_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles kamocodenyu.LostFocus
-        Dim Rtn As Integer
+        Dim ix As Integer
         ' kamokuhenno ends at 0 when no code matches. Both the name edit and the save treat 0 as
         ' "nothing to change".
-        For Rtn = 1 To 197
-            If Val(kamocodenyu.Value) = datateigi.kamoku(Rtn).kamokucode Then
+        For ix = 1 To 197
+            If Val(kamocodenyu.Value) = datateigi.kamoku(ix).kamokucode Then
                 ' Only this copy is edited on leaving the name field. The save reads the name from
                 ' kamomeinyu instead.
-                datateigi.dummykamoku = datateigi.kamoku(Rtn)
-                datateigi.kamokuhenno = Rtn
+                datateigi.dummykamoku = datateigi.kamoku(ix)
+                datateigi.kamokuhenno = ix
                 kamomeinyu.Text = datateigi.dummykamoku.kamokumei
                 Exit For
             Else
                 datateigi.kamokuhenno = 0
                 kamomeinyu.Text = ""
             End If
-        Next Rtn
+        Next ix
     End Sub
     Private Sub kamomeinyu_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles kamomeinyu.LostFocus
         If datateigi.kamokuhenno >= 1 Then
@@ -230,15 +230,15 @@ Public Class frmkamoku
     End Sub
 
     Private Sub datanyu1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles datanyu1.LostFocus, datanyu2.LostFocus
-        Dim txt As TextBox, bik As Double
+        Dim txt As TextBox, bangou As Double
         txt = sender
         ' The field number comes from the name suffix: 1 is the salary field and 2 is the bonus
         ' field.
         Dim Name As String = Trim(Replace(txt.Name, "datanyu", ""))
         Dim kamokumei As String = ""
-        bik = Val(Name)
+        bangou = Val(Name)
         Dim ix As Integer
-        Select Case bik
+        Select Case bangou
             Case 1
                 ' A zero or empty entry falls back to code 832. The bonus field falls back to 834.
                 If Val(datanyu1.Value) = 0 Then datanyu1.Text = "832"
