@@ -43,9 +43,9 @@ Public Class frmSentaku
     End Sub
 
     Private Sub frmnamae_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Dim yobi As String
-        yobi = System.Diagnostics.Process.GetCurrentProcess.ProcessName
-        Dim objProcessArray() As Process = Process.GetProcessesByName(yobi)
+        Dim processName As String
+        processName = System.Diagnostics.Process.GetCurrentProcess.ProcessName
+        Dim objProcessArray() As Process = Process.GetProcessesByName(processName)
         ' GetProcessesByName also returns this process, so an upper bound above 0 means another
         ' copy with the same name is already running, and this copy quits.
         If UBound(objProcessArray) > 0 Then
