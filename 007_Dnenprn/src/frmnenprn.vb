@@ -163,30 +163,30 @@ Public Class frmnenprn
         Dim sfont As Font
         Dim sfontsize As Integer
         Dim line As Single = 0.2
-        Dim sdate As String
+        Dim nenfilename As String
 
         spen = New Pen(Color.Black, line)
         sbrush = New SolidBrush(Color.Green)
         sfontsize = 8
         sfont = New System.Drawing.Font("ＭＳ Ｐ明朝", sfontsize, FontStyle.Regular)
 
-        Dim sukuritu As Single
-        Dim hyoujbai As Integer
-        Dim hyoujtatebalanc As Integer
-        Dim sdrawbalanc As Integer
+        Dim tm As Single
+        Dim bold As Integer
+        Dim underline As Integer
+        Dim italic As Integer
 
         Dim row As Single
-        hyoujbai = 0
-        sdrawbalanc = 0
-        hyoujtatebalanc = 0
-        Call CsmDocument1.kihonsettei(lm, sukuritu, g)
-        Call CsmDocument1.setfont(sfont, sfontsize, hyoujbai, sdrawbalanc, hyoujtatebalanc)
-        sdate = datateigi.Fname & "\nentyousei.kyu"
+        bold = 0
+        italic = 0
+        underline = 0
+        Call CsmDocument1.kihonsettei(lm, tm, g)
+        Call CsmDocument1.setfont(sfont, sfontsize, bold, italic, underline)
+        nenfilename = datateigi.Fname & "\nentyousei.kyu"
         ' nentyousei.kyu is a random-access file of fixed-size records. The record length here
         ' must equal the one used when Textex2_GotFocus created the file, or FileGet reads records
         ' at the wrong offsets. File number 9 is opened on every page and closed at the end of
         ' this handler.
-        FileOpen(9, sdate, OpenMode.Random, , , Len(datateigi.nentyoudata))
+        FileOpen(9, nenfilename, OpenMode.Random, , , Len(datateigi.nentyoudata))
 
         With CsmDocument1
             .DefaultPageSettings.Landscape = True
@@ -197,7 +197,7 @@ Public Class frmnenprn
                     ' n sits at y 19 + n*10, so 17 employees reach row 17 and the totals land on
                     ' row 18.
                     row = 1
-                    itiranwaku(row, lm, sukuritu, sfont, sdrawformat, spen, sbrush, g)
+                    itiranwaku(row, lm, tm, sfont, sdrawformat, spen, sbrush, g)
                     Do
                         datateigi.datashoki(7)
                         datateigi.datashoki(10)
@@ -214,7 +214,7 @@ Public Class frmnenprn
                         If datateigi.nentyoudata.nentyouku <> 1 Then
                             Call genbonyusen()
                         End If
-                        Call prnnenntyouitirantoku(row, lm, sukuritu, sfont, sdrawformat, spen, sbrush, g)
+                        Call prnnenntyouitirantoku(row, lm, tm, sfont, sdrawformat, spen, sbrush, g)
                         row = row + 1
                         'データが17人分超えた場合OR最終頁　の改頁処理　
                         If (datateigi.shainbangou - datateigi.shano1 + 1) Mod 17 = 0 Or datateigi.shainbangou >= datateigi.shano2 Then
@@ -228,7 +228,7 @@ Public Class frmnenprn
                     ' Otherwise it is moved one past the last employee printed, because the next
                     ' PrintPage call starts from it.
                     If datateigi.shainbangou >= datateigi.shano2 Then
-                        Call prnnenntyouitigoukei(row, lm, sukuritu, sfont, sdrawformat, spen, sbrush, g)
+                        Call prnnenntyouitigoukei(row, lm, tm, sfont, sdrawformat, spen, sbrush, g)
                         datateigi.shainbangou = datateigi.shano1
                         e.HasMorePages = False
                     Else
@@ -248,8 +248,8 @@ Public Class frmnenprn
                         ' half page. Skipped employees still advance shainbangou, so one page can
                         ' span many codes. A range with no marked employee gives one blank page.
                         If datateigi.nentyoudata.nentyouku = 1 Then
-                            Call wakuhyouji(row, lm, sukuritu, sfont, sdrawformat, spen, sbrush, g)
-                            Call prnnenntyoudata(row, lm, sukuritu, sfont, sdrawformat, g)
+                            Call wakuhyouji(row, lm, tm, sfont, sdrawformat, spen, sbrush, g)
+                            Call prnnenntyoudata(row, lm, tm, sfont, sdrawformat, g)
                             row = row + 1
                         End If
 
@@ -285,8 +285,8 @@ Public Class frmnenprn
                         ' results for the employee just loaded.
                         If datateigi.nentyoudata.nentyouku = 1 Then
                             Call jyukeisan.jyu_keisan()
-                            Call jyu_wakuhyouji(row, lm, sukuritu, sfont, sdrawformat, spen, sbrush, g)
-                            Call prn_jyuumindata(row, lm, sukuritu, sfont, sdrawformat, g)
+                            Call jyu_wakuhyouji(row, lm, tm, sfont, sdrawformat, spen, sbrush, g)
+                            Call prn_jyuumindata(row, lm, tm, sfont, sdrawformat, g)
                             row = row + 1
                         End If
 
@@ -1425,9 +1425,7 @@ Public Class frmnenprn
                 With CsmDocument1
                     .PrinterSettings = Me.PrintDialog1.PrinterSettings
                     .DefaultPageSettings.Landscape = True
-                    Dim printerdata As String
-                    printerdata = PrintDialog1.PrinterSettings.PrinterName
-                    .PrinterSettings.PrinterName = printerdata
+                    .PrinterSettings.PrinterName = PrintDialog1.PrinterSettings.PrinterName
                     .Print()
                 End With
             End If
