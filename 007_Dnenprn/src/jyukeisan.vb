@@ -855,13 +855,13 @@ Module jyukeisan
 
                 '' 所得控除計
             Case 61
-                jyu_nentyoukeisan = CDec(nentyoudata.sonotakoujo + nentyoudata.kyushaho + nentyoudata.sinkokushaho + _
+                jyu_nentyoukeisan = nentyoudata.sonotakoujo + nentyoudata.kyushaho + nentyoudata.sinkokushaho + _
                                         nentyoudata.shoukibo + nentyoudata.seimeikoujo + nentyoudata.sontankikoujo + _
-                                        nentyoudata.sontyoukikoujo)
+                                        nentyoudata.sontyoukikoujo
 
                 '' 配偶者 扶養
-                jyu_nentyoukeisan = CDec(jyu_nentyoukeisan) + CDec(nentyoudata.haitokugaku)
-                jyu_nentyoukeisan = CDec(jyu_nentyoukeisan) + CDec(nentyoudata.haiguugaku)
+                jyu_nentyoukeisan = CDec(jyu_nentyoukeisan) + nentyoudata.haitokugaku
+                jyu_nentyoukeisan = CDec(jyu_nentyoukeisan) + nentyoudata.haiguugaku
 
         End Select
 
