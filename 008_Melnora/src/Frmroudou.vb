@@ -67,24 +67,24 @@ Public Class Frmroudou
 Handles CsmDocument1.PrintPage
 
     Dim g As Graphics = ev.Graphics
-    Dim rowlen As Single
-    Dim numlen As Single
+    Dim lm As Single
+    Dim tm As Single
     Dim drawFormat As New StringFormat
     Dim pen As New System.Drawing.Pen(Color.Black, 0.25)
     Dim brush As New SolidBrush(Color.Green)
     Dim fontsize As Integer = 10
     Dim sfont As New Font("ＭＳ Ｐ明朝", fontsize, FontStyle.Regular) '//////////フォント
-    Dim tenbai As Integer = 0
-    Dim bai As Integer = 0
-    Dim moji As Integer = 0
+    Dim bold As Integer = 0
+    Dim italic As Integer = 0
+    Dim underline As Integer = 0
 
-    Dim roulen As Single
+    Dim row As Single
 
     With CsmDocument1
-      .kihonsettei(rowlen, numlen, g)    '//最初に１回だけ必要
-      .setfont(sfont, fontsize, tenbai, bai, moji)
+      .kihonsettei(lm, tm, g)    '//最初に１回だけ必要
+      .setfont(sfont, fontsize, bold, italic, underline)
     End With
-    roulen = 0
+    row = 0
 
     CsmDocument1.DefaultPageSettings.Landscape = True
 
@@ -96,9 +96,9 @@ Handles CsmDocument1.PrintPage
 
     Call Seizou_goukei() ' 製造経費　常用雇入期間集計
 
-    Call Hyoujiwaku(roulen, rowlen, numlen, sfont, drawFormat, pen, brush, g)
+    Call Hyoujiwaku(row, lm, tm, sfont, drawFormat, pen, brush, g)
 
-    Call Prnroudou(roulen, rowlen, numlen, sfont, drawFormat, g)
+    Call Prnroudou(row, lm, tm, sfont, drawFormat, g)
 
     drawFormat.Dispose()
     pen.Dispose()
