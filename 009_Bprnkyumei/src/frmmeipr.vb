@@ -270,9 +270,7 @@ Public Class frmmeipr
             '源泉課税
             .hyoujinum(85, 83 + row, kyuyo.genkazei, warifont, 12, lm, tm, sfont, sdrawformat, 0, g)
             '扶養
-            Dim dat As Int64 = kyuyo.huyou
-
-            .hyoujinum(120, 83 + row, dat, warifont, 12, lm, tm, sfont, sdrawformat, 0, g)
+            .hyoujinum(120, 83 + row, kyuyo.huyou, warifont, 12, lm, tm, sfont, sdrawformat, 0, g)
             '源泉税
             .hyoujinum(155, 83 + row, kyuyo.gensen, warifont, 12, lm, tm, sfont, sdrawformat, 0, g)
             '住民税
@@ -420,21 +418,18 @@ Public Class frmmeipr
             Dim tannka As Int64 = kyuyo.kyutanka
             .hyoujinum(73, 126 + row, tannka, warifont, 12, lm, tm, sfont, sdrawformat, 0, g)
 
-            inum = kyuyo.tikoku
-            .hyoujinum(90, 126 + row, inum, warifont, 3, lm, tm, sfont, sdrawformat, 0, g)
+            .hyoujinum(90, 126 + row, kyuyo.tikoku, warifont, 3, lm, tm, sfont, sdrawformat, 0, g)
 
-            inum = kyuyo.yukyuhi
-            .hyoujinum(110, 126 + row, inum, warifont, 3, lm, tm, sfont, sdrawformat, 0, g)
+            .hyoujinum(110, 126 + row, kyuyo.yukyuhi, warifont, 3, lm, tm, sfont, sdrawformat, 0, g)
 
-            inum = kyuyo.yukyuzan
-            .hyoujinum(130, 126 + row, inum, warifont, 3, lm, tm, sfont, sdrawformat, 0, g)
+            .hyoujinum(130, 126 + row, kyuyo.yukyuzan, warifont, 3, lm, tm, sfont, sdrawformat, 0, g)
 
             ' kaigo is already part of the health figure in the upper grid. Here it is shown on
             ' its own.
             inum = kyuyo.kaigo
             .hyoujinum(160, 126 + row, inum, warifont, 12, lm, tm, sfont, sdrawformat, 0, g)
 
-            If "7" = 6 Then
+            If cdnen = 6 Then
                 If gznyusen.teigengaku.nyukakunin = 1 And gznyusen.teigengaku.toukoujo >= 1 Then
 
                     .hyoujitext(70, 106 + row, "☆☆ 定額減税　              　円 ☆☆", warifont, lm, tm, sfont, sdrawformat, 0, g)
@@ -471,22 +466,22 @@ Public Class frmmeipr
         Dim ssize As Integer = 10
         Dim sfont As New Font("ＭＳ Ｐ明朝", ssize, FontStyle.Regular)
         Dim intrevision As Single
-        Dim srotate As Integer = 0
-        Dim shalf As Integer = 0
+        Dim sbold As Integer = 0
         Dim sitalic As Integer = 0
+        Dim sunderline As Integer = 0
 
         CsmDocument1.kihonsettei(lm, tm, g)
 
-        CsmDocument1.setfont(sfont, ssize, srotate, shalf, sitalic)
+        CsmDocument1.setfont(sfont, ssize, sbold, sitalic, sunderline)
 
-        Dim lm2 As Single = 0
+        Dim row As Single = 0
         With CsmDocument1
             .DefaultPageSettings.Landscape = False
             datanyusen(10)
             Do
 
                 sentakushano = namae(shainbangou).shano
-                If "7" = 6 Then
+                If cdnen = 6 Then
                     kojindata.shano = namae(shainbangou).shano
                     gznyusen.gzdatanyusen(2)
                     gznyusen.gzdatanyusen(9)
@@ -498,15 +493,15 @@ Public Class frmmeipr
 
                 datanyusen(37)
 
-                hyoujiwaku(lm2, lm, tm, sfont, sdrawformat, spen, sbrush, g)
-                hyoujidata(lm2, lm, tm, sfont, sdrawformat, g)
+                hyoujiwaku(row, lm, tm, sfont, sdrawformat, spen, sbrush, g)
+                hyoujidata(row, lm, tm, sfont, sdrawformat, g)
 
-                ' lm2 is passed as row. At 0 the upper slip is drawn and at 150 the lower one,
-                ' alternating slip by slip.
-                If lm2 = 0 Then
-                    lm2 = 150
+                ' At row 0 the upper slip is drawn and at 150 the lower one, alternating slip by
+                ' slip.
+                If row = 0 Then
+                    row = 150
                 Else
-                    lm2 = 0
+                    row = 0
                 End If
                 ' Two slips go on each sheet. The loop stops after the second slip counted from
                 ' shano1, or at shano2. With shano1=3 and shano2=7 the pages hold 3-4, 5-6 and 7.
