@@ -10,7 +10,7 @@ Partial Public Class VoucherPrintForm
 
         Dim wareki As String
         Dim hido As Integer = 0
-        Dim haaiphone1 As Integer
+        Dim i As Integer
 
         With CsmDocument1
             '文字幅の設定（全体）
@@ -54,13 +54,10 @@ Partial Public Class VoucherPrintForm
                 End If
             Next
 
-            ' The debit row count is kept here because kmkzau counts credit rows separately,
-            ' starting from 0.
-            Dim sionokzau As Single
-            sionokzau = sykazu
 
 
             '仮仮仮仮仮仮仮
+            ' kmkzau counts the credit rows separately, starting from 0.
             Dim kmkzau As Single = 0
             '諸衝引キのデータがあったとき
 
@@ -160,8 +157,8 @@ Partial Public Class VoucherPrintForm
             End If
 
             '仮仮仮仮仮仮仮
-            If sionokzau > kmkzau Then
-                kmkzau = sionokzau
+            If sykazu > kmkzau Then
+                kmkzau = sykazu
             End If
 
             '合計の出力
@@ -189,9 +186,9 @@ Partial Public Class VoucherPrintForm
             ' Rules run from y = 37 to y = kmkzau * 10 + 37, one under the heading and one
             ' under each printed row; with kmkzau = 6 they fall at 37, 47, ... 97, and the
             ' last one meets the bottom edge of the inner box.
-            For haaiphone1 = 1 To kmkzau + 1
-                Dim handan As Single = 27 + haaiphone1 * 10
-                .hyouLine(35, handan, 255, handan, 0, hido, lm, tm, spen, sbrush, g)
+            For i = 1 To kmkzau + 1
+                Dim sen As Single = 27 + i * 10
+                .hyouLine(35, sen, 255, sen, 0, hido, lm, tm, spen, sbrush, g)
             Next
 
             '投入頁項目行線（数値）
@@ -216,14 +213,10 @@ Partial Public Class VoucherPrintForm
         Dim kingakudata As String = ""
         Dim tekiyoudata As String = ""
 
-        Dim i As Integer
         '1の時は給与転送　2の時は証憑のパラメータ
-
-        i = sen
-
         ' A sen other than 1 or 2 leaves all four values empty, and the chosen slot is then
         ' cleared rather than left as it was.
-        Select Case i
+        Select Case sen
             Case 1
                 kamokumei = datateigi.kyudentoutal(a).kamokumei
                 kamokucode = datateigi.kyudentoutal(a).kamokucode
@@ -314,12 +307,8 @@ Partial Public Class VoucherPrintForm
         Dim kingakudata As String = ""
         Dim tekiyoudata As String = ""
 
-        Dim i As Integer
         '1の時は給与転送　2の時は証憑のパラメータ
-
-        i = sen
-
-        Select Case i
+        Select Case sen
             Case 1
                 kamokumei = datateigi.kyudentoutal(a).kamokumei
                 kamokucode = datateigi.kyudentoutal(a).kamokucode
@@ -406,7 +395,6 @@ Partial Public Class VoucherPrintForm
     Public Sub TransferEntries()
 
         Dim i As Integer
-        Dim kamoku As String = ""
 
 
         Dim syoz As Integer  '証憑の行数カウント
@@ -443,36 +431,31 @@ Partial Public Class VoucherPrintForm
         If datateigi.goukeishouyo.kenpo <> 0 Then
             ' The shodenkamoku index is fixed per kind, 1 for health insurance through 9 for
             ' the bonus, and matches the index hyoujidatatoku prints for the same kind.
-            i = 1
-            kasiokikae(2, syoz, i, datateigi.goukeishouyo.kenpo, "健康保険料")
+            kasiokikae(2, syoz, 1, datateigi.goukeishouyo.kenpo, "健康保険料")
             datateigi.kasitoutal = datateigi.kasitoutal + datateigi.goukeishouyo.kenpo
             syoz = syoz + 1
         End If
         If datateigi.goukeishouyo.kousei <> 0 Then
-            i = 2
-            kasiokikae(2, syoz, i, datateigi.goukeishouyo.kousei, "厚生年金料")
+            kasiokikae(2, syoz, 2, datateigi.goukeishouyo.kousei, "厚生年金料")
             datateigi.kasitoutal = datateigi.kasitoutal + datateigi.goukeishouyo.kousei
             syoz = syoz + 1
         End If
 
         If datateigi.goukeishouyo.koyou <> 0 Then
-            i = 3
-            kasiokikae(2, syoz, i, datateigi.goukeishouyo.koyou, "雇用保険料")
+            kasiokikae(2, syoz, 3, datateigi.goukeishouyo.koyou, "雇用保険料")
             datateigi.kasitoutal = datateigi.kasitoutal + datateigi.goukeishouyo.koyou
             syoz = syoz + 1
         End If
 
         If datateigi.goukeishouyo.dummykoyou <> 0 Then
-            i = 4
-            kasiokikae(2, syoz, i, datateigi.goukeishouyo.dummykoyou, "雇用保険料")
+            kasiokikae(2, syoz, 4, datateigi.goukeishouyo.dummykoyou, "雇用保険料")
             datateigi.kasitoutal = datateigi.kasitoutal + datateigi.goukeishouyo.dummykoyou
             syoz = syoz + 1
         End If
 
 
         If datateigi.goukeishouyo.gensen <> 0 Then
-            i = 5
-            kasiokikae(2, syoz, i, datateigi.goukeishouyo.gensen, "源泉所得税")
+            kasiokikae(2, syoz, 5, datateigi.goukeishouyo.gensen, "源泉所得税")
             datateigi.kasitoutal = datateigi.kasitoutal + datateigi.goukeishouyo.gensen
             syoz = syoz + 1
         End If
@@ -482,32 +465,24 @@ Partial Public Class VoucherPrintForm
             ' Deductions 1 to 3 and the bonus get an empty memo on the form, while the printed
             ' slip labels the first three from kyuyoteate(21) to (23) and the bonus with a
             ' fixed word.
-            kamoku = ""
-            i = 6
-            kasiokikae(2, syoz, i, datateigi.goukeishouyo.koujo1, kamoku)
+            kasiokikae(2, syoz, 6, datateigi.goukeishouyo.koujo1, "")
             datateigi.kasitoutal = datateigi.kasitoutal + datateigi.goukeishouyo.koujo1
             syoz = syoz + 1
         End If
 
         If datateigi.goukeishouyo.koujo2 <> 0 Then
-            kamoku = ""
-            i = 7
-            kasiokikae(2, syoz, i, datateigi.goukeishouyo.koujo2, kamoku)
+            kasiokikae(2, syoz, 7, datateigi.goukeishouyo.koujo2, "")
             datateigi.kasitoutal = datateigi.kasitoutal + datateigi.goukeishouyo.koujo2
             syoz = syoz + 1
         End If
 
         If datateigi.goukeishouyo.koujo3 <> 0 Then
-            kamoku = ""
-            i = 8
-            kasiokikae(2, syoz, i, datateigi.goukeishouyo.koujo3, kamoku)
+            kasiokikae(2, syoz, 8, datateigi.goukeishouyo.koujo3, "")
             datateigi.kasitoutal = datateigi.kasitoutal + datateigi.goukeishouyo.koujo3
             syoz = syoz + 1
         End If
         If datateigi.goukeishouyo.shikyukingaku <> 0 Then
-            kamoku = ""
-            i = 9
-            kasiokikae(2, syoz, i, datateigi.goukeishouyo.shikyukingaku, kamoku)
+            kasiokikae(2, syoz, 9, datateigi.goukeishouyo.shikyukingaku, "")
             datateigi.kasitoutal = datateigi.kasitoutal + datateigi.goukeishouyo.shikyukingaku
         End If
 
