@@ -85,10 +85,10 @@ Public Class frmkihonB
         textBox1 = CType(sender, TextBox)
 
         Dim strA As String = Trim(textBox1.Name.Replace("suutinyu", ""))
-        Dim myint As Double = Val(strA)
+        Dim bangou As Double = Val(strA)
         ' The field index comes from the name suffix; Left on the first field has nowhere to go,
         ' so it beeps.
-        If myint = 0 AndAlso e.KeyCode = Keys.Left Then
+        If bangou = 0 AndAlso e.KeyCode = Keys.Left Then
             Beep()
         End If
     End Sub

@@ -48,7 +48,7 @@ Public Class frmkihonA
         ' Last month's figures are shown only when the pay type matches last month's. This uses
         ' the saved pay type if the entry was confirmed, otherwise the employee's current one.
         If datateigi.kyuyo.nyukakunin = 1 Then
-            If datateigi.kaidata.nen = "7" And datateigi.keisantuki = 1 Then
+            If datateigi.kaidata.nen = datateigi.cdnen And datateigi.keisantuki = 1 Then
                 If datateigi.zenkyuyo.nyukakunin = 1 Then
                     kakuninumu = 1
                 End If
@@ -59,7 +59,7 @@ Public Class frmkihonA
                 End If
             End If
         Else
-            If datateigi.kaidata.nen = "7" And datateigi.keisantuki = 1 Then
+            If datateigi.kaidata.nen = datateigi.cdnen And datateigi.keisantuki = 1 Then
                 If datateigi.zenkyuyo.nyukakunin = 1 Then
                     kakuninumu = 1
                 End If
@@ -102,15 +102,15 @@ Public Class frmkihonA
     Private Sub suutinyu0_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles suutinyu8.KeyDown, suutinyu7.KeyDown, suutinyu6.KeyDown, suutinyu5.KeyDown, suutinyu4.KeyDown, suutinyu3.KeyDown, suutinyu2.KeyDown, suutinyu1.KeyDown, suutinyu0.KeyDown
         Dim aa As TextBox
         Dim tmp As String
-        Dim sippa As Double
+        Dim bangou As Double
         aa = sender
         ' The field index comes from the control name, so renaming a suutinyu box changes this
         ' behaviour.
         tmp = Trim(Replace(aa.Name, "suutinyu", ""))
-        sippa = Val(tmp)
+        bangou = Val(tmp)
 
         ' Left arrow on the first field beeps, since there is no earlier field.
-        If sippa = 0 Then
+        If bangou = 0 Then
             If e.KeyCode = Keys.Left Then
                 Beep()
             End If

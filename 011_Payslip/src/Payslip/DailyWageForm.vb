@@ -36,7 +36,7 @@ Public Class frmhikyu
     Private Sub suutinyu0_GotFocus(sender As Object, e As EventArgs) Handles suutinyu0.GotFocus
         Dim a As Integer = 0
         If kyuyo.nyukakunin = 1 Then
-            If kaidata.nen = "7" And keisantuki = 1 Then
+            If kaidata.nen = cdnen And keisantuki = 1 Then
                 If zenkyuyo.nyukakunin = 1 Then
                     a = 1
                 End If
@@ -44,7 +44,7 @@ Public Class frmhikyu
                 If kyuyo.shakyuku = zenkyuyo.shakyuku Then a = 1
             End If
         Else
-            If kaidata.nen = "7" And keisantuki = 1 Then
+            If kaidata.nen = cdnen And keisantuki = 1 Then
                 If zenkyuyo.nyukakunin = 1 Then
                     a = 1
                 End If

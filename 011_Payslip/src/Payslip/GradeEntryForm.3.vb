@@ -74,7 +74,7 @@ Partial Public Class frmkyuuyo
         ' kept. Otherwise it is looked up from the taxable amount after insurance, the dependant
         ' count and shazeiku.
         If kojindata.shazeiku = 3 Then
-            If "7" = 6 And keisantuki >= 6 Then
+            If cdnen = 6 And keisantuki >= 6 Then
                 teigengaku.maegensenzei = teigengaku.maegensenzei
                 If teigengaku.maegensenzei >= teigengaku.maegenzeizan Then
                     teigengaku.toukoujo = teigengaku.maegenzeizan
@@ -95,7 +95,7 @@ Partial Public Class frmkyuuyo
         Else
             kyuyo.gensen = kyuryou.csvgensen(kyuyo.genkazei, Val(kyuyo.huyou), kojindata.shazeiku)
 
-            If "7" = 6 And keisantuki >= 6 Then
+            If cdnen = 6 And keisantuki >= 6 Then
                 teigengaku.maegensenzei = kyuyo.gensen
                 dummyteigengaku.maegensenzei = kyuyo.gensen
                 If teigengaku.maegensenzei >= teigengaku.maegenzeizan Then
@@ -256,16 +256,16 @@ Partial Public Class frmkyuuyo
         suutinyu20.Click, suutinyu21.Click, suutinyu22.Click, suutinyu23.Click, suutinyu24.Click
         Dim txt As TextBox = DirectCast(sender, TextBox)
         Dim kabangou As String = Trim(txt.Name.Replace("suutinyu", ""))
-        Dim aide As Double = Val(kabangou)
-        If aide = 0 Then
+        Dim bangou As Double = Val(kabangou)
+        If bangou = 0 Then
             Me.Hide()
             frmkihonA.Show()
             Me.Show()
-        ElseIf aide = 1 Then
+        ElseIf bangou = 1 Then
             Me.Hide()
             frmzangyou.Show()
             Me.Show()
-        ElseIf aide = 2 Then
+        ElseIf bangou = 2 Then
             Me.Hide()
             frmkyuujitu.Show()
             Me.Show()
@@ -283,20 +283,20 @@ Partial Public Class frmkyuuyo
         ' after these lines may use this instance.
         Dim txt As TextBox = DirectCast(sender, TextBox)
         Dim kabangou As String = Trim(txt.Name.Replace("suutinyu", ""))
-        Dim aide As Double = Val(kabangou)
-        If aide = 0 Then
+        Dim bangou As Double = Val(kabangou)
+        If bangou = 0 Then
             Me.Close()
             Me.Dispose()
             frmkihonA.Show()
-        ElseIf aide = 1 Then
+        ElseIf bangou = 1 Then
             Me.Close()
             Me.Dispose()
             frmzangyou.Show()
-        ElseIf aide = 2 Then
+        ElseIf bangou = 2 Then
             Me.Close()
             Me.Dispose()
             frmkyuujitu.Show()
-        ElseIf aide = 18 Then
+        ElseIf bangou = 18 Then
         End If
 
     End Sub

@@ -15,7 +15,7 @@ Partial Public Class frmkyuuyo
         ci = shikyuhi
         ci = kyuyo.juumin
         ci = kyuyo.shikyuhi
-        If "7" = 6 And keisantuki >= 6 Then
+        If cdnen = 6 And keisantuki >= 6 Then
             ' The reduction amount comes off the remaining balance: a balance of 30000 with
             ' toukoujo 5000 leaves 25000.
             teigendata.zangaku = teigendata.zangaku - teigengaku.toukoujo
@@ -108,7 +108,7 @@ Partial Public Class frmkyuuyo
     End Sub
     Private Sub suutinyu17_LostFocus(sender As Object, e As EventArgs) Handles suutinyu17.LostFocus
         '従前（現）項目入力中に発生するイベント
-        If "7" = 6 And keisantuki >= 6 Then
+        If cdnen = 6 And keisantuki >= 6 Then
             Call gzdatanyusen(9)
             frmgenkeisan.Owner = Me
             frmgenkeisan.Location = Me.FlowLayoutPanel1.PointToScreen(Me.kamoku16.Location)

@@ -45,7 +45,7 @@ Public Class frmjikyu
         ' style compared is the saved month's if this month is already confirmed, otherwise the
         ' person's own. For year "7", month 1, last month need only be confirmed.
         If datateigi.kyuyo.nyukakunin = 1 Then
-            If (datateigi.kaidata.nen = "7" And datateigi.keisantuki = 1) Then
+            If (datateigi.kaidata.nen = datateigi.cdnen And datateigi.keisantuki = 1) Then
                 If datateigi.zenkyuyo.nyukakunin = 1 Then
                     shori = 1
                 End If
@@ -55,7 +55,7 @@ Public Class frmjikyu
                 End If
             End If
         Else
-            If (datateigi.kaidata.nen = "7" And datateigi.keisantuki = 1) Then
+            If (datateigi.kaidata.nen = datateigi.cdnen And datateigi.keisantuki = 1) Then
                 If datateigi.zenkyuyo.nyukakunin = 1 Then
                     shori = 1
                 End If
@@ -91,9 +91,9 @@ Public Class frmjikyu
         Dim cbox As TextBox = sender
         ' The column comes from the control name, so renaming a suutinyu box changes which one
         ' beeps on Left.
-        Dim srec As String = Trim(cbox.Name.Replace("suutinyu", ""))
-        Dim vct As Double = Val(srec)
-        If vct = 0 Then
+        Dim kabangou As String = Trim(cbox.Name.Replace("suutinyu", ""))
+        Dim bangou As Double = Val(kabangou)
+        If bangou = 0 Then
             If e.KeyCode = Keys.Left Then
                 Beep()
             End If

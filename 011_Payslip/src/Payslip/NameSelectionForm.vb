@@ -67,14 +67,12 @@ Public Class frmnamaekyu
                         ' An unconfirmed current month takes over last month's confirmed figures,
                         ' but is marked unconfirmed again.
                         If kyuyo.nyukakunin <> 1 And zenkyuyo.nyukakunin = 1 Then
-                            ' These standard amounts are taken before kyuyo is overwritten, so
-                            ' they replace the ones copied from last month.
-                            Dim hoku As Decimal = dummyhyoujunkenpo
-                            Dim koyo As Decimal = dummyhyoujunkousei
                             kyuyo = zenkyuyo
                             kyuyo.nyukakunin = 0
-                            kyuyo.hyoujunkenpo = hoku
-                            kyuyo.hyoujunkousei = koyo
+                            ' The standard amounts come from dummyhyoujunkenpo and
+                            ' dummyhyoujunkousei, replacing the ones copied from last month.
+                            kyuyo.hyoujunkenpo = dummyhyoujunkenpo
+                            kyuyo.hyoujunkousei = dummyhyoujunkousei
                             ' A value of 2 zeroes the kenpo, kaigo and kousei amounts that were
                             ' carried over.
                             If kojindata.shashahoku = 2 Then

@@ -11,7 +11,6 @@ Public Class frmgenkeisan
         teigengaku.touzanteigen = CDec(datanyu5.Text)
         kyuyo.gensen = teigengaku.sasihikigensen
 
-        Dim dummys As String = shikyuhi
         teigengaku.shikyuhi = shikyuhi
 
         ' Disposed once the dialog has returned: under Mono a modal form disposed inside its own
@@ -91,7 +90,6 @@ Public Class frmgenkeisan
         datanyu3.Text = CStr(teigengaku.toukoujo)
         datanyu4.Text = CStr(teigengaku.sasihikigensen)
         datanyu5.Text = CStr(teigengaku.touzanteigen)
-        Dim dummys As String = shikyuhi
         teigengaku.shikyuhi = shikyuhi
     End Sub
 End Class

@@ -39,17 +39,17 @@ Public Class frmtukinyu
 
     Private Sub xCmdBtn2_Click(sender As Object, e As EventArgs) Handles xCmdBtn2.Click
         Dim moto As String
-        Dim ddtuki As Integer
-        Dim yyneisautaxc As IO.IOException
+        Dim i As Integer
+        Dim ex As IO.IOException
         Try
-            If "7" = 6 And keisantuki >= 6 Then
+            If cdnen = 6 And keisantuki >= 6 Then
                 moto = Fname & "\gztukikyuyogenzei.t" & Trim(Str(dummytuki))
                 FileOpen(9, moto, OpenMode.Random, OpenAccess.Default, OpenShare.Default, Len(teigengaku))
 
-                For ddtuki = 1 To kaidata.maxsha
+                For i = 1 To kaidata.maxsha
                     Call datashoki(1)
 
-                    FileGet(9, teigengaku, ddtuki)
+                    FileGet(9, teigengaku, i)
                     If teigengaku.nyukakunin = 1 And teigengaku.toukoujo >= 1 Then
                         teigenkai.nyukakunin = 1
                         teigenkai.tuki = dummytuki
@@ -68,7 +68,7 @@ Public Class frmtukinyu
                 Next
                 FileClose(9)
             End If
-        Catch yyneisautaxc
+        Catch ex
         End Try
         End
 
@@ -77,12 +77,12 @@ Public Class frmtukinyu
     Private Sub xCmdBtn1_Click(sender As Object, e As EventArgs) Handles xCmdBtn1.Click
         Call datanyusen(10)
         dummytuki = keisantuki
-        If "7" = 6 And keisantuki >= 6 Then
+        If cdnen = 6 And keisantuki >= 6 Then
             Call gzdatanyusen(0)
             Call gzdatanyusen(24)
             Dim tuginokoujokai As Integer = teigentugi.tuginokoujokai
             Call gzdatanyusen(26)
-            Dim dummdaie As Integer = teigenkai.kai
+            Dim kai As Integer = teigenkai.kai
             If teigenkai.nyukakunin = 0 Then
                 dummykai = teigentugi.tuginokoujokai
                 teigentugi.tuginokoujokai = teigentugi.tuginokoujokai + 1
@@ -106,7 +106,7 @@ Public Class frmtukinyu
         ' The cast throws unless textex stays a TextBox subclass.
         t = CType(sender, TextBox)
         Dim systemsu As String
-        Dim kyutuki, shimei As Integer
+        Dim kyutuki, hi As Integer
         Dim strkyu0, strkyu1, strkyu2 As String
 
         ' The field is picked by the number after "datanyu" in the control name, so renaming a
@@ -122,8 +122,8 @@ Public Class frmtukinyu
                 kyutuki = Val(datanyu1.Text)
                 ' The year must be from 1 to 8. Any other value, or text that is not a number,
                 ' becomes 8.
-                If kyutuki > "7" + 1 Or kyutuki < 1 Then
-                    datanyu1.Text = Val("7" + 1)
+                If kyutuki > cdnen + 1 Or kyutuki < 1 Then
+                    datanyu1.Text = Val(cdnen + 1)
                 End If
             Case 2
                 kyutuki = Val(datanyu2.Text)
@@ -133,8 +133,8 @@ Public Class frmtukinyu
                 systemsu = "令和"
                 genshikyutuki = "令和 " & datanyu1.Text & " 年 "
             Case 3
-                shimei = Val(datanyu3.Text)
-                If shimei > 31 Or shimei < 1 Then
+                hi = Val(datanyu3.Text)
+                If hi > 31 Or hi < 1 Then
                     datanyu3.Text = 31
                 End If
                 ' These values are read only when the day field loses focus, so the year and month
