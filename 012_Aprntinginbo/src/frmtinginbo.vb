@@ -207,10 +207,9 @@ Public Class frmtinginbo
         Dim controller As System.Drawing.Printing.PrintController = CsmDocument1.PrintController
         Dim result As DialogResult = PrintDialog1.ShowDialog()
         If result = DialogResult.OK Then
-            Dim pname As String = PrintDialog1.PrinterSettings.PrinterName
             ' The printer chosen in the dialog is copied to the document, because Print uses
             ' CsmDocument1's own printer settings.
-            CsmDocument1.PrinterSettings.PrinterName = pname
+            CsmDocument1.PrinterSettings.PrinterName = PrintDialog1.PrinterSettings.PrinterName
             CsmDocument1.Print()
             CsmDocument1.PrintController = controller
         End If
@@ -522,10 +521,8 @@ Public Class frmtinginbo
             ' 商号
             .hyoujitext(40, 202, "商号：" & Trim(datateigi.kaidata.shogo), mojishu, lm, tm, sfont, sdrawformat, 0, g)
             ' 社員コード
-            tuki = datateigi.kojindata.shacode
-            .hyoujinum(270, 21, tuki, mojishu, 4, lm, tm, sfont, sdrawformat, 0, g)
-            tuki = datateigi.kojindata.shakubun
-            .hyoujinum(45, 21, tuki, mojishu, 4, lm, tm, sfont, sdrawformat, 0, g)
+            .hyoujinum(270, 21, datateigi.kojindata.shacode, mojishu, 4, lm, tm, sfont, sdrawformat, 0, g)
+            .hyoujinum(45, 21, datateigi.kojindata.shakubun, mojishu, 4, lm, tm, sfont, sdrawformat, 0, g)
             Select Case datateigi.kojindata.shayaku
                 Case 1
                     msg = "代表取締役"
@@ -649,8 +646,7 @@ Public Class frmtinginbo
 
             .hyoujinum(x + 108, y, datateigi.shouyo.shakei, mojishu, 12, lm, tm, sfont, sdrawformat, 0, g)
             .hyoujinum(x + 108, y + 4.5, datateigi.shouyo.genkazei, mojishu, 12, lm, tm, sfont, sdrawformat, 0, g)
-            sushi = datateigi.shouyo.huyou
-            .hyoujinum(x + 126, y, sushi, mojishu, 12, lm, tm, sfont, sdrawformat, 0, g)
+            .hyoujinum(x + 126, y, datateigi.shouyo.huyou, mojishu, 12, lm, tm, sfont, sdrawformat, 0, g)
             sushi = datateigi.shouyo.gensenritu
             .hyoujinum(x + 126, y + 4.5, sushi, mojishu, 12, lm, tm, sfont, sdrawformat, 0, g)
             .hyoujinum(x + 144, y, datateigi.shouyo.gensen, mojishu, 12, lm, tm, sfont, sdrawformat, 0, g)
@@ -683,7 +679,6 @@ Public Class frmtinginbo
         Dim y As Single
         Dim sushi As Long
         Dim text As String
-        Dim tuki As Long
 
         mojishu = 0
 
@@ -756,8 +751,7 @@ Public Class frmtinginbo
             End If
 
             ' 遅刻時間
-            tuki = datateigi.kyuyo.tikoku
-            .hyoujinum(x + 30 + 3, y, tuki, mojishu, 3, lm, tm, sfont, sdrawformat, 0, g)
+            .hyoujinum(x + 30 + 3, y, datateigi.kyuyo.tikoku, mojishu, 3, lm, tm, sfont, sdrawformat, 0, g)
 
             ' From here on x is 50, so the first money column is at 68 and each further pair of
             ' values steps 18 units, matching the heading step.
@@ -784,8 +778,7 @@ Public Class frmtinginbo
             .hyoujinum(x + 144, y, datateigi.kyuyo.koyou, mojishu, 12, lm, tm, sfont, sdrawformat, 0, g)
             .hyoujinum(x + 144, y + 4.5, datateigi.kyuyo.shakei, mojishu, 12, lm, tm, sfont, sdrawformat, 0, g)
             .hyoujinum(x + 162, y, datateigi.kyuyo.genkazei, mojishu, 12, lm, tm, sfont, sdrawformat, 0, g)
-            sushi = datateigi.kyuyo.huyou
-            .hyoujinum(x + 162, y + 4.5, sushi, mojishu, 12, lm, tm, sfont, sdrawformat, 0, g)
+            .hyoujinum(x + 162, y + 4.5, datateigi.kyuyo.huyou, mojishu, 12, lm, tm, sfont, sdrawformat, 0, g)
             .hyoujinum(x + 180, y, datateigi.kyuyo.gensen, mojishu, 12, lm, tm, sfont, sdrawformat, 0, g)
             .hyoujinum(x + 180, y + 4.5, datateigi.kyuyo.juumin, mojishu, 12, lm, tm, sfont, sdrawformat, 0, g)
 
@@ -833,11 +826,11 @@ Public Class frmtinginbo
         Dim sbrush As SolidBrush
         Dim sdrawformat As StringFormat
         Dim spen As Pen
-        Dim strStart As Single
-        Dim strFontsize As Integer
-        Dim shorizontal As Integer
-        Dim svertical As Integer
-        Dim sFlags As Integer
+        Dim spenwidth As Single
+        Dim ssize As Integer
+        Dim sbold As Integer
+        Dim sitalic As Integer
+        Dim sunderline As Integer
         Dim i As Integer
 
         With CsmDocument1
@@ -848,19 +841,19 @@ Public Class frmtinginbo
             ' Pen オブジェクトを生成
 
             sdrawformat = New StringFormat
-            strStart = 0.5
+            spenwidth = 0.5
 
-            spen = New Pen(Color.Black, strStart)
+            spen = New Pen(Color.Black, spenwidth)
             sbrush = New SolidBrush(Color.Green)
-            strFontsize = 10
+            ssize = 10
 
-            sfont = New Font("ＭＳ Ｐ明朝", strFontsize, FontStyle.Regular)
+            sfont = New Font("ＭＳ Ｐ明朝", ssize, FontStyle.Regular)
 
-            shorizontal = 0
-            svertical = 0
-            sFlags = 0
+            sbold = 0
+            sitalic = 0
+            sunderline = 0
             CsmDocument1.kihonsettei(lm, tm, g)
-            CsmDocument1.setfont(sfont, strFontsize, shorizontal, svertical, sFlags)
+            CsmDocument1.setfont(sfont, ssize, sbold, sitalic, sunderline)
             row = 0
 
             ' The two typed numbers are used as positions in the namae list, not looked up as
