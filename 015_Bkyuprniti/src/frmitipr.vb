@@ -54,7 +54,7 @@ Public Class frmitipr
     Private Sub hyousentaku(ByVal w As Int32)
         Dim m As Int32
         Select Case w
-            Case 39
+            Case Keys.Right
                 ' Moving forward is refused when the next page would start past the last name. For
                 ' example, with namaemax = 20, namaeno 15 stays at 15. Moving back from 1 is
                 ' refused because 1 - 7 is below zero.
@@ -63,7 +63,7 @@ Public Class frmitipr
                 Else
                     Beep()
                 End If
-            Case 37
+            Case Keys.Left
                 If datateigi.namaeno - 7 >= 0 Then
                     datateigi.namaeno = datateigi.namaeno - 7
                 Else
@@ -198,7 +198,7 @@ Public Class frmitipr
             .hyoujitate(31, 50, "支　給　額", shikatu, lm, tm, sfont, sdrawformat, 0, g)
             .hyoujitate(31, 102, "社保控除", shikatu, lm, tm, sfont, sdrawformat, 0, g)
             .hyoujitate(31, 130, "各種控除額", shikatu, lm, tm, sfont, sdrawformat, 0, g)
-            If "7" = 6 Then
+            If datateigi.cdnen = 6 Then
                 .setsuumoji(0, sdrawformat)
                 .setfont(sfont, 5, 0, 0, 0)
                 .hyoujitext(55, 166.25, "定額減税", shikatu, lm, tm, sfont, sdrawformat, 0, g)
@@ -240,7 +240,6 @@ Public Class frmitipr
         Dim haa1 As String
         Dim haa2 As String
         Dim haa3 As String
-        Dim hnum As Long
         Dim hsuu As String
         Dim shikatu As Integer
         Dim hyoko As Single
@@ -304,8 +303,7 @@ Public Class frmitipr
             '源泉所得税
             .hyoujinum(hyoko, 121, datateigi.kyuyo.genkazei, shikatu, 12, lm, tm, sfont, sdrawformat, 0, g)
             '結婚費用
-            hnum = datateigi.kyuyo.huyou
-            .hyoujinum(hyoko, 126, hnum, shikatu, 12, lm, tm, sfont, sdrawformat, 0, g)
+            .hyoujinum(hyoko, 126, datateigi.kyuyo.huyou, shikatu, 12, lm, tm, sfont, sdrawformat, 0, g)
             '控除計
             .hyoujinum(hyoko, 131, datateigi.kyuyo.gensen, shikatu, 12, lm, tm, sfont, sdrawformat, 0, g)
             '住民税
@@ -321,7 +319,7 @@ Public Class frmitipr
             '支給額合計
             .hyoujinum(hyoko, 161, datateigi.kyuyo.shikyugaku, shikatu, 12, lm, tm, sfont, sdrawformat, 0, g)
             '定額減税のデータ
-            If "7" = 6 Then
+            If datateigi.cdnen = 6 Then
                 Dim sakugentext As String
                 Call gznyusen.gzdatanyusen(2)
                 Call gznyusen.gzdatanyusen(9)
@@ -421,7 +419,6 @@ Public Class frmitipr
     Private Sub hyoujigoukei(ByVal row As Single, ByVal lm As Single, ByVal tm As Single, ByVal sfont As Font, ByVal sdrawformat As StringFormat, ByVal g As Graphics)
         Dim hyoko As Single
         Dim shikatu As Integer
-        Dim hnum As Long
         hyoko = 62 + (row * 30)
         shikatu = 0
         With CsmDocument1
@@ -465,8 +462,7 @@ Public Class frmitipr
             '源泉所得税
             .hyoujinum(hyoko, 121, datateigi.kyuyo.genkazei, shikatu, 12, lm, tm, sfont, sdrawformat, 0, g)
             '結婚費用
-            hnum = datateigi.kyuyo.huyou
-            .hyoujinum(hyoko, 126, hnum, shikatu, 12, lm, tm, sfont, sdrawformat, 0, g)
+            .hyoujinum(hyoko, 126, datateigi.kyuyo.huyou, shikatu, 12, lm, tm, sfont, sdrawformat, 0, g)
             '控除計A
             .hyoujinum(hyoko, 131, datateigi.kyuyo.gensen, shikatu, 12, lm, tm, sfont, sdrawformat, 0, g)
             '住民税
@@ -570,13 +566,11 @@ Public Class frmitipr
         Label7.Text = "印刷　月"
     End Sub
     Private Sub Textex1_LostFocus1(ByVal sender As Object, ByVal e As System.EventArgs) Handles Textex1.LostFocus
-        Dim hstr As String
         ' Only months 1 to 12 are accepted. Any other entry beeps and falls back to month 1
         ' without reloading the name list.
         If Val(Textex1.Value) >= 1 And Val(Textex1.Value) <= 12 Then
             datateigi.keisantuki = Val(Textex1.Value)
-            hstr = datateigi.kaidata.nen
-            datateigi.genkeisantuki = "令和 " & hstr & " 年 "
+            datateigi.genkeisantuki = "令和 " & datateigi.kaidata.nen & " 年 "
             Label7.Text = datateigi.genkeisantuki
             datateigi.dummytuki = datateigi.keisantuki
             datateigi.shikyutuki = datateigi.keisantuki
@@ -647,15 +641,15 @@ Public Class frmitipr
         Dim shikatu As Integer
         Dim vbold As Integer
         Dim vitalic As Integer
-        Dim i As Single
+        Dim senhaba As Single
         Dim sfont As Font
         Dim sdrawformat As New StringFormat()
         Dim spen As Pen
         Dim sbrush As SolidBrush
         row = 0
         g = e.Graphics
-        i = 0.2
-        spen = New Pen(Color.Black, i)
+        senhaba = 0.2
+        spen = New Pen(Color.Black, senhaba)
         sbrush = New SolidBrush(Color.Green)
         fontsize = 10
         sfont = New Font("ＭＳ Ｐ明朝", fontsize, FontStyle.Regular)
