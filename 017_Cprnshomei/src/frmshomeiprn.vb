@@ -178,7 +178,7 @@ Public Class frmshomeiprn
 
         Dim y, x, hyouji As Single
         Dim flag, atutu As Integer
-        Dim s, changu As String
+        Dim s, nen As String
 
 
         s = ""
@@ -233,15 +233,15 @@ Public Class frmshomeiprn
             ' A year of 31 or more has 30 subtracted. Str adds a leading space, so the result is
             ' trimmed and then padded to two digits. For example, 35 gives "05".
             If datateigi.kaidata.nen >= 31 Then
-                changu = Str(Val(datateigi.kaidata.nen) - 30)
+                nen = Str(Val(datateigi.kaidata.nen) - 30)
             Else
-                changu = datateigi.kaidata.nen
+                nen = datateigi.kaidata.nen
             End If
-            changu = Trim(changu)
-            If Len(changu) = 1 Then
-                changu = "0" & changu
+            nen = Trim(nen)
+            If Len(nen) = 1 Then
+                nen = "0" & nen
             End If
-            .hyoujitext(60, 15 + row, " 令和" & changu & "年 " & Trim(datateigi.shomeishou(datateigi.keisantuki)) & " 明 細 書 ", flag, lm, tm, sfont, sdrawformat, 0, g)
+            .hyoujitext(60, 15 + row, " 令和" & nen & "年 " & Trim(datateigi.shomeishou(datateigi.keisantuki)) & " 明 細 書 ", flag, lm, tm, sfont, sdrawformat, 0, g)
 
             s = Str(datateigi.kojindata.shacode)
 
@@ -271,7 +271,6 @@ Public Class frmshomeiprn
     ''' </summary>
     Private Sub hyoujidata(ByVal row As Single, ByVal lm As Single, ByVal tm As Single, ByVal sfont As Font, ByVal sdrawformat As StringFormat, ByVal g As Graphics)
 
-        Dim hyoujinum As Decimal
         Dim empty As Integer = 0
         Dim roop As Single = 1
         Dim hyojitext As String
@@ -293,8 +292,7 @@ Public Class frmshomeiprn
 
             .hyoujinum(50, 68 + row + roop, datateigi.shouyo.shakei, empty, 12, lm, tm, sfont, sdrawformat, 0, g)
             .hyoujinum(85, 68 + row + roop, datateigi.shouyo.genkazei, empty, 12, lm, tm, sfont, sdrawformat, 0, g)
-            hyoujinum = datateigi.shouyo.huyou
-            .hyoujinum(120, 68 + row + roop, hyoujinum, empty, 12, lm, tm, sfont, sdrawformat, 0, g)
+            .hyoujinum(120, 68 + row + roop, datateigi.shouyo.huyou, empty, 12, lm, tm, sfont, sdrawformat, 0, g)
 
             ' gensenritu is held in thousandths. For example, 4084 prints as " 4.084".
             hyojitext = Str(datateigi.shouyo.gensenritu / 1000)
@@ -316,39 +314,31 @@ Public Class frmshomeiprn
             .hyoujitext(110, 111 + row + roop, "勤怠数", empty, lm, tm, sfont, sdrawformat, 0, g)
             .hyoujitext(130, 111 + row + roop, "勤怠金額", empty, lm, tm, sfont, sdrawformat, 0, g)
             .hyoujitext(150, 111 + row + roop, "前月社保控除後給与", empty, lm, tm, sfont, sdrawformat, 0, g)
-            If "7" = 6 Then
+            If datateigi.cdnen = 6 Then
                 If gznyusen.teigendata.nyukakunin = 1 And gznyusen.teigengaku.nyukakunin = 1 And Not (gznyusen.teigengaku.toukoujo < 1) Then
                     .hyoujitext(30, 100 + row + roop, "☆☆ 定額減税　              　円 ☆☆", empty, lm, tm, sfont, sdrawformat, 0, g)
-                    hyoujinum = gznyusen.teigengaku.toukoujo
-                    .hyoujinum(68, 100 + row + roop, hyoujinum, empty, 12, lm, tm, sfont, sdrawformat, 0, g)
+                    .hyoujinum(68, 100 + row + roop, gznyusen.teigengaku.toukoujo, empty, 12, lm, tm, sfont, sdrawformat, 0, g)
                     If gznyusen.teigengaku.touzanteigen = 0 Then
                         .hyoujitext(85, 100 + row + roop, "残額           0 円", empty, lm, tm, sfont, sdrawformat, 0, g)
                     Else
                         .hyoujitext(85, 100 + row + roop, "残額           　円", empty, lm, tm, sfont, sdrawformat, 0, g)
-                        hyoujinum = gznyusen.teigengaku.touzanteigen
-                        .hyoujinum(105, 100 + row + roop, hyoujinum, empty, 12, lm, tm, sfont, sdrawformat, 0, g)
+                        .hyoujinum(105, 100 + row + roop, gznyusen.teigengaku.touzanteigen, empty, 12, lm, tm, sfont, sdrawformat, 0, g)
                     End If
                 End If
             End If
-            hyoujinum = datateigi.shouyo.kihongaku
-            .hyoujinum(40, 116 + row + roop, hyoujinum, empty, 12, lm, tm, sfont, sdrawformat, 0, g)
+            .hyoujinum(40, 116 + row + roop, datateigi.shouyo.kihongaku, empty, 12, lm, tm, sfont, sdrawformat, 0, g)
 
             hyojitext = Str(datateigi.shouyo.shikyuritu)
             .hyoujitext(53, 116 + row + roop, hyojitext, empty, lm, tm, sfont, sdrawformat, 0, g)
 
-            hyoujinum = datateigi.shouyo.kihonkyu
-            .hyoujinum(85, 116 + row + roop, hyoujinum, empty, 12, lm, tm, sfont, sdrawformat, 0, g)
-            hyoujinum = datateigi.shouyo.kintaikihon
-            .hyoujinum(105, 116 + row + roop, hyoujinum, empty, 12, lm, tm, sfont, sdrawformat, 0, g)
+            .hyoujinum(85, 116 + row + roop, datateigi.shouyo.kihonkyu, empty, 12, lm, tm, sfont, sdrawformat, 0, g)
+            .hyoujinum(105, 116 + row + roop, datateigi.shouyo.kintaikihon, empty, 12, lm, tm, sfont, sdrawformat, 0, g)
 
-            hyoujinum = datateigi.shouyo.kintairitu
-            .hyoujinum(122, 116 + row + roop, hyoujinum, empty, 12, lm, tm, sfont, sdrawformat, 0, g)
-            hyoujinum = datateigi.shouyo.kintaigaku
-            .hyoujinum(145, 116 + row + roop, hyoujinum, empty, 12, lm, tm, sfont, sdrawformat, 0, g)
+            .hyoujinum(122, 116 + row + roop, datateigi.shouyo.kintairitu, empty, 12, lm, tm, sfont, sdrawformat, 0, g)
+            .hyoujinum(145, 116 + row + roop, datateigi.shouyo.kintaigaku, empty, 12, lm, tm, sfont, sdrawformat, 0, g)
             ' This figure is the previous month's pay, copied into zenkyuyo while the frame was
             ' drawn.
-            hyoujinum = datateigi.zenkyuyo.genkazei
-            .hyoujinum(175, 116 + row + roop, hyoujinum, empty, 12, lm, tm, sfont, sdrawformat, 0, g)
+            .hyoujinum(175, 116 + row + roop, datateigi.zenkyuyo.genkazei, empty, 12, lm, tm, sfont, sdrawformat, 0, g)
 
         End With
 
@@ -369,8 +359,8 @@ Public Class frmshomeiprn
         Dim grx As System.Drawing.Graphics
         Dim lm As Single                              '----left margin, top margin
         Dim tm As Single
-        Dim edge As Integer                                  '------text edge
-        Dim bold, yoko, tate As Integer
+        Dim fontsize As Integer
+        Dim bold, italic, underline As Integer
         Dim kakunin As Integer
 
 
@@ -379,15 +369,15 @@ Public Class frmshomeiprn
         spen = New Pen(Color.Black, atutu)
         sbrush = New SolidBrush(Color.Green)
 
-        edge = 10                                             '....set output chracter size
-        sfont = New Font("ＭＳ Ｐ明朝", edge, FontStyle.Regular)
+        fontsize = 10                                         '....set output chracter size
+        sfont = New Font("ＭＳ Ｐ明朝", fontsize, FontStyle.Regular)
 
         bold = 0
-        yoko = 0
-        tate = 0
+        italic = 0
+        underline = 0
 
         CsmDocument1.kihonsettei(lm, tm, grx)
-        CsmDocument1.setfont(sfont, edge, bold, yoko, tate)
+        CsmDocument1.setfont(sfont, fontsize, bold, italic, underline)
 
         row = 0
 
@@ -395,7 +385,7 @@ Public Class frmshomeiprn
             .DefaultPageSettings.Landscape = False
             nyusen.datanyusen(10)
             Do
-                If "7" = 6 Then
+                If datateigi.cdnen = 6 Then
                     gznyusen.teigengaku.nyukakunin = 0
                     datateigi.kojindata.shano = datateigi.namae(datateigi.shainbangou).shano
                     gznyusen.gzdatanyusen(2)
