@@ -182,7 +182,7 @@ Public Class frmshoiti
             .hyoujitext(35, 176 + point, "勤怠率（日）", tf, lm, tm, sfont, sdrawformat, 0, g)
             .hyoujitext(35, 181 + point, "支給月日", tf, lm, tm, sfont, sdrawformat, 0, g)
             .hyoujitext(35, 186 + point, "前月社保控除後", tf, lm, tm, sfont, sdrawformat, 0, g)
-            If "7" = 6 Then
+            If cdnen = 6 Then
                 .hyoujitext(35, 191 + point, "定額減税", tf, lm, tm, sfont, sdrawformat, 0, g)
                 .hyoujitext(35, 196 + point, "残額", tf, lm, tm, sfont, sdrawformat, 0, g)
             End If
@@ -201,7 +201,6 @@ Public Class frmshoiti
             Dim tg As Integer = 0
             Dim point As Single
             Dim hm As Double
-            Dim koe As Decimal
             point = 1
 
             Dim shano As String
@@ -230,8 +229,7 @@ Public Class frmshoiti
             .hyoujinum(hm, 91 + point, shouyo.shakei, tg, 12, lm, tm, sfont, sdrawformat, 0, g)
 
             .hyoujinum(hm, 96 + point, shouyo.genkazei, tg, 12, lm, tm, sfont, sdrawformat, 0, g)
-            koe = shouyo.huyou
-            .hyoujinum(hm, 101 + point, koe, tg, 12, lm, tm, sfont, sdrawformat, 0, g)
+            .hyoujinum(hm, 101 + point, shouyo.huyou, tg, 12, lm, tm, sfont, sdrawformat, 0, g)
             ' The rate is printed as text after dividing by 1000: 4084 prints as " 4.084".
             kin = Str(shouyo.gensenritu / 1000)
             .hyoujitext(hm - 10, 106 + point, kin, tg, lm, tm, sfont, sdrawformat, 0, g)
@@ -245,26 +243,20 @@ Public Class frmshoiti
             .hyoujinum(hm, 131 + point, shouyo.koujokei + shouyo.shakei, tg, 12, lm, tm, sfont, sdrawformat, 0, g)
             .hyoujinum(hm, 136 + point, shouyo.shikyukingaku, tg, 12, lm, tm, sfont, sdrawformat, 0, g)
 
-            koe = shouyo.kihongaku
-            .hyoujinum(hm, 161 + point, koe, tg, 12, lm, tm, sfont, sdrawformat, 0, g)
-            koe = shouyo.kintairitu
-            .hyoujinum(hm, 171 + point, koe, tg, 12, lm, tm, sfont, sdrawformat, 0, g)
-            koe = shouyo.kintaikihon
-            .hyoujinum(hm, 176 + point, koe, tg, 12, lm, tm, sfont, sdrawformat, 0, g)
-            koe = zenkyuyo.genkazei
-            .hyoujinum(hm, 186 + point, koe, tg, 12, lm, tm, sfont, sdrawformat, 0, g)
-            If "7" = 6 Then
+            .hyoujinum(hm, 161 + point, shouyo.kihongaku, tg, 12, lm, tm, sfont, sdrawformat, 0, g)
+            .hyoujinum(hm, 171 + point, shouyo.kintairitu, tg, 12, lm, tm, sfont, sdrawformat, 0, g)
+            .hyoujinum(hm, 176 + point, shouyo.kintaikihon, tg, 12, lm, tm, sfont, sdrawformat, 0, g)
+            .hyoujinum(hm, 186 + point, zenkyuyo.genkazei, tg, 12, lm, tm, sfont, sdrawformat, 0, g)
+            If cdnen = 6 Then
                 gzdatanyusen(2)
                 gzdatanyusen(19)
                 If teigengaku.toukoujo >= 1 Then
-                    koe = teigengaku.toukoujo
-                    .hyoujinum(hm, 191 + point, koe, tg, 12, lm, tm, sfont, sdrawformat, 0, g)
+                    .hyoujinum(hm, 191 + point, teigengaku.toukoujo, tg, 12, lm, tm, sfont, sdrawformat, 0, g)
                     If teigengaku.touzanteigen = 0 Then
                         kin = "0"
                         .hyoujitext(hm - 2.5, 196 + point, kin, tg, lm, tm, sfont, sdrawformat, 0, g)
                     Else
-                        koe = teigengaku.touzanteigen
-                        .hyoujinum(hm, 196 + point, koe, tg, 12, lm, tm, sfont, sdrawformat, 0, g)
+                        .hyoujinum(hm, 196 + point, teigengaku.touzanteigen, tg, 12, lm, tm, sfont, sdrawformat, 0, g)
                     End If
                 End If
 
@@ -428,7 +420,7 @@ Public Class frmshoiti
         Dim spen As New Pen(Color.Black, koteisen)
         Dim sbrush As New SolidBrush(Color.Green)
         Dim r As Integer
-        Dim futukan As Integer
+        Dim fontsize As Integer
         Dim point As Single
         Dim filoutuki As Integer
         Dim filnama As String
@@ -444,30 +436,30 @@ Public Class frmshoiti
         Dim koe As Decimal
         Dim tg As Integer
         Dim shikyugkei As Integer
-        Dim futisetsn As Integer
+        Dim bold As Integer
         Dim kazari As Integer
-        Dim shikyuhi As Integer
+        Dim underline As Integer
         Dim y As Single
         Dim front As Integer
         Dim m As Integer
         Dim num As Integer
 
         Dim kin As String
-        futukan = 10
-        sfont = New Font("ＭＳ Ｐ明朝", futukan, FontStyle.Regular)
+        fontsize = 10
+        sfont = New Font("ＭＳ Ｐ明朝", fontsize, FontStyle.Regular)
         g = e.Graphics
-        futisetsn = 0
+        bold = 0
         top = 0
 
         left = 0
         kazari = 0
-        shikyuhi = 0
+        underline = 0
 
         CsmDocument1.kihonsettei(left, top, g)
-        CsmDocument1.setfont(sfont, futukan, futisetsn, kazari, shikyuhi)
+        CsmDocument1.setfont(sfont, fontsize, bold, kazari, underline)
 
 
-        Dim futicount1 As Single = 0
+        Dim row As Single = 0
         Dim futicount2 As Integer = 1
         Dim ff As Integer
         ff = FreeFile()
@@ -477,7 +469,7 @@ Public Class frmshoiti
             datanyusen(7)
 
             ' The grid is drawn first so the data is printed over it.
-            hyoujiwaku(futicount1, left, top, sfont, sdrawformat, spen, sbrush, g)
+            hyoujiwaku(row, left, top, sfont, sdrawformat, spen, sbrush, g)
 
             Do Until shainbangou = namaemax + 1
 
@@ -502,11 +494,11 @@ Public Class frmshoiti
 
                 ' Both counters advance before drawing so the first employee goes in column 1 and
                 ' the loop ends at namaemax+1.
-                futicount1 += 1
+                row += 1
                 shainbangou += 1
-                hyoujidata(futicount1, left, top, sfont, sdrawformat, g)
+                hyoujidata(row, left, top, sfont, sdrawformat, g)
                 ' A page holds at most seven employees.
-                If futicount1 = 7 Then
+                If row = 7 Then
                     Exit Do
                 End If
 
@@ -517,24 +509,24 @@ Public Class frmshoiti
             ' Totals are printed only when the page has a free column and the list ends (at
             ' namaemax, or at shano2*7+1, e.g. after employee 14 when shano2 is 2). If the last
             ' page is exactly full, one more page is printed with the totals alone in column 1.
-            If futicount1 < 7 And shainbangou = namaemax + 1 Then
+            If row < 7 And shainbangou = namaemax + 1 Then
                 goukei()
                 shouyo = goukeishouyo
-                hyoujigoukei(futicount1 + 1, left, top, sfont, sdrawformat, g)
+                hyoujigoukei(row + 1, left, top, sfont, sdrawformat, g)
                 e.HasMorePages = False
-            ElseIf futicount1 < 7 And shainbangou = shano2 * 7 + 1 Then
+            ElseIf row < 7 And shainbangou = shano2 * 7 + 1 Then
                 goukei()
                 shouyo = goukeishouyo
-                hyoujigoukei(futicount1 + 1, left, top, sfont, sdrawformat, g)
+                hyoujigoukei(row + 1, left, top, sfont, sdrawformat, g)
                 e.HasMorePages = False
-            ElseIf futicount1 = 0 And shainbangou = namaemax + 1 Then
+            ElseIf row = 0 And shainbangou = namaemax + 1 Then
                 goukei()
                 shouyo = goukeishouyo
-                hyoujigoukei(futicount1 + 1, left, top, sfont, sdrawformat, g)
+                hyoujigoukei(row + 1, left, top, sfont, sdrawformat, g)
                 e.HasMorePages = False
             Else
                 '7人 
-                futicount1 = 0
+                row = 0
                 ' A full page asks for another page; the next call continues from shainbangou.
                 e.HasMorePages = True
             End If
@@ -561,9 +553,7 @@ Public Class frmshoiti
     End Sub
 
     Private Sub suutinyu1_KeyDown(sender As Object, e As KeyEventArgs) Handles suutinyu1.KeyDown
-        Dim javareturn As Integer
-        javareturn = e.KeyCode
-        Select Case javareturn
+        Select Case e.KeyCode
             Case System.Windows.Forms.Keys.PageUp
                 hyousentaku(Keys.PageUp)
 
