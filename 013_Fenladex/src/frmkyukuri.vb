@@ -47,20 +47,20 @@ Public Class frmkyukuri
     Private Sub kubun0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles kubun9.Click, kubun8.Click, kubun7.Click, kubun6.Click, kubun5.Click, kubun4.Click, kubun3.Click, kubun2.Click, kubun1.Click, kubun0.Click
         Dim kb As Button = CType(sender, Button)
 
-        Dim tim As String = Trim(kb.Name.Replace("kubun", ""))
-        Dim kobe As Integer = Val(tim)
+        Dim gyoustr As String = Trim(kb.Name.Replace("kubun", ""))
+        Dim gyou As Integer = Val(gyoustr)
         Dim henka As String = ""
         ' A value of 1 flips to 0 (○, carried over). Any other value flips to 1 (×, not carried
         ' over).
-        If kurikubun(kobe).kubun = 1 Then
-            kurikubun(kobe).kubun = 0
+        If kurikubun(gyou).kubun = 1 Then
+            kurikubun(gyou).kubun = 0
             henka = "○"
         Else
-            kurikubun(kobe).kubun = 1
+            kurikubun(gyou).kubun = 1
             henka = "×"
         End If
 
-        Select Case kobe
+        Select Case gyou
             Case 0
                 kubun0.Text = henka
             Case 1
@@ -82,7 +82,7 @@ Public Class frmkyukuri
             Case 9
                 kubun9.Text = henka
         End Select
-        dummykurikubun = kurikubun(kobe)
+        dummykurikubun = kurikubun(gyou)
         ' The record number in kurikubun.dum is the row's datano, so each toggle is saved at once
         ' to that employee's slot.
         FileOpen(2, taihiDR & "\kurikubun.dum", OpenMode.Random, , , Len(dummykurikubun))
