@@ -51,7 +51,7 @@ Public Class frmshokamoku
         End Select
     End Sub
     Private Sub frmshokamoku_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim a As String
+        Dim kamokumei As String
         Dim hon As String = Process.GetCurrentProcess().ProcessName
         Dim ps() As Process = Process.GetProcessesByName(hon)
         ' More than one process with this program's name means another copy is running; this one
@@ -84,12 +84,12 @@ Public Class frmshokamoku
         datanyusen(7)
         okikae(1)
         kamokuno = 0
-        a = ""
+        kamokumei = ""
         For bb As Integer = 1 To 15
             ' Each slot shows the code, a colon and the first four characters of the name, e.g.
             ' code 318 with name "ABCDEF" gives "318:ABCD".
-            a = Trim(Str(kamoku(kamokuno + bb).kamokucode)) + ":" + Mid(kamoku(kamokuno + bb).kamokumei, 1, 4)
-            Call lblkamoku(bb, a)
+            kamokumei = Trim(Str(kamoku(kamokuno + bb).kamokucode)) + ":" + Mid(kamoku(kamokuno + bb).kamokumei, 1, 4)
+            Call lblkamoku(bb, kamokumei)
         Next
     End Sub
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
