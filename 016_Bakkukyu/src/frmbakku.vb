@@ -17,7 +17,7 @@ Partial Public Class frmbakku
 
 
         Dim fwname, tkckmname, shockmname, shokmname As String
-        Dim hirin As String
+        Dim shogo As String
         Dim i, j As Integer
         Dim mei As String = Nothing
 
@@ -36,18 +36,18 @@ Partial Public Class frmbakku
 
         datateigi.Fname = "C:\Ginkyuyo\" + Trim(datateigi.kaidata.nen) + "kyuyo"
 
-        hirin = datateigi.kaidata.shogo
-        hirin = Replace(hirin, "株式会社", "")
-        hirin = Replace(hirin, "有限会社", "")
-        hirin = Trim(hirin)
+        shogo = datateigi.kaidata.shogo
+        shogo = Replace(shogo, "株式会社", "")
+        shogo = Replace(shogo, "有限会社", "")
+        shogo = Trim(shogo)
         ' The folder name is the first four characters of the trade name, after the two
         ' company-form words are removed and spaces trimmed. A six-character remainder gives its
         ' first four; a three-character one is used whole. Two companies whose names share those
         ' four characters in the same year write into the same folder.
-        If Len(hirin) > 4 Then
-            mei = Mid(hirin, 1, 4)
+        If Len(shogo) > 4 Then
+            mei = Mid(shogo, 1, 4)
         Else
-            mei = hirin
+            mei = shogo
         End If
 
 
