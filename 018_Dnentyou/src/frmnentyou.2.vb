@@ -11,7 +11,7 @@ Partial Public Class frmnentyou
         Dim tb As TextBox
         Dim genzaino As String
         Dim kingaku As Long
-        Dim kold As Long
+        Dim ninzuu As Long
         Dim hituyouno As Long
         tb = sender
 
@@ -305,13 +305,13 @@ Partial Public Class frmnentyou
             Case 19  '　特定扶養親族のうち特定扶養以外のうち同居特別障害者
 
                 nentyoudata.tokudoutokushougai = hituyouno
-                kold = nentyoudata.tokudoutokushougai
+                ninzuu = nentyoudata.tokudoutokushougai
                 ' The cohabiting count cannot exceed its parent count. The parent is raised, and
                 ' that can then raise the overall total.
-                If nentyoudata.tokutokushougai < kold Then
+                If nentyoudata.tokutokushougai < ninzuu Then
                     Beep()
-                    nentyoudata.tokutokushougai = kold
-                    Textex18.Text = kold
+                    nentyoudata.tokutokushougai = ninzuu
+                    Textex18.Text = ninzuu
                     kingaku = nentyoudata.tokuitushougai + nentyoudata.tokutokushougai
                     If nentyoudata.tokutei < kingaku Then
                         Beep()
@@ -346,13 +346,13 @@ Partial Public Class frmnentyou
 
             Case 21 '同居老人ら
                 nentyoudata.douroujin = hituyouno
-                kold = nentyoudata.douroujin
+                ninzuu = nentyoudata.douroujin
                 ' The cohabiting elderly count raises the elderly total rather than being cut
                 ' back.
-                If nentyoudata.roujin < kold Then
+                If nentyoudata.roujin < ninzuu Then
                     Beep()
-                    nentyoudata.roujin = kold
-                    Textex20.Text = kold
+                    nentyoudata.roujin = ninzuu
+                    Textex20.Text = ninzuu
                 End If
 
             Case 22 '老人その他のうち一般・介護対象
@@ -383,11 +383,11 @@ Partial Public Class frmnentyou
 
             Case 24  '老人その他の内特別のうち同居特別
                 nentyoudata.roudoutokushougai = hituyouno
-                kold = nentyoudata.roudoutokushougai
-                If nentyoudata.routokushougai < kold Then
+                ninzuu = nentyoudata.roudoutokushougai
+                If nentyoudata.routokushougai < ninzuu Then
                     Beep()
-                    nentyoudata.routokushougai = kold
-                    Textex23.Text = kold
+                    nentyoudata.routokushougai = ninzuu
+                    Textex23.Text = ninzuu
                     kingaku = nentyoudata.rouitushougai + nentyoudata.routokushougai
                     If nentyoudata.roujin < kingaku Then
                         Beep()
@@ -419,11 +419,11 @@ Partial Public Class frmnentyou
 
             Case 26
                 nentyoudata.sonotahuyou = hituyouno
-                kold = nentyoudata.sonotahuyou
+                ninzuu = nentyoudata.sonotahuyou
 
                 ' Unlike the cases above, cases 26 to 29 clamp the entered sub-count down to its
                 ' parent instead of raising the parent.
-                If nentyoudata.tahuyou < kold Then
+                If nentyoudata.tahuyou < ninzuu Then
                     Beep()
                     nentyoudata.sonotahuyou = nentyoudata.tahuyou
 
@@ -433,8 +433,8 @@ Partial Public Class frmnentyou
 
             Case 27
                 nentyoudata.taitushougai = hituyouno
-                kold = nentyoudata.taitushougai
-                If nentyoudata.tahuyou < kold Then
+                ninzuu = nentyoudata.taitushougai
+                If nentyoudata.tahuyou < ninzuu Then
                     Beep()
                     nentyoudata.taitushougai = nentyoudata.tahuyou
 
@@ -465,9 +465,9 @@ Partial Public Class frmnentyou
             Case 29  '同居特別障害者数
                 nentyoudata.tadoutokushougai = hituyouno
 
-                kold = nentyoudata.tadoutokushougai
+                ninzuu = nentyoudata.tadoutokushougai
                 ' The cohabiting count is clamped to the special count.
-                If nentyoudata.tatokushougai < kold Then
+                If nentyoudata.tatokushougai < ninzuu Then
                     Beep()
                     nentyoudata.tadoutokushougai = nentyoudata.tatokushougai
 
@@ -475,7 +475,7 @@ Partial Public Class frmnentyou
 
                 End If
             Case 30 '住宅借入金等特別控除額
-                nentyoudata.zyuutaku = CDec(hituyouno)
+                nentyoudata.zyuutaku = hituyouno
 
             Case 31 '対象総所得金額
                 nentyoudata.honsyotoku = hituyouno

@@ -21,7 +21,7 @@ Partial Public Class frmnentyou
         Dim kaiha6 As String = ""               '解説６
         Dim kaiha7 As String = ""               '解説７
         Dim kaiha10 As String = ""              '解説１０
-        Dim nen As String = ""
+        Dim kaiha9 As String = ""               '解説９
 
         ' Case values are distinct, so the out-of-order 32, 33 and 35 arms match the same as they
         ' would if sorted.
@@ -121,7 +121,7 @@ Partial Public Class frmnentyou
                 ' Str puts a leading space before a positive number. With nen "5" this reads "昭和
                 ' 29".
                 kaiha7 = "控除対象配偶者のうち、年齢７０歳以上（昭和" + Str(Val(kaidata.nen) + 24) + "年１月１日以前生まれの人）"
-                nen = "配偶者なし＝０ 一般＝１　老人＝２　一般障害＝３　"
+                kaiha9 = "配偶者なし＝０ 一般＝１　老人＝２　一般障害＝３　"
                 kaiha10 = "一般同居特別障害＝４　一般特別障害＝５　控除対象外＝９"
             Case 14
                 kaihyou = "配偶者ー配偶者特別控除"
@@ -137,10 +137,10 @@ Partial Public Class frmnentyou
                 ' With nen "5", a is 36, so the text shows "平成 13" and "平成 17", each with Str's
                 ' leading space.
                 Dim a As Integer = Val(kaidata.nen) + 31
-                Dim nenpuf1 As String = "平成" & Str(a - 23)
-                Dim nenpuf2 As String = "平成" & Str(a - 19)
-                kaiha1 = "特定扶養親族とは、年齢１９歳以上２３歳未満（" & nenpuf1 & "年１月２日から"
-                kaiha2 = nenpuf2 & "年１月１日までの間に生まれた人）をいいます。"
+                Dim kaishinen As String = "平成" & Str(a - 23)
+                Dim syuuryounen As String = "平成" & Str(a - 19)
+                kaiha1 = "特定扶養親族とは、年齢１９歳以上２３歳未満（" & kaishinen & "年１月２日から"
+                kaiha2 = syuuryounen & "年１月１日までの間に生まれた人）をいいます。"
                 kaiha3 = "該当する人数を入力してください。"
             Case 17
                 kaihyou = "特定扶養親族ー一般障害"
@@ -192,9 +192,9 @@ Partial Public Class frmnentyou
                 ' This uses the same offset as case 16. With nen "5", a is 36 and the line shows
                 ' "平成 20".
                 Dim a As Integer = Val(kaidata.nen) + 31
-                Dim nenpuf1 As String = "平成" & Str(a - 16)
+                Dim nen16 As String = "平成" & Str(a - 16)
                 kaiha1 = "控除対象扶養親族とは、年齢１６歳以上の人をいいます。"
-                kaiha2 = "（" & nenpuf1 & "年１月１日以前に生まれた人）"
+                kaiha2 = "（" & nen16 & "年１月１日以前に生まれた人）"
                 kaiha3 = "該当する人数を入力してください。"
             Case 27
                 kaihyou = "その他の扶養親族ー一般障害"
@@ -229,9 +229,9 @@ Partial Public Class frmnentyou
         lblkaiha6.Text = kaiha5
         lblkaiha7.Text = kaiha6
         lblkaiha8.Text = kaiha7
-        ' Only case 13 fills nen (with its code list) and kaiha10, so lblkaiha9 and lblkaiha10 are
+        ' Only case 13 fills kaiha9 (with its code list) and kaiha10, so lblkaiha9 and lblkaiha10 are
         ' blank for every other case.
-        lblkaiha9.Text = nen
+        lblkaiha9.Text = kaiha9
         lblkaiha10.Text = kaiha10
     End Sub
     '-----------------------------------------------------------------------------------------------------
@@ -452,7 +452,7 @@ end1:
     '戻り値：控除後の金額
     Private Function nentyoukeisan(ByVal v As Integer, ByVal f As Long) As Long
         Dim kin As Double
-        Dim trag As Long
+        Dim kyuyosyunyu As Long
         Dim kin2 As Long
 
         ' Codes not handled below return 0, since kin2 starts at 0.
@@ -497,15 +497,15 @@ end1:
                 ' Salary must exceed 8,500,000, and kyu_tyou_kubun must be 1; otherwise the
                 ' adjustment stays 0.
                 If nentyoudata.kyukei > 8500000 Then
-                    trag = nentyoudata.kyukei
+                    kyuyosyunyu = nentyoudata.kyukei
                     If nentyoudata.kyu_tyou_kubun = 1 Then
                         If nentyoudata.kyukei > 10000000 Then
                             ' Example: kyukei 12,000,000 is capped to 10,000,000, giving
                             ' (10,000,000 - 8,500,000) x 0.1 = 150,000 before hasuusyori mode 3.
                             ' That is the largest input this arm passes on.
-                            trag = 10000000
+                            kyuyosyunyu = 10000000
                         End If
-                        kin2 = hasuusyori((trag - 8500000) * 0.1, 3)
+                        kin2 = hasuusyori((kyuyosyunyu - 8500000) * 0.1, 3)
                     Else
                         kin2 = 0
                     End If

@@ -15,8 +15,8 @@ Partial Public Class frmnentyou
         Dim datano As Integer = 0
         Dim i As Integer
 
-        Dim razu As Long
-        Dim rval As Long
+        Dim sonkoujokei As Long
+        Dim kazeisyotoku As Long
         Dim amount As Long
         Select Case a
 
@@ -139,8 +139,8 @@ Partial Public Class frmnentyou
                 ' The combined total of sontankikoujo and sontyoukikoujo is capped at 50000 by
                 ' lowering sontyoukikoujo only, and the stored value is changed. For example,
                 ' 30000 + 40000 becomes 30000 + 20000.
-                razu = nentyoudata.sontankikoujo + nentyoudata.sontyoukikoujo
-                If razu > 50000 Then
+                sonkoujokei = nentyoudata.sontankikoujo + nentyoudata.sontyoukikoujo
+                If sonkoujokei > 50000 Then
                     nentyoudata.sontyoukikoujo = 50000 - nentyoudata.sontankikoujo
                 End If
                 suukin8.Text = nentyoudata.sontankikoujo + nentyoudata.sontyoukikoujo
@@ -149,13 +149,13 @@ Partial Public Class frmnentyou
                 suukin11.Text = nentyoudata.kisokoujyo
                 suukin12.Text = nentyoudata.koujokei
                 ' Rounds the taxable amount down to a whole 1000, for example 1,234,567 to
-                ' 1,234,000. A negative result shows as 0. rval is only displayed and never stored
+                ' 1,234,000. A negative result shows as 0. kazeisyotoku is only displayed and never stored
                 ' in nentyoudata.
-                rval = (nentyoudata.kyukoujogo - nentyoudata.koujokei) - ((nentyoudata.kyukoujogo - nentyoudata.koujokei) Mod 1000)
-                If rval <= 0 Then
-                    rval = 0
+                kazeisyotoku = (nentyoudata.kyukoujogo - nentyoudata.koujokei) - ((nentyoudata.kyukoujogo - nentyoudata.koujokei) Mod 1000)
+                If kazeisyotoku <= 0 Then
+                    kazeisyotoku = 0
                 End If
-                suukin13.Text = rval
+                suukin13.Text = kazeisyotoku
                 suuzei3.Text = nentyoudata.nenzei
                 nentyoudata.sasihikinenzei = nentyoudata.nenzei - nentyoudata.zyuutaku
                 suuzei5.Text = nentyoudata.sasihikinenzei

@@ -49,7 +49,7 @@ Partial Public Class frmnentyou
     Private Sub dataokikae(ByVal sender As Integer)
         Dim myfname As String
         Dim i As Integer
-        Dim Lsa As Int64
+        Dim kazeisyotoku As Int64
         Dim suu1 As Int64
 
         myfname = Fname & "\nentyousei.kyu"
@@ -108,10 +108,10 @@ Partial Public Class frmnentyou
 
             ' Taxable income is rounded down to the thousand, e.g. 3,456,789 becomes
             ' 3,456,000; a negative difference is set to 0.
-            Lsa = (nentyoudata.kyukoujogo - nentyoudata.koujokei) - ((nentyoudata.kyukoujogo - nentyoudata.koujokei) Mod 1000)
-            If Lsa <= 0 Then Lsa = 0
-            suukin13.Text = Lsa
-            nentyoudata.nenzei = nentyoukeisan(7, Lsa)
+            kazeisyotoku = (nentyoudata.kyukoujogo - nentyoudata.koujokei) - ((nentyoudata.kyukoujogo - nentyoudata.koujokei) Mod 1000)
+            If kazeisyotoku <= 0 Then kazeisyotoku = 0
+            suukin13.Text = kazeisyotoku
+            nentyoudata.nenzei = nentyoukeisan(7, kazeisyotoku)
 
             suuzei3.Text = nentyoudata.nenzei
             suuzei4.Text = nentyoudata.zyuutaku
@@ -190,23 +190,23 @@ Partial Public Class frmnentyou
         Textex1.KeyDown, Textex35.KeyDown, Textex36.KeyDown
         Dim myobj As TextBox
         Dim myname As String
-        Dim mywariai As String
+        Dim mytext As String
 
         myobj = sender
         myname = Trim(myobj.Name.Replace("Textex", ""))
-        mywariai = myobj.Text
+        mytext = myobj.Text
 
         Select Case e.KeyCode
             Case Windows.Forms.Keys.Enter
                 Select Case Val(myname)
                     Case 13
-                        If Val(mywariai) = 0 Then
+                        If Val(mytext) = 0 Then
                             Textex16.Focus()
                         Else
                             Textex14.Focus()
                         End If
                     Case 14
-                        If Val(mywariai) = 2 Then
+                        If Val(mytext) = 2 Then
 
                             Textex16.Focus()
 
@@ -214,19 +214,19 @@ Partial Public Class frmnentyou
                             Textex16.Focus()
                         End If
                     Case 16
-                        If Val(mywariai) = 0 Then
+                        If Val(mytext) = 0 Then
                             Textex20.Focus()
                         Else
                             Textex17.Focus()
                         End If
                     Case 20
-                        If Val(mywariai) = 0 Then
+                        If Val(mytext) = 0 Then
                             Textex25.Focus()
                         Else
                             Textex21.Focus()
                         End If
                     Case 25
-                        If Val(mywariai) = 0 Then
+                        If Val(mytext) = 0 Then
                             Textex30.Focus()
                         Else
                             Textex26.Focus()
