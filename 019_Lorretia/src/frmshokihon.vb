@@ -4,7 +4,7 @@ Public Class frmshokihon
 
         Dim Temp As String
         Dim Myps() As Process
-        Dim intDate As Integer
+        Dim intUbound As Integer
 
         '多重起動のチェック
         Temp = System.Diagnostics.Process.GetCurrentProcess.ProcessName
@@ -12,9 +12,9 @@ Public Class frmshokihon
 
         ' UBound is the process count minus one, so a value above zero means another process with
         ' this name is running.
-        intDate = UBound(Myps)
+        intUbound = UBound(Myps)
 
-        If intDate > 0 Then
+        If intUbound > 0 Then
             Me.Close()
             Me.Dispose()
         End If

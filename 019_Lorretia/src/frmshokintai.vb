@@ -60,7 +60,7 @@ Public Class frmshokintai
                 shouyo.kintaikihon = suutinyu3.Value
                 shouyo.kintairitu = suutinyu4.Value
                 ' For example, a unit price of 1500 and a count of 3 give 4500.
-                shouyo.kintaigaku = CDec(shouyo.kintaikihon) * shouyo.kintairitu
+                shouyo.kintaigaku = shouyo.kintaikihon * shouyo.kintairitu
 
                 suutinyu5.Text = shouyo.kintaigaku
             Case 2

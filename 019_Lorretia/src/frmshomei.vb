@@ -7,7 +7,7 @@ Public Class frmshomei
                 ' Only labels whose Tag is "1" get a caption, numbered from 1 in the order of
                 ' FlowLayoutPanel1.Controls. Reordering the designer's Controls.Add calls moves
                 ' captions: kamoku0 gets shouyoteate(1) and kamoku19 gets shouyoteate(20).
-                If DirectCast(c, System.Windows.Forms.Label).Tag = 1 Then
+                If c.Tag = 1 Then
                     ind = ind + 1
                     c.Text = shouyoteate(ind)
                 End If
@@ -221,7 +221,7 @@ Public Class frmshomei
                 ' The table lookup uses this bonus's taxable amount, the taxable amount from
                 ' zenkyuyo, the dependants and the tax class.
                 shouyo.gensen = csvshogensen(shouyo.genkazei, zenkyuyo.genkazei, shouyo.huyou, kojindata.shazeiku)
-                If "7" = 6 Then
+                If cdnen = 6 Then
                     teigengaku.maegensenzei = shouyo.gensen
                     dummyteigengaku.maegensenzei = shouyo.gensen
                     teigengaku.maegensenzei = shouyo.gensen
@@ -251,7 +251,7 @@ Public Class frmshomei
                 End If
                 shouyo.gensen = suutinyu14.Value
 
-                If "7" = 6 Then
+                If cdnen = 6 Then
                     If teigendata.nyukakunin = 1 Then
                         '計算式２
                         shouyo.gensen = shouyo.dummykoyou
@@ -313,7 +313,7 @@ Public Class frmshomei
         End If
         Select Case Val(txt)
             Case 13
-                If "7" = 6 Then
+                If cdnen = 6 Then
                     dummytuki = keisantuki
                     gznyusen.gzdatanyusen(19)
                     Dim tukicnt As Integer = dummytuki
@@ -342,7 +342,7 @@ Public Class frmshomei
         shouyodataokikae(1)
         dummytuki = keisantuki
         nyusen.datanyusen(18)
-        If "7" = 6 Then
+        If cdnen = 6 Then
             teigengaku.nyukakunin = 1
             teigengaku.shikyuhi = shikyuhi
             Dim dummy As Integer = teigengaku.maegensenzei

@@ -15,15 +15,15 @@ Public Class frmshomidasi
             End    'コンソールアプリケーションなら「End」
         End If
         '標準サイズを求める
-        Dim naiyou As System.Drawing.Size = Me.ClientSize
+        Dim ookisa As System.Drawing.Size = Me.ClientSize
         ' Keep the design-time size before maximizing, so kakudai gets both the old and the new
         ' client size.
-        maeheight = naiyou.Height
-        maewidth = naiyou.Width
+        maeheight = ookisa.Height
+        maewidth = ookisa.Width
         Me.WindowState = FormWindowState.Maximized
-        naiyou = Me.ClientSize
-        goheight = naiyou.Height
-        gowidth = naiyou.Width
+        ookisa = Me.ClientSize
+        goheight = ookisa.Height
+        gowidth = ookisa.Width
         Me.Height = goheight
         Me.Width = gowidth
         Call kakudai(Me, maewidth, maeheight, gowidth, goheight, 0)
@@ -32,8 +32,8 @@ Public Class frmshomidasi
         '会社データ読込
         Call kaidatanyusen(1)
         '西暦令和変換
-        Dim kai As String = kaidata.nen
-        xLabel1.Text = "令和" & kai & "年"
+        Dim nen As String = kaidata.nen
+        xLabel1.Text = "令和" & nen & "年"
         Call datanyusen(16)
         If kaidata.shahoku = 1 Then
             Call datanyusen(10)  '社会保険料設定
@@ -43,27 +43,27 @@ Public Class frmshomidasi
 
     Private Sub datanyu3_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles datanyu3.LostFocus
 
+        Dim nen As String
         Dim tuki As String
-        Dim kai As String
         Dim hi As String
-        tuki = datanyu1.Text
-        tuki = Trim(tuki)
+        nen = datanyu1.Text
+        nen = Trim(nen)
         ' Keeps only the second and third characters of a longer entry, and pads a single digit,
         ' so each part is two digits. For example, year 6, month 6 and day 1 give "060601".
+        If Len(nen) >= 3 Then
+            nen = nen.Substring(1, 2)
+        End If
+        If Len(nen) = 1 Then
+            nen = "0" & nen
+        End If
+
+        tuki = datanyu2.Text
+        tuki = Trim(tuki)
         If Len(tuki) >= 3 Then
             tuki = tuki.Substring(1, 2)
         End If
         If Len(tuki) = 1 Then
             tuki = "0" & tuki
-        End If
-
-        kai = datanyu2.Text
-        kai = Trim(kai)
-        If Len(kai) >= 3 Then
-            kai = kai.Substring(1, 2)
-        End If
-        If Len(kai) = 1 Then
-            kai = "0" & kai
         End If
 
         hi = datanyu3.Text
@@ -74,7 +74,7 @@ Public Class frmshomidasi
         If Len(hi) = 1 Then
             hi = "0" & hi
         End If
-        shikyuhi = tuki & kai & hi  '支給日データセット
+        shikyuhi = nen & tuki & hi  '支給日データセット
         shikyutuki = Val(datanyu2.Text)  '支給月データセット
         shouyo.shikyuhi = shikyuhi
 
@@ -164,15 +164,15 @@ Public Class frmshomidasi
     End Sub
 
     Private Sub datanyu1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles datanyu1.LostFocus
-        Dim tuki As String
-        tuki = datanyu1.Text
-        tuki = Trim(tuki)
+        Dim nen As String
+        nen = datanyu1.Text
+        nen = Trim(nen)
         ' Values of 31 and above are reduced by 30. For example, 36 becomes 6. Str adds a leading
         ' space, which the Trim in datanyu3_LostFocus removes.
-        If Val(tuki) >= 31 Then
-            tuki = Str(Val(tuki) - 30)
+        If Val(nen) >= 31 Then
+            nen = Str(Val(nen) - 30)
         End If
-        datanyu1.Text = tuki
+        datanyu1.Text = nen
     End Sub
 
     Private Sub meisentaku_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles meisentaku.TextChanged

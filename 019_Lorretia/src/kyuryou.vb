@@ -85,9 +85,8 @@ Public Module kyuryou
         Dim p6 As Decimal
         Dim p7 As Decimal
         Dim p8 As Decimal
-        Dim sibou As Decimal
+        Dim oturan As Decimal
         Dim fname As String
-        Dim iSt As Integer
         csvgensen = 0
         mode = 0
         ' Below 88000 the flat column is 3.063% truncated to whole yen. Above 740000 it is a base
@@ -301,14 +300,14 @@ Public Module kyuryou
         Dim H As Integer
         Dim bangou As Integer
         Dim Gmin As Decimal
-        Dim Gmaki As Decimal
+        Dim Gmax As Decimal
         ' Each row must hold 12 fields: row number, lower bound, upper bound, eight columns for 0
         ' to 7 dependants, then the flat column. At most 245 rows are read, and a shorter file
         ' makes Input fail at end of file.
         For H = 1 To 245
             Input(11, bangou)
             Input(11, Gmin)
-            Input(11, Gmaki)
+            Input(11, Gmax)
             Input(11, p1)
             Input(11, p2)
             Input(11, p3)
@@ -317,19 +316,18 @@ Public Module kyuryou
             Input(11, p6)
             Input(11, p7)
             Input(11, p8)
-            Input(11, sibou)
+            Input(11, oturan)
             ' The lower bound is inclusive and the upper bound exclusive, so a pay exactly on a
             ' row's upper limit matches the next row. If no row matches, the result stays 0.
-            If kyukin >= Gmin And kyukin < Gmaki Then
+            If kyukin >= Gmin And kyukin < Gmax Then
                 ' The flat column ignores the dependant count.
                 If genshu = 2 Then
-                    csvgensen = sibou
+                    csvgensen = oturan
                     ' This jumps past Exit For to the shared FileClose, so the file is closed on
                     ' this path too.
                     GoTo csvgensen_out
                 End If
-                iSt = fuyou
-                Select Case iSt
+                Select Case fuyou
                     Case 0
                         csvgensen = p1
                     Case 1

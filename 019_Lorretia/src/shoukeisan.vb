@@ -10,17 +10,16 @@ Public Module shoukeisan
         Dim ctr As Integer              ' カウント変数
         Dim gensenCSVfile As String     ' CSVファイル名
         Dim cnt As Integer
-        Dim yobi As Double
-        Dim kakaku1, kagaku2, kagaku3, kagaku4, kagaku5, kagaku6, kagaku7, kagaku8 As Decimal
-        Dim kakaku9, kagaku10, kagaku11, kagaku12, kagaku13, kagaku14, kagaku15, kagaku16 As Decimal
+        Dim ritu As Double
+        Dim kagaku1, kagaku2, kagaku3, kagaku4, kagaku5, kagaku6, kagaku7, kagaku8 As Decimal
+        Dim kagaku9, kagaku10, kagaku11, kagaku12, kagaku13, kagaku14, kagaku15, kagaku16 As Decimal
         Dim kingaku1 As Long
         Dim kagakubai1, kagakubai2 As Long
-        Dim warip As Decimal
-        Dim sagaku As Decimal
-        warip = 0
-        yobi = 0
-        kakaku1 = 0
-        kakaku9 = 0
+        Dim zeigaku As Decimal
+        zeigaku = 0
+        ritu = 0
+        kagaku1 = 0
+        kagaku9 = 0
         kagaku2 = 0
         kagaku10 = 0
         kagaku3 = 0
@@ -39,32 +38,31 @@ Public Module shoukeisan
         ' is multiplied by 6. For example, a bonus of 600000 looks up 100000.
         If zenkin < 1 Then
             kingaku1 = Int(shokin / 6)       '６で割る
-            warip = kyuryou.csvgensen(kingaku1, Val(fuyou), genshu)
-            warip = warip * 6
-            Return warip
+            zeigaku = kyuryou.csvgensen(kingaku1, Val(fuyou), genshu)
+            zeigaku = zeigaku * 6
+            Return zeigaku
         ElseIf zenkin >= 1 AndAlso zenkin * 10 < shokin Then
             kingaku1 = Int(shokin / 6) + zenkin       '６で割る　＋前金
             kagakubai1 = kyuryou.csvgensen(kingaku1, Val(fuyou), genshu)
             kagakubai2 = kyuryou.csvgensen(zenkin, Val(fuyou), genshu)
-            warip = Int(kagakubai1 - kagakubai2) * 6
-            Return warip
+            zeigaku = Int(kagakubai1 - kagakubai2) * 6
+            Return zeigaku
         End If
         '****************************************
         If genshu = 2 Then
-            sagaku = zenkin
-            If sagaku < 222000 Then
-                yobi = (10.21)
-            ElseIf sagaku >= 222000 AndAlso sagaku <= 292999 Then
-                yobi = (20.42)
-            ElseIf sagaku >= 293000 AndAlso sagaku <= 523999 Then
-                yobi = (30.63)
-            ElseIf sagaku >= 524000 AndAlso sagaku <= 1117999 Then
-                yobi = (38.798)
-            ElseIf sagaku >= 1118000 Then
-                yobi = (45.945)
+            If zenkin < 222000 Then
+                ritu = (10.21)
+            ElseIf zenkin >= 222000 AndAlso zenkin <= 292999 Then
+                ritu = (20.42)
+            ElseIf zenkin >= 293000 AndAlso zenkin <= 523999 Then
+                ritu = (30.63)
+            ElseIf zenkin >= 524000 AndAlso zenkin <= 1117999 Then
+                ritu = (38.798)
+            ElseIf zenkin >= 1118000 Then
+                ritu = (45.945)
             End If
-            warip = Int(shokin * yobi / 100)
-            Return warip
+            zeigaku = Int(shokin * ritu / 100)
+            Return zeigaku
         End If
         '年度別ファイル読み込み
         cnt = 0     '初期化
@@ -73,9 +71,9 @@ Public Module shoukeisan
         FileOpen(5, gensenCSVfile, OpenMode.Input)
         '気合の入力
         For ctr = 1 To 20
-            Input(5, yobi)
-            Input(5, kakaku1)
-            Input(5, kakaku9)
+            Input(5, ritu)
+            Input(5, kagaku1)
+            Input(5, kagaku9)
             Input(5, kagaku2)
             Input(5, kagaku10)
             Input(5, kagaku3)
@@ -92,7 +90,7 @@ Public Module shoukeisan
             Input(5, kagaku16)
             Select Case fuyou
                 Case 0
-                    If zenkin >= kakaku1 * 1000 And zenkin < kakaku9 * 1000 Or zenkin >= kakaku1 * 1000 And ctr = 20 Then
+                    If zenkin >= kagaku1 * 1000 And zenkin < kagaku9 * 1000 Or zenkin >= kagaku1 * 1000 And ctr = 20 Then
                         cnt = 1
                         GoTo getout    'ループから抜ける
                     End If
@@ -141,13 +139,13 @@ getout:
         If cnt = 1 Then
             ' The rate is stored times 1000 and divided back out. For example, 4.084 gives 4084,
             ' and 500000 × 4084 / 100000 = 20420.
-            shouyo.gensenritu = yobi * 1000
-            warip = Int(shokin * shouyo.gensenritu / 100000)    '*比率の計算
+            shouyo.gensenritu = ritu * 1000
+            zeigaku = Int(shokin * shouyo.gensenritu / 100000)    '*比率の計算
         Else
-            warip = 0    '該当なし
+            zeigaku = 0    '該当なし
             shouyo.gensenritu = 0   '率がないので
         End If
-        Return warip
+        Return zeigaku
     End Function
 
     Public Function syouyo_koyoukeisan(ByVal sd As Decimal) As Decimal
