@@ -43,7 +43,7 @@ Public Class frmkaisha
         Select Case a
             Case 2
                 datateigi.kaidata.maxsha = 0
-                datateigi.kaidata.nen = "7"
+                datateigi.kaidata.nen = datateigi.cdnen
                 ' Val turns non-numeric text into 0.
                 datateigi.kaidata.kcode = CInt(Val(Textex1.Value))
                 datateigi.kaidata.shogo = Textmoji1.Text
@@ -149,25 +149,24 @@ Public Class frmkaisha
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         '新規に会社を登録する
-        Dim rec As String
-        Dim idx As Integer
+        Dim foldamei As String
         ' The record is filled from the screen before the folder and the initial data steps run.
         Call kaidataokikae(2)
         datateigi.Fname = "C:\Ginkyuyo\7kyuyo"
-        Dim bb As String
-        bb = Textmoji1.Text
+        Dim kaishamei As String
+        kaishamei = Textmoji1.Text
         ' The folder name drops "株式会社" and "有限会社", trims spaces and keeps at most the first 4
         ' characters. For example, "株式会社ABCDEF" becomes "ABCD". Two companies whose names share
         ' those 4 characters get the same folder.
-        bb = Replace(Replace(bb, "株式会社", ""), "有限会社", "")
-        bb = Trim(bb)
-        If Len(bb) > 4 Then
-            rec = Mid(bb, 1, 4)
+        kaishamei = Replace(Replace(kaishamei, "株式会社", ""), "有限会社", "")
+        kaishamei = Trim(kaishamei)
+        If Len(kaishamei) > 4 Then
+            foldamei = Mid(kaishamei, 1, 4)
         Else
-            rec = bb
+            foldamei = kaishamei
         End If
 
-        datateigi.Fname = datateigi.Fname + "\" + rec
+        datateigi.Fname = datateigi.Fname + "\" + foldamei
         ' An existing folder is reused as is, so a same-named company writes into it.
         If System.IO.Directory.Exists(datateigi.Fname) = False Then
             System.IO.Directory.CreateDirectory(datateigi.Fname)
@@ -176,10 +175,9 @@ Public Class frmkaisha
         Dim fnamedrv As String
         fnamedrv = "C:\Ginkyuyo\7kyuyo\databasho.txt"
         ' Output mode replaces the file, so only the newest company's folder is recorded. Write
-        ' stores the 1 and the path as comma-separated fields, with the path in quotes.
+        ' stores the path as one quoted field.
         FileOpen(1, fnamedrv, OpenMode.Output)
-        idx = 1
-        Write(idx, datateigi.Fname)
+        Write(1, datateigi.Fname)
         FileClose(1)
 
 

@@ -207,7 +207,7 @@ Public Class frmkaiteisei
     Private Sub frmkaiteisei_Load(sender As Object, e As EventArgs) Handles Me.Load
         Dim process_name As String
         Dim processes() As System.Diagnostics.Process
-        Dim ClientArio As Size
+        Dim ClientArea As Size
 
         ''開いているウィンドウを閉じる。
         process_name = Process.GetCurrentProcess.ProcessName
@@ -224,15 +224,15 @@ Public Class frmkaiteisei
 
         ' The client size has to be read before maximizing, because kakudai scales the controls
         ' from this size to the maximized one.
-        ClientArio = Me.ClientSize
-        maeheight = ClientArio.Height
-        maewidth = ClientArio.Width
+        ClientArea = Me.ClientSize
+        maeheight = ClientArea.Height
+        maewidth = ClientArea.Width
 
         Me.WindowState = FormWindowState.Maximized
 
-        ClientArio = Me.ClientSize
-        goheight = ClientArio.Height
-        gowidth = ClientArio.Width
+        ClientArea = Me.ClientSize
+        goheight = ClientArea.Height
+        gowidth = ClientArea.Width
 
         Me.Height = goheight
         Me.Width = gowidth

@@ -480,8 +480,8 @@ Module shokidata
         Dim siwakeshoki As Integer
         Dim shokidengeb As Integer
         Dim shokidengeka As Integer
-        Dim shokishohizan As Integer
-        Dim shokishouyo As Integer
+        Dim shokihousyu As Integer
+        Dim shokishaho As Integer
 
         Dim path As String
         path = Fname & "\kyushogo.kyu"
@@ -552,8 +552,8 @@ Module shokidata
         FileOpen(1, path, OpenMode.Random, , , Len(dummyshahodata))
         ' 13 records, with tuki running 0 to 12 and record number = tuki + 1. dummyshahodata is
         ' not reset between passes, so a value set at one month carries into every later record.
-        For shokishouyo = 1 To 13
-            dummyshahodata.tuki = shokishouyo - 1
+        For shokishaho = 1 To 13
+            dummyshahodata.tuki = shokishaho - 1
             ' Health and nursing-care rates change from tuki 3. If these numbers differ from the
             ' values set before the loop, records 1 to 3 (tuki 0 to 2) keep the old rates and
             ' records 4 to 13 get the new ones.
@@ -575,7 +575,7 @@ Module shokidata
             If dummyshahodata.tuki = 9 Then
                 dummyshahodata.kouseiritu = 183
             End If
-            FilePut(1, dummyshahodata, shokishouyo)
+            FilePut(1, dummyshahodata, shokishaho)
         Next
         FileClose(1)
 
@@ -584,8 +584,8 @@ Module shokidata
         ' This runs after the file is open and before the writes. All 60 records receive whatever
         ' dummyhoudata holds after this call, since the loop never changes it.
         datashoki(3)
-        For shokishohizan = 1 To 60
-            FilePut(1, dummyhoudata, shokishohizan)
+        For shokihousyu = 1 To 60
+            FilePut(1, dummyhoudata, shokihousyu)
         Next
         FileClose(1)
 
