@@ -436,8 +436,7 @@ Partial Public Class frmprnden
             ' Landscape and the chosen printer name are set on CsmDocument1 before Print is
             ' called, so they are in place when the page is drawn.
             CsmDocument1.DefaultPageSettings.Landscape = True
-            Dim prtName As String = PrintDialog1.PrinterSettings.PrinterName
-            CsmDocument1.PrinterSettings.PrinterName = prtName
+            CsmDocument1.PrinterSettings.PrinterName = PrintDialog1.PrinterSettings.PrinterName
             CsmDocument1.Print()
         End If
         ' Focus moves to Button2 whether or not printing happened.
@@ -454,19 +453,19 @@ Partial Public Class frmprnden
                      ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles CsmDocument1.PrintPage
 
 
-        Dim ququ As Graphics = e.Graphics
+        Dim g As Graphics = e.Graphics
         Dim leftmargin As Single
         Dim toppitch As Single
-        Dim taberetu As Integer
+        Dim italic As Integer
         Dim tateretu As Integer
-        Dim fon10 As Integer = 0
+        Dim bold As Integer = 0
         Dim stfo As StringFormat = New StringFormat()
-        Dim gajiu1 As Single = 0.2
+        Dim penhaba As Single = 0.2
 
 
-        Dim gajib1 As Pen = New Pen(Color.Black, gajiu1)
+        Dim spen As Pen = New Pen(Color.Black, penhaba)
 
-        Dim hogoka10 As SolidBrush = New SolidBrush(Color.Green)
+        Dim sbrush As SolidBrush = New SolidBrush(Color.Green)
         Dim fonsize As Integer = 10
 
 
@@ -474,21 +473,21 @@ Partial Public Class frmprnden
         Dim fontb As Font
 
         'フォント基本設定
-        Dim kai As Single
+        Dim row As Single
         fontb = New Font("ＭＳ Ｐ明朝", fonsize, FontStyle.Regular)
-        CsmDocument1.kihonsettei(leftmargin, toppitch, ququ)
+        CsmDocument1.kihonsettei(leftmargin, toppitch, g)
 
-        CsmDocument1.setfont(fontb, fonsize, fon10, taberetu, tateretu)
-        kai = 0
+        CsmDocument1.setfont(fontb, fonsize, bold, italic, tateretu)
+        row = 0
 
         With CsmDocument1
             .DefaultPageSettings.Landscape = True
-            hyoujidatatoku(kai, leftmargin, toppitch, fontb, stfo, gajib1, hogoka10, ququ)
+            hyoujidatatoku(row, leftmargin, toppitch, fontb, stfo, spen, sbrush, g)
         End With
 
         stfo.Dispose()
-        gajib1.Dispose()
-        hogoka10.Dispose()
+        spen.Dispose()
+        sbrush.Dispose()
         fontb.Dispose()
     End Sub
 

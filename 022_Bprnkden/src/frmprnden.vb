@@ -17,98 +17,98 @@ Partial Public Class frmprnden
         ' The era year is set after the loading calls, so it shows kaidata.nen as they leave it.
         Label2.Text = "令和 " & kaidata.nen & " 年"
 
-        CType(karikingaku0, TextBox).Text = "0"
+        karikingaku0.Text = "0"
         karicode0.Text = ""
         karikamoku0.Text = ""
         karitekiyou0.Text = ""
-        CType(kasikingaku0, TextBox).Text = "0"
+        kasikingaku0.Text = "0"
         kasicode0.Text = ""
         kasikamoku0.Text = ""
         kasitekiyou0.Text = ""
-        CType(karikingaku1, TextBox).Text = "0"
+        karikingaku1.Text = "0"
         karicode1.Text = ""
         karikamoku1.Text = ""
         karitekiyou1.Text = ""
-        CType(kasikingaku1, TextBox).Text = "0"
+        kasikingaku1.Text = "0"
         kasicode1.Text = ""
         kasikamoku1.Text = ""
         kasitekiyou1.Text = ""
-        CType(karikingaku2, TextBox).Text = "0"
+        karikingaku2.Text = "0"
         karicode2.Text = ""
         karikamoku2.Text = ""
         karitekiyou2.Text = ""
-        CType(kasikingaku2, TextBox).Text = "0"
+        kasikingaku2.Text = "0"
         kasicode2.Text = ""
         kasikamoku2.Text = ""
         kasitekiyou2.Text = ""
-        CType(karikingaku3, TextBox).Text = "0"
+        karikingaku3.Text = "0"
         karicode3.Text = ""
         karikamoku3.Text = ""
         karitekiyou3.Text = ""
-        CType(kasikingaku3, TextBox).Text = "0"
+        kasikingaku3.Text = "0"
         kasicode3.Text = ""
         kasikamoku3.Text = ""
         kasitekiyou3.Text = ""
-        CType(karikingaku4, TextBox).Text = "0"
+        karikingaku4.Text = "0"
         karicode4.Text = ""
         karikamoku4.Text = ""
         karitekiyou4.Text = ""
-        CType(kasikingaku4, TextBox).Text = "0"
+        kasikingaku4.Text = "0"
         kasicode4.Text = ""
         kasikamoku4.Text = ""
         kasitekiyou4.Text = ""
-        CType(karikingaku5, TextBox).Text = "0"
+        karikingaku5.Text = "0"
         karicode5.Text = ""
         karikamoku5.Text = ""
         karitekiyou5.Text = ""
-        CType(kasikingaku5, TextBox).Text = "0"
+        kasikingaku5.Text = "0"
         kasicode5.Text = ""
         kasikamoku5.Text = ""
         kasitekiyou5.Text = ""
-        CType(karikingaku6, TextBox).Text = "0"
+        karikingaku6.Text = "0"
         karicode6.Text = ""
         karikamoku6.Text = ""
         karitekiyou6.Text = ""
-        CType(kasikingaku6, TextBox).Text = "0"
+        kasikingaku6.Text = "0"
         kasicode6.Text = ""
         kasikamoku6.Text = ""
         kasitekiyou6.Text = ""
-        CType(karikingaku7, TextBox).Text = "0"
+        karikingaku7.Text = "0"
         karicode7.Text = ""
         karikamoku7.Text = ""
         karitekiyou7.Text = ""
-        CType(kasikingaku7, TextBox).Text = "0"
+        kasikingaku7.Text = "0"
         kasicode7.Text = ""
         kasikamoku7.Text = ""
         kasitekiyou7.Text = ""
-        CType(karikingaku8, TextBox).Text = "0"
+        karikingaku8.Text = "0"
         karicode8.Text = ""
         karikamoku8.Text = ""
         karitekiyou8.Text = ""
-        CType(kasikingaku8, TextBox).Text = "0"
+        kasikingaku8.Text = "0"
         kasicode8.Text = ""
         kasikamoku8.Text = ""
         kasitekiyou8.Text = ""
-        CType(karikingaku9, TextBox).Text = "0"
+        karikingaku9.Text = "0"
         karicode9.Text = ""
         karikamoku9.Text = ""
         karitekiyou9.Text = ""
-        CType(kasikingaku9, TextBox).Text = "0"
+        kasikingaku9.Text = "0"
         kasicode9.Text = ""
         kasikamoku9.Text = ""
         kasitekiyou9.Text = ""
-        CType(karikingaku10, TextBox).Text = "0"
+        karikingaku10.Text = "0"
         karicode10.Text = ""
         karikamoku10.Text = ""
         karitekiyou10.Text = ""
-        CType(kasikingaku10, TextBox).Text = "0"
+        kasikingaku10.Text = "0"
         kasicode10.Text = ""
         kasikamoku10.Text = ""
         kasitekiyou10.Text = ""
         ' Rows 0 to 10 get their amounts set to "0" and their code, account and remarks cleared.
         ' Row 11 has only its two amounts reset.
-        CType(karikingaku11, TextBox).Text = "0"
-        CType(kasikingaku11, TextBox).Text = "0"
+        karikingaku11.Text = "0"
+        kasikingaku11.Text = "0"
 
     End Sub
 
@@ -181,7 +181,6 @@ Partial Public Class frmprnden
     Private Sub hyoujidatatoku(ByVal row As Single, ByVal lm As Single, ByVal tm As Single, ByVal sfont As Font, _
                            ByVal sdrawformat As StringFormat, ByVal spen As Pen, ByVal sbrush As SolidBrush, ByVal g As Graphics)
 
-        Dim s4 As String
         Dim x As Integer = 0
         Dim i As Integer = 0
         Dim y As Double
@@ -313,8 +312,7 @@ Partial Public Class frmprnden
                 .hyoujitext(177, 40 + denline * 10, Trim(Str(kyudenkamoku(9).kamokucode)), x, lm, tm, sfont, sdrawformat, 0, g)
                 ' The remarks for the three extra deductions come from kyuyoteate entries 21, 22
                 ' and 23, matched to kyudenkamoku entries 9, 10 and 11.
-                s4 = kyuyoteate(21)
-                .hyoujitext(150, 40 + denline * 10, s4, x, lm, tm, sfont, sdrawformat, 0, g)
+                .hyoujitext(150, 40 + denline * 10, kyuyoteate(21), x, lm, tm, sfont, sdrawformat, 0, g)
                 denline = denline + 1
             End If
 
@@ -324,8 +322,7 @@ Partial Public Class frmprnden
                 .setsuumoji(0, sdrawformat)
                 .hyoujitext(190, 40 + denline * 10, kyudenkamoku(10).kamokumei, x, lm, tm, sfont, sdrawformat, 0, g)
                 .hyoujitext(177, 40 + denline * 10, Trim(Str(kyudenkamoku(10).kamokucode)), x, lm, tm, sfont, sdrawformat, 0, g)
-                s4 = kyuyoteate(22)
-                .hyoujitext(150, 40 + denline * 10, s4, x, lm, tm, sfont, sdrawformat, 0, g)
+                .hyoujitext(150, 40 + denline * 10, kyuyoteate(22), x, lm, tm, sfont, sdrawformat, 0, g)
                 denline = denline + 1
             End If
 
@@ -335,8 +332,7 @@ Partial Public Class frmprnden
                 .setsuumoji(0, sdrawformat)
                 .hyoujitext(190, 40 + denline * 10, kyudenkamoku(11).kamokumei, x, lm, tm, sfont, sdrawformat, 0, g)
                 .hyoujitext(177, 40 + denline * 10, Trim(Str(kyudenkamoku(11).kamokucode)), x, lm, tm, sfont, sdrawformat, 0, g)
-                s4 = kyuyoteate(23)
-                .hyoujitext(150, 40 + denline * 10, s4, x, lm, tm, sfont, sdrawformat, 0, g)
+                .hyoujitext(150, 40 + denline * 10, kyuyoteate(23), x, lm, tm, sfont, sdrawformat, 0, g)
                 denline = denline + 1
             End If
 
