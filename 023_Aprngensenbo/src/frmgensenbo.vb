@@ -383,17 +383,17 @@ Public Class frmgensenbo
         Dim d3 As Single
         Dim tnyusen As Integer = 0
         Dim sibu, yaku, sigensenritu, syuyo As String
-        Dim huyousu, gensenritu, seiyosya16 As Long
-        Dim gensenritu2, gensenritu3 As Single
+        Dim huyousu, kingaku, suuchi As Long
+        Dim yhosei, goukeihosei As Single
 
         tnyusen = 0
         sibu = ""
         yaku = ""
         sigensenritu = ""
         syuyo = ""
-        ' gensenritu2 is a fixed offset of 2 added to the postal code, furigana and grand total
+        ' yhosei is a fixed offset of 2 added to the postal code, furigana and grand total
         ' rows.
-        gensenritu2 = 2
+        yhosei = 2
         With CsmDocument1
             .setfont(sfont, 10, 0, 0, 0)
 
@@ -434,10 +434,10 @@ Public Class frmgensenbo
 
 
             .hyoujitext(40, 202, "商号：" + Trim(kaidata.shogo), tnyusen, lm, tm, sfont, sdrawformat, 0, g)
-            seiyosya16 = kojindata.shacode
-            .hyoujinum(270, 18, seiyosya16, tnyusen, 4, lm, tm, sfont, sdrawformat, 0, g)
-            seiyosya16 = kojindata.shakubun
-            .hyoujinum(45, 18, seiyosya16, tnyusen, 4, lm, tm, sfont, sdrawformat, 0, g)
+            suuchi = kojindata.shacode
+            .hyoujinum(270, 18, suuchi, tnyusen, 4, lm, tm, sfont, sdrawformat, 0, g)
+            suuchi = kojindata.shakubun
+            .hyoujinum(45, 18, suuchi, tnyusen, 4, lm, tm, sfont, sdrawformat, 0, g)
 
             Select Case kojindata.shayaku
                 Case 1
@@ -455,7 +455,7 @@ Public Class frmgensenbo
 
 
             .setfont(sfont, 8, 0, 0, 0)
-            .hyoujitext(127, 12 + gensenritu2, kojindata.shayuu, tnyusen, lm, tm, sfont, sdrawformat, 0, g)
+            .hyoujitext(127, 12 + yhosei, kojindata.shayuu, tnyusen, lm, tm, sfont, sdrawformat, 0, g)
 
             ' The two address parts are joined. Over 20 characters, the text splits into two lines
             ' in a smaller font; for example, 26 characters print as 20 on the first line and 6 on
@@ -474,7 +474,7 @@ Public Class frmgensenbo
 
             .setfont(sfont, 6, 0, 0, 0)
 
-            .hyoujitext(220, 13 + gensenritu2, kojindata.shahuri, tnyusen, lm, tm, sfont, sdrawformat, 0, g)
+            .hyoujitext(220, 13 + yhosei, kojindata.shahuri, tnyusen, lm, tm, sfont, sdrawformat, 0, g)
             .setfont(sfont, 10, 0, 0, 0)
             .hyoujitext(220, 17, kojindata.shanamae, tnyusen, lm, tm, sfont, sdrawformat, 0, g)
 
@@ -510,12 +510,12 @@ Public Class frmgensenbo
 
                 If hyoujidata(d3).nyukakunin = 1 Then
                     ' Slot 13, the monthly total, sits in the 6-unit band from 156 to 162. 31 +
-                    ' 130 = 161 would touch its lower edge, so gensenritu3 = 2 lifts it to 159.
+                    ' 130 = 161 would touch its lower edge, so goukeihosei = 2 lifts it to 159.
                     If d3 <> 13 Then
 
-                        gensenritu3 = 0
+                        goukeihosei = 0
                     Else
-                        gensenritu3 = 2
+                        goukeihosei = 2
                     End If
                     ''5/21追加
 
@@ -523,9 +523,9 @@ Public Class frmgensenbo
 
                     ' y = 31 + d3 * 10 places month d3 inside its grid row: month 1 at 41 (row
                     ' 36-46) and month 12 at 151 (row 146-156).
-                    .hyoujinum(72, 31 + (d3 * 10) - gensenritu3, hyoujidata(d3).kazei, tnyusen, 12, lm, tm, sfont, sdrawformat, 0, g)
-                    .hyoujinum(97, 31 + (d3 * 10) - gensenritu3, hyoujidata(d3).shakei, tnyusen, 12, lm, tm, sfont, sdrawformat, 0, g)
-                    .hyoujinum(122, 31 + (d3 * 10) - gensenritu3, hyoujidata(d3).genkazei, tnyusen, 12, lm, tm, sfont, sdrawformat, 0, g)
+                    .hyoujinum(72, 31 + (d3 * 10) - goukeihosei, hyoujidata(d3).kazei, tnyusen, 12, lm, tm, sfont, sdrawformat, 0, g)
+                    .hyoujinum(97, 31 + (d3 * 10) - goukeihosei, hyoujidata(d3).shakei, tnyusen, 12, lm, tm, sfont, sdrawformat, 0, g)
+                    .hyoujinum(122, 31 + (d3 * 10) - goukeihosei, hyoujidata(d3).genkazei, tnyusen, 12, lm, tm, sfont, sdrawformat, 0, g)
 
                     Select Case d3
 
@@ -535,17 +535,17 @@ Public Class frmgensenbo
 
                             .setsuumoji(0, sdrawformat)
 
-                            .hyoujitext(41, 31 + (d3 * 10) - gensenritu3, hyoujidata(d3).shikyutuki, tnyusen, lm, tm, sfont, sdrawformat, 0, g)
-                            .hyoujitext(46, 31 + (d3 * 10) - gensenritu3, hyoujidata(d3).shikyuhi, tnyusen, lm, tm, sfont, sdrawformat, 0, g)
+                            .hyoujitext(41, 31 + (d3 * 10) - goukeihosei, hyoujidata(d3).shikyutuki, tnyusen, lm, tm, sfont, sdrawformat, 0, g)
+                            .hyoujitext(46, 31 + (d3 * 10) - goukeihosei, hyoujidata(d3).shikyuhi, tnyusen, lm, tm, sfont, sdrawformat, 0, g)
 
 
                             huyousu = hyoujidata(d3).huyou
                             .setsuumoji(1, sdrawformat)
-                            .hyoujinum(135, 31 + (d3 * 10) - gensenritu3, huyousu, tnyusen, 12, lm, tm, sfont, sdrawformat, 0, g)
+                            .hyoujinum(135, 31 + (d3 * 10) - goukeihosei, huyousu, tnyusen, 12, lm, tm, sfont, sdrawformat, 0, g)
                     End Select
 
 
-                    .hyoujinum(163, 31 + (d3 * 10) - gensenritu3, hyoujidata(d3).gensen, tnyusen, 12, lm, tm, sfont, sdrawformat, 0, g)
+                    .hyoujinum(163, 31 + (d3 * 10) - goukeihosei, hyoujidata(d3).gensen, tnyusen, 12, lm, tm, sfont, sdrawformat, 0, g)
                 End If
             Next
 
@@ -596,10 +596,10 @@ Public Class frmgensenbo
 
             ' The grand total row adds the salary total (slot 13) and the bonus total (slot 18).
             ' After okikae both are zero when nothing was paid, so this row always prints.
-            .hyoujinum(72, 195 + gensenritu2, hyoujidata(13).kazei + hyoujidata(18).kazei, tnyusen, 12, lm, tm, sfont, sdrawformat, 0, g)
-            .hyoujinum(97, 195 + gensenritu2, hyoujidata(13).shakei + hyoujidata(18).shakei, tnyusen, 12, lm, tm, sfont, sdrawformat, 0, g)
-            .hyoujinum(122, 195 + gensenritu2, hyoujidata(13).genkazei + hyoujidata(18).genkazei, tnyusen, 12, lm, tm, sfont, sdrawformat, 0, g)
-            .hyoujinum(164, 195 + gensenritu2, hyoujidata(13).gensen + hyoujidata(18).gensen, tnyusen, 12, lm, tm, sfont, sdrawformat, 0, g)
+            .hyoujinum(72, 195 + yhosei, hyoujidata(13).kazei + hyoujidata(18).kazei, tnyusen, 12, lm, tm, sfont, sdrawformat, 0, g)
+            .hyoujinum(97, 195 + yhosei, hyoujidata(13).shakei + hyoujidata(18).shakei, tnyusen, 12, lm, tm, sfont, sdrawformat, 0, g)
+            .hyoujinum(122, 195 + yhosei, hyoujidata(13).genkazei + hyoujidata(18).genkazei, tnyusen, 12, lm, tm, sfont, sdrawformat, 0, g)
+            .hyoujinum(164, 195 + yhosei, hyoujidata(13).gensen + hyoujidata(18).gensen, tnyusen, 12, lm, tm, sfont, sdrawformat, 0, g)
 
             '年調印字
 
@@ -668,10 +668,10 @@ Public Class frmgensenbo
                 ' The dependents-and-disability amount is not stored; it is koujokei minus every
                 ' other deduction. Example: koujokei 1,200,000 less 900,000 of other deductions
                 ' prints 300,000.
-                seiyosya16 = nentyoudata.koujokei - (nentyoudata.kyushaho + nentyoudata.sinkokushaho + nentyoudata.shoukibo + nentyoudata.seimeikoujo + nentyoudata.sontankikoujo + nentyoudata.sontyoukikoujo + nentyoudata.haiguugaku + nentyoudata.haitokugaku + nentyoudata.kisokoujyo)
+                suuchi = nentyoudata.koujokei - (nentyoudata.kyushaho + nentyoudata.sinkokushaho + nentyoudata.shoukibo + nentyoudata.seimeikoujo + nentyoudata.sontankikoujo + nentyoudata.sontyoukikoujo + nentyoudata.haiguugaku + nentyoudata.haitokugaku + nentyoudata.kisokoujyo)
 
 
-                .hyoujinum(245, 147 + add, seiyosya16, tnyusen, 12, lm, tm, sfont, sdrawformat, 0, g)
+                .hyoujinum(245, 147 + add, suuchi, tnyusen, 12, lm, tm, sfont, sdrawformat, 0, g)
                 .hyoujinum(245, 152 + add, nentyoudata.kisokoujyo, tnyusen, 12, lm, tm, sfont, sdrawformat, 0, g)
 
                 .setfont(sfont, 8, 0, 0, 0)
@@ -681,11 +681,11 @@ Public Class frmgensenbo
                 ' 3,456,789 - 1,200,000 = 2,256,789, which prints as 2,256,000. VB Mod keeps the
                 ' sign of the dividend, so a negative difference stays negative and is then set to
                 ' 0.
-                seiyosya16 = (nentyoudata.kyukoujogo - nentyoudata.koujokei) - ((nentyoudata.kyukoujogo - nentyoudata.koujokei) Mod 1000)
-                If seiyosya16 <= 0 Then
-                    seiyosya16 = 0
+                suuchi = (nentyoudata.kyukoujogo - nentyoudata.koujokei) - ((nentyoudata.kyukoujogo - nentyoudata.koujokei) Mod 1000)
+                If suuchi <= 0 Then
+                    suuchi = 0
                 End If
-                .hyoujinum(245, 162 + add, seiyosya16, tnyusen, 12, lm, tm, sfont, sdrawformat, 0, g)
+                .hyoujinum(245, 162 + add, suuchi, tnyusen, 12, lm, tm, sfont, sdrawformat, 0, g)
                 .hyoujinum(278, 162 + add, nentyoudata.nenzei, tnyusen, 12, lm, tm, sfont, sdrawformat, 0, g)
                 .hyoujinum(278, 167 + add, nentyoudata.zyuutaku, tnyusen, 12, lm, tm, sfont, sdrawformat, 0, g)
                 .hyoujinum(278, 172 + add, nentyoudata.nenshotokuzei, tnyusen, 12, lm, tm, sfont, sdrawformat, 0, g)
@@ -739,22 +739,22 @@ Public Class frmgensenbo
                 ' Example: 120,000 - 135,000 prints -15,000.
                 .hyoujinum(278, 182 + add, nentyoudata.sasihikinenzei - nentyoudata.genkei, tnyusen, 12, lm, tm, sfont, sdrawformat, 0, g)
 
-                gensenritu = nentyoudata.haisyotoku
+                kingaku = nentyoudata.haisyotoku
                 .setsuumoji(1, sdrawformat)
 
-                .hyoujinum(270, 118 + add, gensenritu, tnyusen, 12, lm, tm, sfont, sdrawformat, 0, g)
+                .hyoujinum(270, 118 + add, kingaku, tnyusen, 12, lm, tm, sfont, sdrawformat, 0, g)
 
-                gensenritu = nentyoudata.sontyoukisisyutu
+                kingaku = nentyoudata.sontyoukisisyutu
 
-                .hyoujinum(270, 123 + add, gensenritu, tnyusen, 12, lm, tm, sfont, sdrawformat, 0, g)
+                .hyoujinum(270, 123 + add, kingaku, tnyusen, 12, lm, tm, sfont, sdrawformat, 0, g)
 
-                gensenritu = nentyoudata.utishoukibo
+                kingaku = nentyoudata.utishoukibo
 
-                .hyoujinum(270, 131 + add, gensenritu, tnyusen, 12, lm, tm, sfont, sdrawformat, 0, g)
+                .hyoujinum(270, 131 + add, kingaku, tnyusen, 12, lm, tm, sfont, sdrawformat, 0, g)
 
-                gensenritu = nentyoudata.utikokunenkin
+                kingaku = nentyoudata.utikokunenkin
 
-                .hyoujinum(270, 141 + add, gensenritu, tnyusen, 12, lm, tm, sfont, sdrawformat, 0, g)
+                .hyoujinum(270, 141 + add, kingaku, tnyusen, 12, lm, tm, sfont, sdrawformat, 0, g)
 
 
                 Select Case nentyoudata.honsyougai
@@ -820,8 +820,8 @@ Public Class frmgensenbo
                 .setsuumoji(1, sdrawformat)
 
                 If nentyoudata.haitokuku = 1 Then
-                    gensenritu = nentyoudata.haisyotoku
-                    .hyoujinum(223, 35, gensenritu, tnyusen, 12, lm, tm, sfont, sdrawformat, 0, g)
+                    kingaku = nentyoudata.haisyotoku
+                    .hyoujinum(223, 35, kingaku, tnyusen, 12, lm, tm, sfont, sdrawformat, 0, g)
                 End If
 
                 .hyoujitext(175, 39, "特定扶養（  　　人）-一般障害（  　　人）特別障害（　  　人）-うち同居（　  　人）", tnyusen, lm, tm, sfont, sdrawformat, 0, g)
@@ -969,21 +969,21 @@ Public Class frmgensenbo
 
         Dim lmargin As Single
         Dim tmargin As Single
-        Dim HyouReiCount As Integer
+        Dim bold As Integer
 
-        Dim sbai As Single
+        Dim row As Single
 
-        HyouReiCount = 0
+        bold = 0
 
 
         Dim i As Integer
 
         CsmDocument1.kihonsettei(lmargin, tmargin, g)
-        CsmDocument1.setfont(sfont, fs, HyouReiCount, 0, 0)
+        CsmDocument1.setfont(sfont, fs, bold, 0, 0)
 
 
         i = 1
-        sbai = 0
+        row = 0
 
 
         With CsmDocument1
@@ -997,8 +997,8 @@ Public Class frmgensenbo
             namaenyusen(2)
             okikae()
             Call genbonyusen()
-            Call hyoujiwaku(sbai, lmargin, tmargin, sfont, sdrawformat, spen, sbrush, g)
-            Call hyoujiprndata(sbai, lmargin, tmargin, sfont, sdrawformat, g)
+            Call hyoujiwaku(row, lmargin, tmargin, sfont, sdrawformat, spen, sbrush, g)
+            Call hyoujiprndata(row, lmargin, tmargin, sfont, sdrawformat, g)
             If shainbangou = shano2 Then
                 e.HasMorePages = False
 
@@ -1027,7 +1027,6 @@ Public Class frmgensenbo
         shainbangou = shano1
 
         Dim der As DialogResult
-        Dim prtname As String
 
         'データの印刷
 
@@ -1039,8 +1038,7 @@ Public Class frmgensenbo
         der = PrintDialog1.ShowDialog()
 
         If der = DialogResult.OK Then
-            prtname = PrintDialog1.PrinterSettings.PrinterName
-            CsmDocument1.PrinterSettings.PrinterName = prtname
+            CsmDocument1.PrinterSettings.PrinterName = PrintDialog1.PrinterSettings.PrinterName
             CsmDocument1.Print()
 
         End If
