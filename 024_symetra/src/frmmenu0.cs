@@ -872,26 +872,26 @@ namespace symetra
 
 		private void Button1_Click(object sender, EventArgs e)
 		{
-			System.Windows.Forms.Button a;
-			a = (System.Windows.Forms.Button)sender;
-			var b = a.Name;
-			if ("Button1" == b)
+			System.Windows.Forms.Button button;
+			button = (System.Windows.Forms.Button)sender;
+			var buttonName = button.Name;
+			if ("Button1" == buttonName)
 			{
 				MyProject.Forms.frmmenu0_1.Show();
 			}
-			else if ("Button2" == b)
+			else if ("Button2" == buttonName)
 			{
 				MyProject.Forms.frmmenu0_2.Show();
 			}
-			else if ("Button3" == b)
+			else if ("Button3" == buttonName)
 			{
 				MyProject.Forms.frmmenu0_3.Show();
 			}
-			else if ("Button4" == b)
+			else if ("Button4" == buttonName)
 			{
 				MyProject.Forms.frmmenu0_4.Show();
 			}
-			else if ("Button5" == b)
+			else if ("Button5" == buttonName)
 			{
 				Button5.BackColor = System.Drawing.Color.Red;
 				Close();
@@ -901,22 +901,22 @@ namespace symetra
 
 		private void Button1_GotFocus(object sender, EventArgs e)
 		{
-			System.Windows.Forms.Button a;
-			a = (System.Windows.Forms.Button)sender;
-			var b = a.Name;
-			if ("Button1" == b)
+			System.Windows.Forms.Button button;
+			button = (System.Windows.Forms.Button)sender;
+			var buttonName = button.Name;
+			if ("Button1" == buttonName)
 			{
 				Button1.BackColor = System.Drawing.Color.Red;
 			}
-			else if ("Button2" == b)
+			else if ("Button2" == buttonName)
 			{
 				Button2.BackColor = System.Drawing.Color.Red;
 			}
-			else if ("Button3" == b)
+			else if ("Button3" == buttonName)
 			{
 				Button3.BackColor = System.Drawing.Color.Red;
 			}
-			else if ("Button4" == b)
+			else if ("Button4" == buttonName)
 			{
 				Button4.BackColor = System.Drawing.Color.Red;
 			}
@@ -989,22 +989,22 @@ namespace symetra
 
 		private void Button1_LostFocus(object sender, EventArgs e)
 		{
-			System.Windows.Forms.Button a;
-			a = (System.Windows.Forms.Button)sender;
-			var b = a.Name;
-			if ("Button1" == b)
+			System.Windows.Forms.Button button;
+			button = (System.Windows.Forms.Button)sender;
+			var buttonName = button.Name;
+			if ("Button1" == buttonName)
 			{
 				Button1.BackColor = System.Drawing.Color.LemonChiffon;
 			}
-			else if ("Button2" == b)
+			else if ("Button2" == buttonName)
 			{
 				Button2.BackColor = System.Drawing.Color.LemonChiffon;
 			}
-			else if ("Button3" == b)
+			else if ("Button3" == buttonName)
 			{
 				Button3.BackColor = System.Drawing.Color.LemonChiffon;
 			}
-			else if ("Button4" == b)
+			else if ("Button4" == buttonName)
 			{
 				Button4.BackColor = System.Drawing.Color.LemonChiffon;
 			}
@@ -1016,12 +1016,11 @@ namespace symetra
 			strname = datateigi.Dname + "Dnenmenu.exe";
 			try
 			{
-				int dbl = Interaction.Shell(strname, AppWinStyle.NormalFocus);
+				int pid = Interaction.Shell(strname, AppWinStyle.NormalFocus);
 			}
 			catch (FileNotFoundException ex)
 			{
 				ProjectData.SetProjectError(ex);
-				FileNotFoundException ex2 = ex;
 				MessageBox.Show("起動ができません。", "エラー");
 				ProjectData.ClearProjectError();
 			}
@@ -1055,12 +1054,11 @@ namespace symetra
 			strname = datateigi.Dname + "Dgenzeimenu.exe";
 			try
 			{
-				int dbl = Interaction.Shell(strname, AppWinStyle.NormalFocus);
+				int pid = Interaction.Shell(strname, AppWinStyle.NormalFocus);
 			}
 			catch (FileNotFoundException ex)
 			{
 				ProjectData.SetProjectError(ex);
-				FileNotFoundException ex2 = ex;
 				MessageBox.Show("起動ができません。", "エラー");
 				ProjectData.ClearProjectError();
 			}

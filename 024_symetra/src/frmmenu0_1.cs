@@ -18,7 +18,7 @@ namespace symetra
 		private void frmmenu0_1_Load(object sender, System.EventArgs e)
 		{
 			Process[] AllProcesses;
-			Size werte;
+			Size cltsize;
 			string myProcess;
 			myProcess = Process.GetCurrentProcess().ProcessName;
 
@@ -29,15 +29,15 @@ namespace symetra
 				Close();
 				Dispose();
 			}
-			werte = ClientSize;
-			datateigi.maeheight = werte.Height;
-			datateigi.maewidth = werte.Width;
+			cltsize = ClientSize;
+			datateigi.maeheight = cltsize.Height;
+			datateigi.maewidth = cltsize.Width;
 
 			WindowState = FormWindowState.Maximized;
 
-			werte = ClientSize;
-			datateigi.goheight = werte.Height;
-			datateigi.gowidth = werte.Width;
+			cltsize = ClientSize;
+			datateigi.goheight = cltsize.Height;
+			datateigi.gowidth = cltsize.Width;
 
 			Height = datateigi.goheight;
 			Width = datateigi.gowidth;
@@ -46,49 +46,49 @@ namespace symetra
 
 		private void Button1_LostFocus(object sender, System.EventArgs e)
 		{
-			Button cno = default(Button);
-			cno = (Button)sender;
-			if (Operators.CompareString(cno.Name, "Button1", false) == 0)
+			Button button = default(Button);
+			button = (Button)sender;
+			if (Operators.CompareString(button.Name, "Button1", false) == 0)
 			{
 				Button1.BackColor = Color.LemonChiffon;
 			}
-			else if (Operators.CompareString(cno.Name, "Button2", false) == 0)
+			else if (Operators.CompareString(button.Name, "Button2", false) == 0)
 			{
 				Button2.BackColor = Color.LemonChiffon;
 			}
-			else if (Operators.CompareString(cno.Name, "Button3", false) == 0)
+			else if (Operators.CompareString(button.Name, "Button3", false) == 0)
 			{
 				Button3.BackColor = Color.LemonChiffon;
 			}
-			else if (Operators.CompareString(cno.Name, "Button4", false) == 0)
+			else if (Operators.CompareString(button.Name, "Button4", false) == 0)
 			{
 				Button4.BackColor = Color.LemonChiffon;
 			}
-			else if (Operators.CompareString(cno.Name, "Button5", false) == 0)
+			else if (Operators.CompareString(button.Name, "Button5", false) == 0)
 			{
 				Button5.BackColor = Color.LemonChiffon;
 			}
-			else if (Operators.CompareString(cno.Name, "Button6", false) == 0)
+			else if (Operators.CompareString(button.Name, "Button6", false) == 0)
 			{
 				Button6.BackColor = Color.LemonChiffon;
 			}
-			else if (Operators.CompareString(cno.Name, "Button7", false) == 0)
+			else if (Operators.CompareString(button.Name, "Button7", false) == 0)
 			{
 				Button7.BackColor = Color.LemonChiffon;
 			}
-			else if (Operators.CompareString(cno.Name, "Button8", false) == 0)
+			else if (Operators.CompareString(button.Name, "Button8", false) == 0)
 			{
 				Button8.BackColor = Color.LemonChiffon;
 			}
-			else if (Operators.CompareString(cno.Name, "Button9", false) == 0)
+			else if (Operators.CompareString(button.Name, "Button9", false) == 0)
 			{
 				Button9.BackColor = Color.LemonChiffon;
 			}
-			else if (Operators.CompareString(cno.Name, "Button10", false) == 0)
+			else if (Operators.CompareString(button.Name, "Button10", false) == 0)
 			{
 				Button10.BackColor = Color.LemonChiffon;
 			}
-			else if (Operators.CompareString(cno.Name, "Button11", false) == 0)
+			else if (Operators.CompareString(button.Name, "Button11", false) == 0)
 			{
 				Button11.BackColor = Color.LemonChiffon;
 			}
@@ -96,49 +96,49 @@ namespace symetra
 
 		private void Button1_GotFocus(object sender, System.EventArgs e)
 		{
-			Button cno = default(Button);
-			cno = (Button)sender;
-			if (Operators.CompareString(cno.Name, "Button1", false) == 0)
+			Button button = default(Button);
+			button = (Button)sender;
+			if (Operators.CompareString(button.Name, "Button1", false) == 0)
 			{
 				Button1.BackColor = Color.Red;
 			}
-			else if (Operators.CompareString(cno.Name, "Button2", false) == 0)
+			else if (Operators.CompareString(button.Name, "Button2", false) == 0)
 			{
 				Button2.BackColor = Color.Red;
 			}
-			else if (Operators.CompareString(cno.Name, "Button3", false) == 0)
+			else if (Operators.CompareString(button.Name, "Button3", false) == 0)
 			{
 				Button3.BackColor = Color.Red;
 			}
-			else if (Operators.CompareString(cno.Name, "Button4", false) == 0)
+			else if (Operators.CompareString(button.Name, "Button4", false) == 0)
 			{
 				Button4.BackColor = Color.Red;
 			}
-			else if (Operators.CompareString(cno.Name, "Button5", false) == 0)
+			else if (Operators.CompareString(button.Name, "Button5", false) == 0)
 			{
 				Button5.BackColor = Color.Red;
 			}
-			else if (Operators.CompareString(cno.Name, "Button6", false) == 0)
+			else if (Operators.CompareString(button.Name, "Button6", false) == 0)
 			{
 				Button6.BackColor = Color.Red;
 			}
-			else if (Operators.CompareString(cno.Name, "Button7", false) == 0)
+			else if (Operators.CompareString(button.Name, "Button7", false) == 0)
 			{
 				Button7.BackColor = Color.Red;
 			}
-			else if (Operators.CompareString(cno.Name, "Button8", false) == 0)
+			else if (Operators.CompareString(button.Name, "Button8", false) == 0)
 			{
 				Button8.BackColor = Color.Red;
 			}
-			else if (Operators.CompareString(cno.Name, "Button9", false) == 0)
+			else if (Operators.CompareString(button.Name, "Button9", false) == 0)
 			{
 				Button9.BackColor = Color.Red;
 			}
-			else if (Operators.CompareString(cno.Name, "Button10", false) == 0)
+			else if (Operators.CompareString(button.Name, "Button10", false) == 0)
 			{
 				Button10.BackColor = Color.Red;
 			}
-			else if (Operators.CompareString(cno.Name, "Button11", false) == 0)
+			else if (Operators.CompareString(button.Name, "Button11", false) == 0)
 			{
 				Button11.BackColor = Color.Red;
 			}
@@ -146,49 +146,48 @@ namespace symetra
 
 		private void Button1_Click(object sender, System.EventArgs e)
 		{
-			Button cno = default(Button);
+			Button button = default(Button);
 			int nRet;
 
 			string exPath = "";
-			System.IO.FileNotFoundException ex;
-			cno = (Button)sender;
-			if (Operators.CompareString(cno.Name, "Button1", false) == 0)
+			button = (Button)sender;
+			if (Operators.CompareString(button.Name, "Button1", false) == 0)
 			{
 				exPath = datateigi.Dname + "Bkyuumei.exe";
 			}
-			else if (Operators.CompareString(cno.Name, "Button2", false) == 0)
+			else if (Operators.CompareString(button.Name, "Button2", false) == 0)
 			{
 				exPath = datateigi.Dname + "Bprnkyumei.exe";
 			}
-			else if (Operators.CompareString(cno.Name, "Button3", false) == 0)
+			else if (Operators.CompareString(button.Name, "Button3", false) == 0)
 			{
 				exPath = datateigi.Dname + "Bkisonyu.exe";
 			}
-			else if (Operators.CompareString(cno.Name, "Button4", false) == 0)
+			else if (Operators.CompareString(button.Name, "Button4", false) == 0)
 			{
 				exPath = datateigi.Dname + "Bkyuprniti.exe";
 			}
-			else if (Operators.CompareString(cno.Name, "Button5", false) == 0)
+			else if (Operators.CompareString(button.Name, "Button5", false) == 0)
 			{
 				exPath = datateigi.Dname + "Bkyukoumoku.exe";
 			}
-			else if (Operators.CompareString(cno.Name, "Button6", false) == 0)
+			else if (Operators.CompareString(button.Name, "Button6", false) == 0)
 			{
 				exPath = datateigi.Dname + "Bkyudenkamoku.exe";
 			}
-			else if (Operators.CompareString(cno.Name, "Button7", false) == 0)
+			else if (Operators.CompareString(button.Name, "Button7", false) == 0)
 			{
 				exPath = datateigi.Dname + "Bprnkden.exe";
 			}
-			else if (Operators.CompareString(cno.Name, "Button8", false) == 0)
+			else if (Operators.CompareString(button.Name, "Button8", false) == 0)
 			{
 				exPath = datateigi.Dname + "Bprnkiso.exe";
 			}
-			else if (Operators.CompareString(cno.Name, "Button9", false) == 0)
+			else if (Operators.CompareString(button.Name, "Button9", false) == 0)
 			{
 				exPath = datateigi.Dname + "Akodehen.exe";
 			}
-			else if (Operators.CompareString(cno.Name, "Button10", false) == 0)
+			else if (Operators.CompareString(button.Name, "Button10", false) == 0)
 			{
 				exPath = datateigi.Dname + "BmyNumtouroku.exe";
 			}
@@ -199,7 +198,6 @@ namespace symetra
 			catch (System.IO.FileNotFoundException ex1)
 			{
 				ProjectData.SetProjectError(ex1);
-				ex = ex1;
 				MessageBox.Show("起動ができません。", "エラー");
 				ProjectData.ClearProjectError();
 			}

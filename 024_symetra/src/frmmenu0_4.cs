@@ -31,8 +31,8 @@ namespace symetra
 			this.WindowState = System.Windows.Forms.FormWindowState.Maximized;
 			datateigi.goheight = this.ClientSize.Height;
 			datateigi.gowidth = this.ClientSize.Width;
-			this.Height = Conversions.ToInteger(datateigi.goheight);
-			this.Width = Conversions.ToInteger(datateigi.gowidth);
+			this.Height = datateigi.goheight;
+			this.Width = datateigi.gowidth;
 			datateigi.kakudai(this, datateigi.maewidth, datateigi.maeheight, datateigi.gowidth, datateigi.goheight, 0f);
 		}
 
@@ -131,10 +131,9 @@ namespace symetra
 			}
 
 			try {
-				sta = Conversions.ToInteger(Interaction.Shell(pname, AppWinStyle.NormalFocus, false, -1));
-			} catch (FileNotFoundException localFileNotFoundException1) {
-				ProjectData.SetProjectError(localFileNotFoundException1);
-				FileNotFoundException ex = localFileNotFoundException1;
+				sta = Interaction.Shell(pname, AppWinStyle.NormalFocus, false, -1);
+			} catch (FileNotFoundException ex) {
+				ProjectData.SetProjectError(ex);
 				System.Windows.Forms.MessageBox.Show("起動ができません。", "エラー");
 				ProjectData.ClearProjectError();
 			}

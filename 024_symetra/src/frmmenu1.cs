@@ -927,22 +927,22 @@ namespace symetra
                 }
             }
 
-            string x;
-            x = datateigi.Fname + @"\kyusettei.kyu";
+            string fname;
+            fname = datateigi.Fname + @"\kyusettei.kyu";
             if (Directory.Exists(datateigi.Fname))
             {
-                if (File.Exists(x))
+                if (File.Exists(fname))
                 {
                     datateigi.ansyounyusen(2);
                 }
             }
             else
             {
-                x = " C:\\Ginkyuyo\\7kyuyo\\kyusettei.kyu";
-                if (File.Exists(x))
+                fname = " C:\\Ginkyuyo\\7kyuyo\\kyusettei.kyu";
+                if (File.Exists(fname))
                 {
                     datateigi.datashoki(50);
-                    FileSystem.FileOpen(9, x, OpenMode.Input);
+                    FileSystem.FileOpen(9, fname, OpenMode.Input);
                     FileSystem.Input(9, ref datateigi.menusentaku.passkakunin);
                     FileSystem.Input(9, ref datateigi.menusentaku.kyupass);
                     FileSystem.Input(9, ref datateigi.menusentaku.tansentaku);
@@ -962,7 +962,7 @@ namespace symetra
                         }
                     }
 
-                    FileSystem.FileOpen(8, x, OpenMode.Output);
+                    FileSystem.FileOpen(8, fname, OpenMode.Output);
                     FileSystem.Write(8, datateigi.menusentaku.passkakunin);
                     FileSystem.Write(8, datateigi.menusentaku.kyupass);
                     FileSystem.Write(8, datateigi.menusentaku.tansentaku);
@@ -1007,8 +1007,8 @@ namespace symetra
             gosize = ClientSize;
             datateigi.goheight = gosize.Height;
             datateigi.gowidth = gosize.Width;
-            Height = (int)datateigi.goheight;
-            Width = (int)datateigi.gowidth;
+            Height = datateigi.goheight;
+            Width = datateigi.gowidth;
             // 倍率変換
             datateigi.kakudai(this, datateigi.maewidth, datateigi.maeheight, datateigi.gowidth, datateigi.goheight, 0);
 
@@ -1028,7 +1028,7 @@ namespace symetra
                 Label6.Text = Fname + @"\会社データありません";
             }
 
-            wnem = Conversion.Val("7").ToString();
+            wnem = datateigi.cdnen;
             Label1.Text = "令和 " + wnem + " 年度分";
             FileVersionInfo FVI = FileVersionInfo.GetVersionInfo(System.Reflection.Assembly.GetExecutingAssembly().Location);
             Label4.Text = "バージョン:" + FVI.FileVersion;
@@ -1134,7 +1134,7 @@ namespace symetra
         private void Button1_Click(object sender, EventArgs e)
         {
             Button button = (Button)sender;
-            object thispname = "";
+            string exPath = "";
             int pid;
             string buttonName = button.Name;
             if ((buttonName ?? "") == "Button1")
@@ -1147,7 +1147,7 @@ namespace symetra
             }
             else if ((buttonName ?? "") == "Button3")
             {
-                thispname = datateigi.Dname + @"Dnenmenu.exe";
+                exPath = datateigi.Dname + @"Dnenmenu.exe";
             }
             else if ((buttonName ?? "") == "Button4")
             {
@@ -1155,15 +1155,15 @@ namespace symetra
             }
             else if ((buttonName ?? "") == "Button5")
             {
-                thispname = datateigi.Dname + @"Bkisonyu.exe";
+                exPath = datateigi.Dname + @"Bkisonyu.exe";
             }
             else if ((buttonName ?? "") == "Button6")
             {
-                thispname = datateigi.Dname + @"Bkyukoumoku.exe";
+                exPath = datateigi.Dname + @"Bkyukoumoku.exe";
             }
             else if ((buttonName ?? "") == "Button7")
             {
-                thispname = datateigi.Dname + @"Akohyoujun.exe";
+                exPath = datateigi.Dname + @"Akohyoujun.exe";
             }
             else if ((buttonName ?? "") == "Button8")
             {
@@ -1171,19 +1171,18 @@ namespace symetra
             }
             else if ((buttonName ?? "") == "Button9")
             {
-                thispname = datateigi.Dname + @"Bakkukyu.exe";
+                exPath = datateigi.Dname + @"Bakkukyu.exe";
             }
             else if ((buttonName ?? "") == "Button10")
             {
-                thispname = datateigi.Dname + @"BmyNumtouroku.exe";
+                exPath = datateigi.Dname + @"BmyNumtouroku.exe";
             }
 
-            string buttonName1 = button.Name;
-            if (!((buttonName1 ?? "") == "Button1" | buttonName1 == "Button2" | buttonName1 == "Button4" | buttonName1 == "Button8"))
+            if (!((buttonName ?? "") == "Button1" | buttonName == "Button2" | buttonName == "Button4" | buttonName == "Button8"))
             {
                 try
                 {
-                    pid = Interaction.Shell((string)thispname, AppWinStyle.NormalFocus, false);
+                    pid = Interaction.Shell(exPath, AppWinStyle.NormalFocus, false);
                 }
                 catch (FileNotFoundException ex)
                 {
@@ -1207,11 +1206,11 @@ namespace symetra
 
         private void Button13_Click(object sender, EventArgs e)
         {
-            object thispname = "";
-            thispname = datateigi.Dname + @"Dgenzeimenu.exe";
+            string exPath = "";
+            exPath = datateigi.Dname + @"Dgenzeimenu.exe";
             try
             {
-                int pid = Interaction.Shell((string)thispname, AppWinStyle.NormalFocus, false);
+                int pid = Interaction.Shell(exPath, AppWinStyle.NormalFocus, false);
             }
             catch (FileNotFoundException ex)
             {
