@@ -281,8 +281,8 @@ Public Class frmkyuden
     ''' gives 7. Renaming a control breaks the row mapping.
     ''' </summary>
     Private Sub Textex1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Textex1.LostFocus, Textex2.LostFocus, Textex3.LostFocus, Textex4.LostFocus, Textex5.LostFocus, Textex6.LostFocus, Textex7.LostFocus, Textex8.LostFocus, Textex9.LostFocus, Textex10.LostFocus, Textex11.LostFocus, Textex12.LostFocus
-        Dim itemName As TextBox = CType(sender, TextBox)
-        Dim swno As String = Trim(itemName.Name.Replace("Textex", ""))
+        Dim tb As TextBox = CType(sender, TextBox)
+        Dim swno As String = Trim(tb.Name.Replace("Textex", ""))
         Dim kakunin As Integer = 0
         Dim kmk As String = ""
         ' Remembered so that idousaki can return focus to this row after the rename panel closes.
