@@ -2147,22 +2147,22 @@ namespace BkyuKoumoku {
 		
 		private void hyoukoumoku(int b)
 		{
-			int saiden;
-			saiden = 0;
+			int koumokuno;
+			koumokuno = 0;
 			switch (b) {
 				case 1:
 					foreach (Control ctr in FlowLayoutPanel1.Controls) {
 						if (Operators.ConditionalCompareObjectEqual(ctr.Tag, "3", false)) {
-							saiden = checked(saiden + 1);
-							ctr.Text = datateigi.kyuyoteate[saiden];
+							koumokuno = checked(koumokuno + 1);
+							ctr.Text = datateigi.kyuyoteate[koumokuno];
 						}
 					}
 					break;
 				case 2:
 					foreach (Control ctr in FlowLayoutPanel1.Controls) {
 						if (Operators.ConditionalCompareObjectEqual(ctr.Tag, "3", false)) {
-							saiden = checked(saiden + 1);
-							datateigi.kyuyoteate[saiden] = ctr.Text;
+							koumokuno = checked(koumokuno + 1);
+							datateigi.kyuyoteate[koumokuno] = ctr.Text;
 						}
 					}
 					break;
