@@ -91,8 +91,7 @@ Public Class frmhyouname
     End Sub
 
     Private Sub suutinyu_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles suutinyu.KeyDown
-        Dim Key As Keys = e.KeyCode
-        Select Case Key
+        Select Case e.KeyCode
             Case Keys.Enter
                 ' Val gives 0 for text that is not a number. Any value outside 1 to maxsha is
                 ' reset to 0, and the record form still opens.

@@ -92,7 +92,7 @@ Public Class frmkohokenprn
     ''' kaidata.maxsha is below 1.
     ''' </summary>
     Sub kubunyomi()
-        Dim i, j, dummyfile, maxsha As Integer
+        Dim i, j, dummyfile As Integer
 
         Dim dfnm As String
         dummyfile = FreeFile()
@@ -103,8 +103,7 @@ Public Class frmkohokenprn
             FileOpen(5, dfnm, OpenMode.Random, , , Len(kojindata))
 
             FileOpen(dummyfile, Fname & "\kurikubun.dum", OpenMode.Random, , , Len(dummykurikubun))
-            maxsha = kaidata.maxsha
-            For i = 1 To maxsha
+            For i = 1 To kaidata.maxsha
                 datashoki(5)
                 FileGet(5, kojindata, i)
                 dummykurikubun.kubun = 0
@@ -369,16 +368,15 @@ Public Class frmkohokenprn
     ''' </summary>
     Sub hyoujunkeisan()
 
-        Dim ss, zz, oldkenpot, oldkouseit As String
-        Dim sikyuu5, pp, keni, koui, pn1, pn2 As Long
+        Dim newkenpot, newkouseit, oldkenpot, oldkouseit As String
+        Dim sikyuu5, keni, koui, pn1, pn2 As Long
         Dim i, j As Integer
         oldkenpot = 0
 
         oldkouseit = 0
-        ss = 0
-        zz = 0
+        newkenpot = 0
+        newkouseit = 0
 
-        pp = 0
         keni = 0
         koui = 0
         ' An IOException here is only shown in a message box. The lookups below then run with
@@ -441,13 +439,12 @@ Public Class frmkohokenprn
             ' An average of 1355000 or more is set directly to grade 50 at 1390000 without the
             ' table. Lower averages take both grade and standard amount from the matching bracket.
             If sikyuu5 >= 1355000 Then
-                ss = 50
+                newkenpot = 50
                 keni = 1390000
             Else
-                pp = sikyuu5
                 For i = 1 To 49
-                    If kenkoudata(i).ijyou <= pp And kenkoudata(i).miman > pp Then
-                        ss = kenkoudata(i).toukyuu
+                    If kenkoudata(i).ijyou <= sikyuu5 And kenkoudata(i).miman > sikyuu5 Then
+                        newkenpot = kenkoudata(i).toukyuu
                         keni = kenkoudata(i).hyoujun
                     End If
                 Next i
@@ -456,7 +453,7 @@ Public Class frmkohokenprn
             ' grade is stored only when that month carried a health premium; otherwise both fields
             ' are 0.
             If kyuyo.kenpo >= 1 Then
-                dummykurikubun.toukyukenpo = ss
+                dummykurikubun.toukyukenpo = newkenpot
                 dummykurikubun.hyoujunkenpo = keni
             Else
                 dummykurikubun.toukyukenpo = 0
@@ -464,13 +461,12 @@ Public Class frmkohokenprn
 
             End If
             If sikyuu5 >= 635000 Then
-                zz = 32
+                newkouseit = 32
                 koui = 650000
             Else
-                pp = sikyuu5
                 For i = 1 To 31
-                    If kouseidata(i).ijyou <= pp And kouseidata(i).miman > pp Then
-                        zz = kouseidata(i).toukyuu
+                    If kouseidata(i).ijyou <= sikyuu5 And kouseidata(i).miman > sikyuu5 Then
+                        newkouseit = kouseidata(i).toukyuu
                         koui = kouseidata(i).hyoujun
                     End If
                 Next i
@@ -478,7 +474,7 @@ Public Class frmkohokenprn
             ' Same rule for pension: both fields are stored only when month santeituki(3) carried
             ' a pension premium.
             If kyuyo.kousei >= 1 Then
-                dummykurikubun.toukyukousei = zz
+                dummykurikubun.toukyukousei = newkouseit
                 dummykurikubun.hyoujunkousei = koui
             Else
                 dummykurikubun.toukyukousei = 0
@@ -970,7 +966,6 @@ Public Class frmkohokenprn
     Public Sub hyoujidata(ByVal row As Single, ByVal lm As Single, ByVal tm As Single, ByVal sfont As Font, ByVal sdrawformat As StringFormat, ByVal g As Graphics)
         Dim ss As String
         Dim tiduu As Long
-        Dim pm1 As Double
         Dim flg As Integer
         Dim gh As Integer = 0
 
@@ -979,8 +974,7 @@ Public Class frmkohokenprn
 
             .setsuumoji(1, sdrawformat)
 
-            tiduu = dummykurikubun.shacode
-            .hyoujinum(27, 25 + row * 15 + tyousei, tiduu, gh, 3, lm, tm, sfont, sdrawformat, 0.0, g)
+            .hyoujinum(27, 25 + row * 15 + tyousei, dummykurikubun.shacode, gh, 3, lm, tm, sfont, sdrawformat, 0.0, g)
             .hyoujitext(40, 28 + row * 15 + tyousei, dummykurikubun.shanamae, gh, lm, tm, sfont, sdrawformat, 0, g)
 
             Select Case dummykurikubun.shaseigen
@@ -1061,12 +1055,9 @@ Public Class frmkohokenprn
                 .hyoujitext(245, 23 + row * 15 + tyousei, ss, gh, lm, tm, sfont, sdrawformat, 0, g)
 
             Else
-                pm1 = dummykurikubun.nisuu1
-                .hyoujinum(110, 23 + row * 15 + tyousei, pm1, gh, 7, lm, tm, sfont, sdrawformat, 0.0, g)
-                pm1 = dummykurikubun.nisuu2
-                .hyoujinum(110, 27 + row * 15 + tyousei, pm1, gh, 7, lm, tm, sfont, sdrawformat, 0.0, g)
-                pm1 = dummykurikubun.nisuu3
-                .hyoujinum(110, 31 + row * 15 + tyousei, pm1, gh, 7, lm, tm, sfont, sdrawformat, 0.0, g)
+                .hyoujinum(110, 23 + row * 15 + tyousei, dummykurikubun.nisuu1, gh, 7, lm, tm, sfont, sdrawformat, 0.0, g)
+                .hyoujinum(110, 27 + row * 15 + tyousei, dummykurikubun.nisuu2, gh, 7, lm, tm, sfont, sdrawformat, 0.0, g)
+                .hyoujinum(110, 31 + row * 15 + tyousei, dummykurikubun.nisuu3, gh, 7, lm, tm, sfont, sdrawformat, 0.0, g)
                 tiduu = dummykurikubun.sikyuu1
                 .hyoujinum(140, 23 + row * 15 + tyousei, tiduu, gh, 7, lm, tm, sfont, sdrawformat, 0.0, g)
                 tiduu = dummykurikubun.sikyuu2
@@ -1218,7 +1209,7 @@ Public Class frmkohokenprn
     ''' selections from the file, not from the array.
     ''' </summary>
     Private Sub kubun0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles kubun0.Click, kubun1.Click, kubun2.Click, kubun3.Click, kubun4.Click, kubun5.Click, kubun6.Click, kubun7.Click, kubun8.Click, kubun9.Click
-        Dim gh, pp As String
+        Dim kubunmei, pp As String
 
         Dim ii As Integer
 
@@ -1228,38 +1219,38 @@ Public Class frmkohokenprn
 
         pp = Trim(btn.Name.Replace("kubun", ""))
         ii = Val(pp)
-        gh = ""
+        kubunmei = ""
 
         If kurikubun(ii).prnflag = 0 Then
             kurikubun(ii).prnflag = 1
-            gh = "○"
+            kubunmei = "○"
         Else
             kurikubun(ii).prnflag = 0
-            gh = "×"
+            kubunmei = "×"
         End If
         kurikubun(ii).kubun = 1 - kurikubun(ii).prnflag
 
         Select Case ii
             Case 0
-                kubun0.Text = gh
+                kubun0.Text = kubunmei
             Case 1
-                kubun1.Text = gh
+                kubun1.Text = kubunmei
             Case 2
-                kubun2.Text = gh
+                kubun2.Text = kubunmei
             Case 3
-                kubun3.Text = gh
+                kubun3.Text = kubunmei
             Case 4
-                kubun4.Text = gh
+                kubun4.Text = kubunmei
             Case 5
-                kubun5.Text = gh
+                kubun5.Text = kubunmei
             Case 6
-                kubun6.Text = gh
+                kubun6.Text = kubunmei
             Case 7
-                kubun7.Text = gh
+                kubun7.Text = kubunmei
             Case 8
-                kubun8.Text = gh
+                kubun8.Text = kubunmei
             Case 9
-                kubun9.Text = gh
+                kubun9.Text = kubunmei
         End Select
 
         dummykurikubun = kurikubun(ii)
@@ -1349,9 +1340,7 @@ Public Class frmkohokenprn
             End If
             CsmDocument1.DefaultPageSettings.Landscape = True
 
-            Dim printName As String = PrintDialog1.PrinterSettings.PrinterName
-
-            CsmDocument1.PrinterSettings.PrinterName = printName
+            CsmDocument1.PrinterSettings.PrinterName = PrintDialog1.PrinterSettings.PrinterName
 
             CsmDocument1.PrinterSettings.Copies = _
                     PrintDialog1.PrinterSettings.Copies

@@ -80,18 +80,15 @@ Public Class frmkohyoujun
                 hyouren(x) = cnt.Text
             End If
         Next
-        Dim y As Double = 0
         Dim r As Integer = 1
         Dim k As Integer = 0
         For k = 0 To 12
             datateigi.dummytuki = k '給与の前１２月からの修正
             nyusen.datanyusen(9)
             ' The thousand-yen figure is stored back in yen, e.g. 300 becomes 300000.
-            y = Val(hyouren(r)) * 1000
-            datateigi.kyuyo.hyoujunkenpo = y
+            datateigi.kyuyo.hyoujunkenpo = Val(hyouren(r)) * 1000
             r = r + 1
-            y = Val(hyouren(r)) * 1000
-            datateigi.kyuyo.hyoujunkousei = y
+            datateigi.kyuyo.hyoujunkousei = Val(hyouren(r)) * 1000
             r = r + 1
             nyusen.datanyusen(8)
         Next
