@@ -433,28 +433,28 @@ Public Class Frmhoutei1
 
     Private Sub CsmDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles CsmDocument1.PrintPage
         Static MyDrv As Integer = shano1
-        Dim maxrow As Single
-        Dim maxv As Single
+        Dim row As Single
+        Dim leftmargin As Single
         Dim tm As Single
         Dim g As Graphics = e.Graphics
         Dim sdrawformat As New StringFormat
-        Dim lm As Single = 0
+        Dim penwidth As Single = 0
         Dim drawFont As Font
-        Dim pens As New Pen(Color.Black, lm)
+        Dim pens As New Pen(Color.Black, penwidth)
         Dim brush As New SolidBrush(Color.Green)
         Dim numSize As Integer = 8
         drawFont = New Font("ＭＳ Ｐ明朝", numSize, FontStyle.Regular)
-        Dim mysuu As Integer = 0, myr As Integer = 0, myw As Integer = 0
-        CsmDocument1.kihonsettei(maxv, tm, g)
-        CsmDocument1.setfont(drawFont, numSize, mysuu, myr, myw)
+        Dim bold As Integer = 0, italic As Integer = 0, underline As Integer = 0
+        CsmDocument1.kihonsettei(leftmargin, tm, g)
+        CsmDocument1.setfont(drawFont, numSize, bold, italic, underline)
         ' The path is relative, so the bitmap is looked up in the current working directory.
-        Dim wwhiteIn As Image = Image.FromFile("法定調書合計表.bmp")
+        Dim haikei As Image = Image.FromFile("法定調書合計表.bmp")
         With CsmDocument1
 
             ' The form image is drawn before Printsyousai so the text lands on top of it.
-            g.DrawImage(wwhiteIn, -5, -5)
+            g.DrawImage(haikei, -5, -5)
         End With
-        Call Printsyousai(maxrow, maxv, tm, drawFont, sdrawformat, g)
+        Call Printsyousai(row, leftmargin, tm, drawFont, sdrawformat, g)
 
         ' The form always fits on a single page.
         e.HasMorePages = False
