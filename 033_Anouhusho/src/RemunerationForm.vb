@@ -248,7 +248,7 @@ Public Class RemunerationForm
         Dim chk As String = ""
         Dim buki As Integer = 0
         Dim lnouhuka As String = ""
-        Dim mmm As Integer
+        Dim tuki As Integer
         fname = "c:\csvhou\7houdata.txt"
         ' Only the first record is read here, to get the record count in kensu. The file is then
         ' reopened and read again from the start.
@@ -320,9 +320,9 @@ Public Class RemunerationForm
                     Input(8, gensen)
                     Input(8, kensu)
                     Input(8, chk)
-                    mmm = Val(Trim(Mid(huhikin, 3, 2)))
+                    tuki = Val(Trim(Mid(huhikin, 3, 2)))
                     If header = lnouhuka And Val(gensen) >= 1 And Val(chk) = 1 Then
-                        If mmm >= hakkou And mmm <= owari Then
+                        If tuki >= hakkou And tuki <= owari Then
                             Label17.Text = lnouhuka & header
                             houdata(buki).kingaku = houdata(buki).kingaku + Val(kingaku)
                             houdata(buki).gensen = houdata(buki).gensen + Val(gensen)
@@ -355,9 +355,9 @@ Public Class RemunerationForm
                     Input(8, gensen)
                     Input(8, kensu)
                     Input(8, chk)
-                    mmm = Val(Trim(Mid(huhikin, 3, 2)))
+                    tuki = Val(Trim(Mid(huhikin, 3, 2)))
                     If header = lnouhuka And Val(gensen) >= 1 And Val(chk) = 1 Then
-                        If mmm >= hakkou And mmm <= owari Then
+                        If tuki >= hakkou And tuki <= owari Then
                             houdata(buki).kingaku = houdata(buki).kingaku + Val(kingaku)
                             houdata(buki).gensen = houdata(buki).gensen + Val(gensen)
                         End If

@@ -53,13 +53,11 @@ Public Class frmnouhusho
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim result As DialogResult
-        Dim pm As String
         CsmDocument1.DefaultPageSettings.Landscape = True
         PrintDialog1.Document = CsmDocument1
         result = PrintDialog1.ShowDialog()
         If result = DialogResult.OK Then
-            pm = PrintDialog1.PrinterSettings.PrinterName
-            CsmDocument1.PrinterSettings.PrinterName = pm
+            CsmDocument1.PrinterSettings.PrinterName = PrintDialog1.PrinterSettings.PrinterName
             CsmDocument1.Print()
         End If
         Button2.Focus()
@@ -77,16 +75,14 @@ Public Class frmnouhusho
         BonusHeadcount.Text = WithholdingPrintData.sninzuu(datateigi.keisantuki)
         siharaigaku1.Text = WithholdingPrintData.dummyshodata(datateigi.keisantuki).kazei
         gensen1.Text = WithholdingPrintData.dummyshodata(datateigi.keisantuki).gensen
-        Dim strying, day1, day2, day3 As String
+        Dim day1, day2, day3 As String
         day1 = ""
         day2 = ""
         day3 = ""
-        strying = ""
         Select Case datateigi.keisantuki
             Case 1 To 12
                 PeriodToLabel.Text = ""
-                strying = datateigi.kaidata.nen
-                PeriodFromLabel.Text = "令和" & strying & "年" & Str(datateigi.keisantuki) & "月"
+                PeriodFromLabel.Text = "令和" & datateigi.kaidata.nen & "年" & Str(datateigi.keisantuki) & "月"
                 ' shikyuhi is read as six characters YYMMDD and packed into one number: "050625"
                 ' gives 5*10000 + 6*100 + 25 = 50625. The year's leading zero is lost, and
                 ' printdata1 restores it by padding five-character values.
@@ -784,24 +780,24 @@ Public Class frmnouhusho
         Dim pagelm, pagetm As Single
         Dim pagefont As System.Drawing.Font
         Dim fsize As Integer
-        Dim pencalorfsize As Single
+        Dim penwidth As Single
         Dim pagedrawformat As System.Drawing.StringFormat = New System.Drawing.StringFormat()
-        Dim cutlineoff As Integer
+        Dim bold As Integer
         Dim currentrow As Single
-        Dim currentX, currentY As Integer
-        pencalorfsize = 0
+        Dim underline, italic As Integer
+        penwidth = 0
 
         ' A pen width of 0 makes GDI+ draw lines one device pixel wide, whatever the scaling.
-        Dim pagepen As System.Drawing.Pen = New System.Drawing.Pen(System.Drawing.Color.Black, pencalorfsize)
+        Dim pagepen As System.Drawing.Pen = New System.Drawing.Pen(System.Drawing.Color.Black, penwidth)
         Dim pagebrush As System.Drawing.SolidBrush = New System.Drawing.SolidBrush(System.Drawing.Color.Green)
         fsize = 10
         pagefont = New System.Drawing.Font("ＭＳ Ｐ明朝", fsize, System.Drawing.FontStyle.Regular)
-        cutlineoff = 0
-        currentY = 0
-        currentX = 0
+        bold = 0
+        italic = 0
+        underline = 0
         currentrow = 1
         CsmDocument1.kihonsettei(pagelm, pagetm, pagegr)
-        CsmDocument1.setfont(pagefont, fsize, cutlineoff, currentY, currentX)
+        CsmDocument1.setfont(pagefont, fsize, bold, italic, underline)
         With CsmDocument1
             .DefaultPageSettings.Landscape = True
             If datateigi.keisantuki <= 12 Then
