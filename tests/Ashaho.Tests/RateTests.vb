@@ -53,7 +53,7 @@ Public Class RateTests
         RegisterCompany()
         Dim server = RatesServer.RatesServer.Start()
         ' The proxy that Ashaho.exe.config (028_Ashaho/src/App.config) gives the program: the stand-in on this machine.
-        Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://localhost:8780")
+        Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://localhost:" & RatesServer.RatesServer.DefaultPort)
         Try
             Dim f = Open()
             Answer(DialogResult.OK)
