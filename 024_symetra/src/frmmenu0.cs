@@ -925,6 +925,10 @@ namespace symetra
 		[MethodImpl(MethodImplOptions.NoInlining | MethodImplOptions.NoOptimization)]
 		private void Button1_KeyDown(object sender, System.Windows.Forms.KeyEventArgs e)
 		{
+			if (e.KeyCode != Keys.F3)
+			{
+				return;
+			}
 			if (e.KeyCode == Keys.F3)
 			{
 				if (datateigi.menusentaku.menubangou == 0)
@@ -980,11 +984,8 @@ namespace symetra
 					FileSystem.FileClose(8);
 				}
 			}
-			if (e.KeyCode == Keys.F3)
-			{
-				Close();
-				Dispose();
-			}
+			Close();
+			Dispose();
 		}
 
 		private void Button1_LostFocus(object sender, EventArgs e)

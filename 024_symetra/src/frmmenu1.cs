@@ -915,6 +915,10 @@ namespace symetra
         [MethodImpl(MethodImplOptions.NoInlining | MethodImplOptions.NoOptimization)]
         private void Button1_KeyDown(object sender, KeyEventArgs e)
         {
+            if (e.KeyCode != Keys.F3)
+            {
+                return;
+            }
             if (e.KeyCode == Keys.F3)
             {
                 if (datateigi.menusentaku.menubangou == 0)
@@ -973,11 +977,8 @@ namespace symetra
                 }
             }
 
-            if (e.KeyCode == Keys.F3)
-            {
-                Close();
-                Dispose();
-            }
+            Close();
+            Dispose();
         }
 
         private void frmmenu1_Load(object sender, EventArgs e)
