@@ -16,8 +16,8 @@ Public Class Textex
     Dim m_strFormName As String     'フォーム名
 
     ''' <summary>
-    ''' Becomes 1 once a "." is typed in Shosu mode, so a second dot is refused. It is cleared on
-    ''' focus, on Delete and when the first digit replaces the old text.
+    ''' Becomes 1 once a "." is typed in Shosu mode, so a second dot is refused. It is set from the
+    ''' text on focus, and cleared on Delete and when the first digit replaces the old text.
     ''' </summary>
     Dim shoflag As Integer = 0
     Dim strketa As Integer
@@ -66,7 +66,13 @@ Public Class Textex
 
         ' The control is clipped to the ellipse on every paint, so anything outside it is not
         ' drawn.
+        Dim oldRegion As Region = Me.Region
         Me.Region = New Region(path)
+        If oldRegion IsNot Nothing Then oldRegion.Dispose()
+        pen.Dispose()
+        brush.Dispose()
+        gbrush.Dispose()
+        path.Dispose()
     End Sub
 
     '［説明］
@@ -112,7 +118,7 @@ Public Class Textex
 
     Private Sub Textex_GotFocus(sender As Object, e As EventArgs) Handles Me.GotFocus
         Me.BackColor = Color.FromKnownColor(KnownColor.Gold)
-        shoflag = 0
+        shoflag = If(Me.Text.Contains("."), 1, 0)
     End Sub
 
     Private Sub Textex_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
@@ -219,7 +225,8 @@ Public Class Textex
 
         Try
             '通常
-            If Me.Canma = True And Me.Shosu = False Then
+            If Me.Canma = True And Me.Shosu = False _
+                    And Not (Me.Hyozero = True And Me.Zeroketa >= 4 And Me.Zeroketa <= 13) Then
 
                 str = str.Replace(",", "")      '「，」を消し
                 Try
