@@ -71,9 +71,15 @@ Public Class textex
         ' The width is 4 points in pixels: at 96 DPI, 96 / 72 * 4 ≈ 5.3.
         Dim pen As New Pen(pencolor, ((g.DpiX / 72) * w))
         g.DrawEllipse(pen, rect)
+        pen.Dispose()
+        pencolor.Dispose()
+        brush.Dispose()
 
         ' 描画したエリアを表示
+        Dim oldRegion As Region = Me.Region
         Me.Region = New Region(pathobj)
+        If oldRegion IsNot Nothing Then oldRegion.Dispose()
+        pathobj.Dispose()
     End Sub
 
     'Keydownイベントハンドラ
@@ -115,8 +121,8 @@ Public Class textex
     Private Sub textex_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.GotFocus
         'フォーカスの入った時
         Me.BackColor = System.Drawing.Color.FromKnownColor(System.Drawing.KnownColor.Gold)
-        ' Lets one period be typed again on each visit.
-        shoflag = 0
+        ' Lets one period be typed on each visit unless the text already has one.
+        If Me.Text.Contains(".") Then shoflag = 1 Else shoflag = 0
     End Sub
 
     '入力ロック
@@ -197,7 +203,7 @@ Public Class textex
 
             End Try
         End If
-        If Me.Shosu = True Then
+        If Me.Shosu = True And stra <> "" Then
             Try
                 ' shoketa 1 or 2 sets the decimal places; any other value gives three. For
                 ' example, "3.14159" with shoketa 2 becomes "3.14".
@@ -225,7 +231,7 @@ Public Class textex
     Private Sub textex_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.TextChanged
         Dim str As String = Me.Text
         Try
-            If Me.Canma = True And Me.Shosu = False Then
+            If Me.Canma = True And Me.Shosu = False And Not (Me.hyozero = True And Me.zeroketa >= 4 And Me.zeroketa <= 13) Then
                 'カンマを使用する場合
                 str = str.Replace(",", "")
                 Try
