@@ -82,40 +82,40 @@ Partial Public Class Frmgensenhyou
         sagyou = Trim(dummymynumber1.shanamae8)
         If Len(sagyou) < 20 And Len(sagyou) > 1 Then
             tekiyougyou = tekiyougyou + 1
-            sagyou = sagyou & "（" & Trim(Str(tekiyougyou)) & ")" & Trim(dummymynumber1.shanamae8)
+            sagyou2 = sagyou2 & "（" & Trim(Str(tekiyougyou)) & ")" & Trim(dummymynumber1.shanamae8)
 
             If dummymynumber1.shakubun8 = 1 Then
-                sagyou = sagyou & "(非居住者)"
+                sagyou2 = sagyou2 & "(非居住者)"
             End If
         End If
 
         sagyou = Trim(dummymynumber1.shanamae9)
         If Len(sagyou) < 20 And Len(sagyou) > 1 Then
             tekiyougyou = tekiyougyou + 1
-            sagyou = sagyou & "(" & Trim(Str(tekiyougyou)) & ")" & Trim(dummymynumber1.shanamae9)
+            sagyou2 = sagyou2 & "(" & Trim(Str(tekiyougyou)) & ")" & Trim(dummymynumber1.shanamae9)
 
             If dummymynumber1.shakubun9 = 1 Then
-                sagyou = sagyou & "(非居住者)"
+                sagyou2 = sagyou2 & "(非居住者)"
             End If
         End If
 
         sagyou = Trim(dummymynumber2.shanamae14)
         If Len(sagyou) < 20 And Len(sagyou) > 1 Then
             tekiyougyou = tekiyougyou + 1
-            sagyou = sagyou & "(" & Trim(Str(tekiyougyou)) & ")" & Trim(dummymynumber2.shanamae14) & "(年少)"
+            sagyou2 = sagyou2 & "(" & Trim(Str(tekiyougyou)) & ")" & Trim(dummymynumber2.shanamae14) & "(年少)"
 
             If dummymynumber2.shakubun14 = 1 Then
-                sagyou = sagyou & "(非居住者)"
+                sagyou2 = sagyou2 & "(非居住者)"
             End If
         End If
 
         sagyou = Trim(dummymynumber2.shanamae15)
         If Len(sagyou) < 20 And Len(sagyou) > 1 Then
             tekiyougyou = tekiyougyou + 1
-            sagyou = sagyou & "(" & Trim(Str(tekiyougyou)) & ")" & Trim(dummymynumber2.shanamae15) & "(年少)"
+            sagyou2 = sagyou2 & "(" & Trim(Str(tekiyougyou)) & ")" & Trim(dummymynumber2.shanamae15) & "(年少)"
 
             If dummymynumber2.shakubun15 = 1 Then
-                sagyou = sagyou & "(非居住者)"
+                sagyou2 = sagyou2 & "(非居住者)"
             End If
         End If
 
@@ -309,7 +309,7 @@ Partial Public Class Frmgensenhyou
         huyou4Shimei = ""
         huyou4Kyojuu = ""
         huyou4Bangou = ""
-        If dummymynumber1.shamynumber7 >= 1 Then
+        If Len(Trim(dummymynumber1.shanamae7)) >= 1 Then
             sagyou = dummymynumber1.shahuri7
             sagyou = StrConv(Trim(sagyou), VbStrConv.Wide)
             huyou4Huri = sagyou
@@ -498,6 +498,8 @@ Partial Public Class Frmgensenhyou
         ' Young dependants' numbers are added to the summary only in print mode 7. In any
         ' other mode nensyouTekiyou is "".
         If dummymynumber2.shamynumber14 >= 1 Then
+            tekiyougyou = tekiyougyou + 1
+
             Select Case insatuflag
                 Case 7
                     sagyou = sagyou & "(" & Trim(Str(tekiyougyou)) & ")" & Trim(Str(dummymynumber2.shamynumber14))
