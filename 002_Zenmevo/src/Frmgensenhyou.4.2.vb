@@ -119,26 +119,26 @@ Partial Public Class Frmgensenhyou
         '添付書類の氏名
         waname = ""
         tekiyougyou = 0
-        waname = Trim(datateigi.dummymynumber1.shanamae8)
+        yobi = Trim(datateigi.dummymynumber1.shanamae8)
         ' Only names of 2 to 19 characters are listed. A blank or one-character name, or one
         ' of 20 or more, is skipped and does not use a number.
-        If Len(waname) < 20 And Len(waname) > 1 Then
+        If Len(yobi) < 20 And Len(yobi) > 1 Then
             tekiyougyou = tekiyougyou + 1
             waname = waname + "（" & Trim(Str(tekiyougyou)) & ")" & Trim(datateigi.dummymynumber1.shanamae8)
             If datateigi.dummymynumber1.shakubun8 = 1 Then
                 waname = waname + "(非居住者)"
             End If
         End If
-        waname = Trim(datateigi.dummymynumber1.shanamae9)
-        If Len(waname) < 20 And Len(waname) > 1 Then
+        yobi = Trim(datateigi.dummymynumber1.shanamae9)
+        If Len(yobi) < 20 And Len(yobi) > 1 Then
             tekiyougyou = tekiyougyou + 1
             waname = waname + "(" & Trim(Str(tekiyougyou)) & ")" & Trim(datateigi.dummymynumber1.shanamae9)
             If datateigi.dummymynumber1.shakubun9 = 1 Then
                 waname = waname + "(非居住者)"
             End If
         End If
-        waname = Trim(datateigi.dummymynumber2.shanamae14)
-        If Len(waname) < 20 And Len(waname) > 1 Then
+        yobi = Trim(datateigi.dummymynumber2.shanamae14)
+        If Len(yobi) < 20 And Len(yobi) > 1 Then
             tekiyougyou = tekiyougyou + 1
             ' Slots 14 and 15 get a trailing (年少) mark. Any slot whose shakubun field is 1
             ' also gets (非居住者).
@@ -147,7 +147,7 @@ Partial Public Class Frmgensenhyou
                 waname = waname + "(非居住者)"
             End If
         End If
-        waname = Trim(datateigi.dummymynumber2.shanamae15)
+        yobi = Trim(datateigi.dummymynumber2.shanamae15)
         ' This slot is picked when its number is 1 or more, not by the length of its name.
         If datateigi.dummymynumber2.shamynumber15 >= 1 Then
             tekiyougyou = tekiyougyou + 1
@@ -200,7 +200,7 @@ Partial Public Class Frmgensenhyou
                     yobi = "0" + yobi
             End Select
             waname = Trim(Str(datateigi.kaidata.mynumber))
-            kaisyabangou = "T" & waname
+            kaisyabangou = "T" & yobi
         End If
 
         '本人
