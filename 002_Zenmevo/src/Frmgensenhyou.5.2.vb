@@ -102,7 +102,7 @@ Partial Public Class Frmgensenhyou
 					.hyoujitext(30! + x, 31! + y + shg0, shr0, shind, lm, tm, sfont, sdrawformat, 0, g)
 			End Select
 			
-			'生年月日の元号(1：明、2:大、3:昭、4:令)
+			'生年月日の元号(1：明、2:大、3:昭、4:平)
 			Select Case kojindata.shaseigen
 				Case 1
 					shopq = "明治"
@@ -111,7 +111,7 @@ Partial Public Class Frmgensenhyou
 				Case 3
 					shopq = "昭和"
                 Case 4
-                    shopq = "令和"
+                    shopq = "平成"
 				Case Else
 					shopq = ""
 			End Select
@@ -206,7 +206,7 @@ Partial Public Class Frmgensenhyou
 				' When the total is zero, a literal "0" is drawn as text at its own position.
 				If shnum = 0 Then
 					shittei = "0"
-					.hyoujitext(87! + x, 44! + y, shittei, shind, lm, tm, sfont, sdrawformat, 0, g)
+					.hyoujitext(114! + x, 44! + y, shittei, shind, lm, tm, sfont, sdrawformat, 0, g)
 				End If
 				shnum = nentyoudata.sasihikinenzei
 				.hyoujinum(141.5! + x, 44! + y, shnum, shind, 12, lm, tm, sfont, sdrawformat, 0, g)
