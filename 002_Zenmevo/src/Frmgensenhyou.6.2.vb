@@ -194,7 +194,7 @@ pagectr:
             ' A page ends after two slips or after the last employee in the range. In mode 1 an
             ' employee below the threshold adds no slip, so the loop moves to the next employee on
             ' the same page.
-            If i = 2 Or shainbangou = shano2 Then
+            If i = 2 Or shainbangou >= shano2 Then
                 GoTo pageend
             End If
             shainbangou = shainbangou + 1
@@ -204,7 +204,7 @@ pageend:
 
         ' After the last employee the number goes back to the range start, so running the document
         ' again, for example printing from the preview, begins with the first employee.
-        If shainbangou = shano2 Then
+        If shainbangou >= shano2 Then
             shainbangou = shano1
             e.HasMorePages = False
         Else
@@ -213,6 +213,10 @@ pageend:
         End If
 
         FileClose(8)
+        sf.Dispose()
+        myPen.Dispose()
+        myBrush.Dispose()
+        myFont.Dispose()
 
     End Sub
     ''' <summary>
