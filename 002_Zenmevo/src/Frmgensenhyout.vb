@@ -203,7 +203,7 @@ ByVal g As Graphics)
             .hyoujitext(29 + x, 20 + y, shatoko1, 0, lm, tm, sfont, sdrawformat, 0, g)
             .hyoujitext(29 + x, 25 + y, shatoko2, 0, lm, tm, sfont, sdrawformat, 0, g)
 
-            ' Codes other than 1 to 4 print no era name.
+            ' Codes other than 1 to 5 print no era name.
             Select Case datateigi.kojindata.shaseigen
                 Case 1
                     odate = "明治"
@@ -213,6 +213,8 @@ ByVal g As Graphics)
                     odate = "昭和"
 
                 Case 4
+                    odate = "平成"
+                Case 5
                     odate = "令和"
 
 
