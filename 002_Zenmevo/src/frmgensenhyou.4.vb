@@ -157,33 +157,33 @@ Partial Public Class frmgensenhyou
         houjinbangou = ""
         denden = ""
         prngensen.tekiyougyou = 0
-        denden = Trim(datateigi.dummymynumber1.shanamae8)
+        ii = Trim(datateigi.dummymynumber1.shanamae8)
         ' A name is used only when its trimmed length is 2 to 19 characters. tekiyougyou numbers
         ' the entries, giving (1), (2) and so on.
-        If Len(denden) < 20 And Len(denden) > 1 Then
+        If Len(ii) < 20 And Len(ii) > 1 Then
             prngensen.tekiyougyou = prngensen.tekiyougyou + 1
             denden = denden & "（" & Trim(Str(prngensen.tekiyougyou)) & ")" & Trim(datateigi.dummymynumber1.shanamae8)
             If datateigi.dummymynumber1.shakubun8 = 1 Then
                 denden = denden & "(非居住者)"
             End If
         End If
-        denden = Trim(datateigi.dummymynumber1.shanamae9)
-        If Len(denden) < 20 And Len(denden) > 1 Then
+        ii = Trim(datateigi.dummymynumber1.shanamae9)
+        If Len(ii) < 20 And Len(ii) > 1 Then
             prngensen.tekiyougyou = prngensen.tekiyougyou + 1
             denden = denden & "(" & Trim(Str(prngensen.tekiyougyou)) & ")" & Trim(datateigi.dummymynumber1.shanamae9)
             If datateigi.dummymynumber1.shakubun9 = 1 Then
                 denden = denden & "(非居住者)"
             End If
         End If
-        denden = Trim(datateigi.dummymynumber2.shanamae14)
-        If Len(denden) < 20 And Len(denden) > 1 Then
+        ii = Trim(datateigi.dummymynumber2.shanamae14)
+        If Len(ii) < 20 And Len(ii) > 1 Then
             prngensen.tekiyougyou = prngensen.tekiyougyou + 1
             denden = denden & "(" & Trim(Str(prngensen.tekiyougyou)) & ")" & Trim(datateigi.dummymynumber2.shanamae14) & "(年少)"
             If datateigi.dummymynumber2.shakubun14 = 1 Then
                 denden = denden & "(非居住者)"
             End If
         End If
-        denden = Trim(datateigi.dummymynumber2.shanamae15)
+        ii = Trim(datateigi.dummymynumber2.shanamae15)
         ' For entry 15 the test is shamynumber15 rather than the name length.
         If datateigi.dummymynumber2.shamynumber15 >= 1 Then
             prngensen.tekiyougyou = prngensen.tekiyougyou + 1
@@ -221,7 +221,7 @@ Partial Public Class frmgensenhyou
                 Case 12
                     ii = "0" & ii
             End Select
-            denden = Trim(Str(datateigi.kaidata.mynumber))
+            denden = ii
             houjinbangou = "T" & denden
         End If
         honninbangou = ""
