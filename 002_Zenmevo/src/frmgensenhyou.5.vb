@@ -188,7 +188,7 @@ Partial Public Class frmgensenhyou
             .hyoujitext(29 + x, 20 + y, moji21, shu, lm, tm, sfont, sdrawformat, 0, g)
             .hyoujitext(29 + x, 25 + y, moji22, shu, lm, tm, sfont, sdrawformat, 0, g)
 
-            ' Only era codes 1 to 4 print a name. Any other code leaves the era blank.
+            ' Only era codes 1 to 5 print a name. Any other code leaves the era blank.
             Select Case kojindata.shaseigen
                 Case 1
                     moji21 = "明治"
@@ -197,6 +197,8 @@ Partial Public Class frmgensenhyou
                 Case 3
                     moji21 = "昭和"
                 Case 4
+                    moji21 = "平成"
+                Case 5
                     moji21 = "令和"
                 Case Else
                     moji21 = ""
