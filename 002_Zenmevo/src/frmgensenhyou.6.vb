@@ -102,7 +102,7 @@ Partial Public Class frmgensenhyou
                     .hyoujitext(30 + x, 31 + y + shiftmoji, FileName4, kurai, lm, tm, sfont, sdrawformat, 0, g)
             End Select
 
-            ' Era codes 1 to 4 give an era label; any other code prints blank.
+            ' Era codes 1 to 5 give an era label; any other code prints blank.
             Select Case kojindata.shaseigen
                 Case 1
                     FileName1 = "明治"
@@ -111,6 +111,8 @@ Partial Public Class frmgensenhyou
                 Case 3
                     FileName1 = "昭和"
                 Case 4
+                    FileName1 = "平成"
+                Case 5
                     FileName1 = "令和"
                 Case Else
                     FileName1 = ""
