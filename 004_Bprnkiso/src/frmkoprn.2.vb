@@ -356,14 +356,14 @@ Public Class Frmkoprn
         ' Each pass prints one employee into the next band. sentakushano carries across pages and
         ' is never reset here, so page two resumes where page one stopped. Namaenyusen(2) runs
         ' before Hyoujidata because Hyoujidata prints whatever kojindata holds at that moment.
-        Do
+        Do While sentakushano < kaidata.maxsha AndAlso loopcount < 10
             sentakushano = sentakushano + 1
             Namaenyusen(2)
             ' The counter goes up before printing, so data rows run 1 to 10. Row 0 is the heading
             ' band drawn by Hyoujiwaku.
             loopcount = loopcount + 1
             Hyoujidata(loopcount, lm, tm, sfont, sdrawformat, g)
-        Loop Until sentakushano = kaidata.maxsha Or loopcount = 10
+        Loop
         ' The page ends on whichever limit comes first: the last employee (no more pages) or ten
         ' rows (request another page). With 23 employees this gives pages of 10, 10 and 3.
         If sentakushano = kaidata.maxsha Then
