@@ -294,7 +294,7 @@ Public Class frmkoprn
         CsmDocument1.DefaultPageSettings.Landscape = True   '横印刷 
         hyoujiwaku(row, lm, tm, sfont, sdrawformat, spen, sbrush, g)
         '印刷
-        Do
+        Do While sentakushano < kaidata.maxsha
             ' The counter advances before the record is drawn, so the page stops right after
             ' drawing employee maxsha.
             sentakushano += 1
