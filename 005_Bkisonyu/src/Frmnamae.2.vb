@@ -89,7 +89,11 @@ Public Class Frmnamae
         Dim wknamae As String = ""
         For i = 1 To 10
 
-            wknamae = Str(i) + "." + Trim(namae(i).shanamae)
+            If i > namaemax Then
+                wknamae = ""
+            Else
+                wknamae = Str(i) + "." + Trim(namae(i).shanamae)
+            End If
 
             Select Case i
                 Case 1
@@ -128,7 +132,11 @@ Public Class Frmnamae
         Dim wknamae As String = ""
         For i = 1 To 10
 
-            wknamae = Str(i) + "." + Trim(namae(i).shanamae)
+            If i > namaemax Then
+                wknamae = ""
+            Else
+                wknamae = Str(i) + "." + Trim(namae(i).shanamae)
+            End If
 
             Select Case i
                 Case 1
@@ -183,6 +191,7 @@ Public Class Frmnamae
                 Else
                     Beep()
                     suutinyu.Value = 0
+                    Exit Sub
 
                 End If
 
