@@ -6,6 +6,7 @@ Public Class Frmkamoku
         If UBound(Process.GetProcessesByName(Process.GetCurrentProcess.ProcessName)) > 0 Then
             Me.Close()
             Me.Dispose()
+            Exit Sub
         End If
 
         ' The size must be read before maximizing; reading it afterwards would give the maximized
@@ -157,8 +158,12 @@ Public Class Frmkamoku
                 End Select
                 Dim kamokujtai As String = ""
                 For i As Integer = 1 To 15 Step 1
-                    kamokujtai = Trim(Str(kamoku(kamokuno + i).kamokucode)) & ":" & Mid(kamoku(kamokuno + i).kamokumei, 1, 4)
-                    Lblkamoku(i, kamokujtai)
+                    If kamokuno + i <= 197 Then
+                        kamokujtai = Trim(Str(kamoku(kamokuno + i).kamokucode)) & ":" & Mid(kamoku(kamokuno + i).kamokumei, 1, 4)
+                        Lblkamoku(i, kamokujtai)
+                    Else
+                        Lblkamoku(i, "")
+                    End If
                 Next
         End Select
 
