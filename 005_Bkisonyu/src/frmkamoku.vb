@@ -13,6 +13,7 @@ Public Class frmkamoku
         If UBound(processes) > 0 Then
             Me.Close()
             Me.Dispose()
+            Exit Sub
         End If
         ' The size is captured before maximizing because kakudai scales every control by the ratio
         ' of the old size to the maximized size.
@@ -177,8 +178,12 @@ Public Class frmkamoku
                 buf = ""
                 Dim ix As Integer = 0
                 For ix = 1 To 15
-                    buf = Trim(Str(datateigi.kamoku(datateigi.kamokuno + ix).kamokucode)) & ":" & Mid(datateigi.kamoku(datateigi.kamokuno + ix).kamokumei, 1, 4)
-                    lblkamoku(ix, buf)
+                    If datateigi.kamokuno + ix <= 197 Then
+                        buf = Trim(Str(datateigi.kamoku(datateigi.kamokuno + ix).kamokucode)) & ":" & Mid(datateigi.kamoku(datateigi.kamokuno + ix).kamokumei, 1, 4)
+                        lblkamoku(ix, buf)
+                    Else
+                        lblkamoku(ix, "")
+                    End If
                 Next ix
         End Select
     End Sub
