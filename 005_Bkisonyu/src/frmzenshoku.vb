@@ -1,5 +1,7 @@
 Public Class frmzenshoku
 
+    Private zenshokuyomikomizumi As Boolean = False
+
     Private Sub frmzenshoku_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         drvkakunin()
         datanyusen(31)
@@ -68,12 +70,14 @@ Public Class frmzenshoku
     End Sub
 
     ''' <summary>
-    ''' Every time the name box gets focus, all five boxes are overwritten from zenshokudata,
-    ''' discarding unsaved typing.
+    ''' The first time the name box gets focus, all five boxes are filled from zenshokudata;
+    ''' later focus changes leave the typed values as they are.
     ''' </summary>
     Private Sub zenkainyu_GotFocus(sender As Object, e As EventArgs) Handles zenkainyu.GotFocus
         '   前職データの部分更新
         ''----------------------------------------------------------------------
+        If zenshokuyomikomizumi Then Exit Sub
+        zenshokuyomikomizumi = True
         zenkainyu.Text = zenshokudata.shogo     '会社名
         zenjyunyu.Text = zenshokudata.tokoro    '会社住所
         zendatanyu1.Text = zenshokudata.kazei   '課税対象額
