@@ -11,6 +11,7 @@ Public Class FrmNum
             'アプリケーションの複数起動を防止する時に使用する関数
             Me.Close()
             Me.Dispose()
+            Exit Sub
         End If
 
         With Me
