@@ -323,8 +323,10 @@ Partial Public Class frmNum
         mynumberdata(Val(numbers)).shahuri = text1.Text
     End Sub
 
+    Private yomikomizumi As Boolean
+
     ''' <summary>
-    ''' This runs each time datanumber1 gains focus, not only once. Each run rereads record
+    ''' This loads only the first time datanumber1 gains focus. That run reads record
     ''' sentakushano from both files and replaces what mynumberdata and the boxes hold.
     ''' </summary>
     Private Sub datanumber1_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles datanumber1.GotFocus
@@ -333,6 +335,9 @@ Partial Public Class frmNum
         Dim Filename1 As String
         Dim Filename2 As String
         Dim k As Integer
+
+        If yomikomizumi Then Exit Sub
+        yomikomizumi = True
 
         ' One file number serves every open in this method. Each FileClose must come before the
         ' next FileOpen, because FileOpen fails on a number that is still open.
