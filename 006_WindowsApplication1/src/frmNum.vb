@@ -14,6 +14,7 @@ Partial Public Class frmNum
             '二重起動なのでVB アプリケーション終了
             Me.Close()
             Me.Dispose()
+            Exit Sub
         End If
         ' The size before maximizing must be taken first; it is the base the controls are scaled
         ' from.
