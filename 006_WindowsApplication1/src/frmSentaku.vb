@@ -90,7 +90,11 @@ Public Class frmSentaku
         namaeno = 1
         moji = ""
         For namaeb = 1 To 10
-            moji = Str(namaeb) + "." + Trim(namae(namaeb).shanamae)
+            If namaeb > namaemax Then
+                moji = ""
+            Else
+                moji = Str(namaeb) + "." + Trim(namae(namaeb).shanamae)
+            End If
             Select Case namaeb
                 Case 1
                     lblnamae1.Text = moji
