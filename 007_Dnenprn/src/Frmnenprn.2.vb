@@ -193,9 +193,9 @@ Public Class Frmnenprn
                 a = a + 1
 
                 ' Breaks the page every 17 rows, counted from shano1, or at the last employee.
-                ' With shano1 = 5, pages end after employees 5..21 and 22..38. Only exact equality
-                ' with shano2 ends the loop.
-                If (shainbangou - shano1 + 1) Mod 17 = 0 Or shainbangou = shano2 Then
+                ' With shano1 = 5, pages end after employees 5..21 and 22..38. Reaching or passing
+                ' shano2 ends the loop.
+                If (shainbangou - shano1 + 1) Mod 17 = 0 Or shainbangou >= shano2 Then
                     Exit Do
                 End If
                 shainbangou = shainbangou + 1
@@ -204,7 +204,7 @@ Public Class Frmnenprn
             ' Only the final page gets the totals row. shainbangou is set back to shano1 here; on
             ' other pages it is moved past the employee just printed so the next PrintPage call
             ' starts on the next one.
-            If shainbangou = shano2 Then
+            If shainbangou >= shano2 Then
                 Call Prnnenntyouitigoukei(a, lm, tm, sfont, sdrawformat, spen, sbrush, g)
                 shainbangou = shano1
                 e.HasMorePages = False
@@ -1250,7 +1250,7 @@ Public Class Frmnenprn
 
             .hyoujinum(130, 22 + (row * 10), goukeinentyoudata.kyukoujogo, iNo_Size, 12, lm, tm, sfont, sdrawformat, 0, g)
 
-            .hyoujinum(130, 26 + (row * 10), goukeinentyoudata.kyushaho + goukeinentyoudata.sinkokushaho, iNo_Size, 12, lm, tm, sfont, sdrawformat, 0, g)
+            .hyoujinum(130, 26 + (row * 10), goukeinentyoudata.kyushaho + goukeinentyoudata.sinkokushaho + goukeinentyoudata.shoukibo, iNo_Size, 12, lm, tm, sfont, sdrawformat, 0, g)
 
             .hyoujinum(150, 22 + (row * 10), goukeinentyoudata.seimeikoujo, iNo_Size, 12, lm, tm, sfont, sdrawformat, 0, g)
 
@@ -1293,7 +1293,7 @@ Public Class Frmnenprn
 
                 .hyoujinum(85, 22 + (row * 10), goukeizenshokudata.kazei, iNo_Size, 12, lm, tm, sfont, sdrawformat, 0, g)
 
-                .hyoujinum(110, 26 + (row * 10), goukeizenshokudata.shakei, iNo_Size, 12, lm, tm, sfont, sdrawformat, 0, g)
+                .hyoujinum(130, 26 + (row * 10), goukeizenshokudata.shakei, iNo_Size, 12, lm, tm, sfont, sdrawformat, 0, g)
 
                 .hyoujinum(85, 26 + (row * 10), goukeizenshokudata.gensen, iNo_Size, 12, lm, tm, sfont, sdrawformat, 0, g)
 
