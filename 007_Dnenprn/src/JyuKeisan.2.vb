@@ -753,7 +753,7 @@ Jyu_J0:
             '
             '//////// その他の控除障害者 ////////////////////////////////////
             '
-            If nentyoudata.sonotahuyou >= 1 Then
+            If nentyoudata.tahuyou >= 1 Then
                 Value = Value + nentyoudata.sonotahuyou * 330000
                 Value = Value + nentyoudata.taitushougai * 260000
                 Value = Value + nentyoudata.tatokushougai * 300000
