@@ -35,6 +35,7 @@ Module jyukeisan
 
             '' 住民税の最高額を算定
             Wk_Longwk4 = CLng((nentyoudata.kyukoujogo - nentyoudata.koujokei) - ((nentyoudata.kyukoujogo - nentyoudata.koujokei) Mod 1000))
+            If Wk_Longwk4 <= 0 Then Wk_Longwk4 = 0
             ' The base is income less deductions, rounded down to a whole 1,000 yen. koujokei here
             ' is the value held on entry, because it is recomputed only further down. The ward
             ' housing credit is 7% of that base, capped at 136,500. For example, 1,500,000 gives
@@ -350,8 +351,7 @@ Module jyukeisan
         Wk_Work = ""
 
         ' The area code is the first three characters of shayuu. Val reads the leading digits and
-        ' gives 0 when there are none. If no branch matches, every jyu_ amount keeps its value
-        ' from the previous call.
+        ' gives 0 when there are none. If no branch matches, every jyu_ amount is set to 0.
         Wk_Work = Mid(kojindata.shayuu, 1, 3)
         Dim Wk_Double As Double = Val(Wk_Work)
         If Wk_Double >= 100 AndAlso Wk_Double <= 199 Then
@@ -427,6 +427,15 @@ Module jyukeisan
             jyu_to_goukei = jyu_tominzei - jyu_to_tyousei + jyu_to_kintouwari
             jyu_to_goukei = jyu_to_goukei - (jyu_to_goukei Mod 100)
 
+        Else
+            jyu_kuminzei = 0
+            jyu_ku_tyousei = 0
+            jyu_ku_kintouwari = 0
+            jyu_ku_goukei = 0
+            jyu_tominzei = 0
+            jyu_to_tyousei = 0
+            jyu_to_kintouwari = 0
+            jyu_to_goukei = 0
         End If
 
         ''総計
