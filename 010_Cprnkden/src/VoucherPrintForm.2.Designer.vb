@@ -778,7 +778,7 @@ Partial Class VoucherPrintForm
         Me.kasikingaku4.Shosu = False
         Me.kasikingaku4.Size = New System.Drawing.Size(112, 19)
         Me.kasikingaku4.TabEnter = True
-        Me.kasikingaku4.TabIndex = 112
+        Me.kasikingaku4.TabIndex = 111
         Me.kasikingaku4.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.kasikingaku4.Value = "0"
         Me.kasikingaku4.zeroketa = 4
@@ -793,7 +793,7 @@ Partial Class VoucherPrintForm
         Me.karikingaku5.Shosu = False
         Me.karikingaku5.Size = New System.Drawing.Size(112, 19)
         Me.karikingaku5.TabEnter = True
-        Me.karikingaku5.TabIndex = 111
+        Me.karikingaku5.TabIndex = 112
         Me.karikingaku5.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.karikingaku5.Value = "0"
         Me.karikingaku5.zeroketa = 4
