@@ -293,7 +293,7 @@ Partial Public Class VoucherPrintForm
                 karikamoku10.Text = kamokumei
                 karicode10.Text = kamokucode
                 karikingaku10.Text = kingakudata
-                karitekiyou0.Text = tekiyoudata
+                karitekiyou10.Text = tekiyoudata
         End Select
     End Sub
     ''' <summary>
