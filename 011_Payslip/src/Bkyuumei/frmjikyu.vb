@@ -109,6 +109,7 @@ Public Class Frmjikyu
         If UBound(Process.GetProcessesByName(Process.GetCurrentProcess.ProcessName)) > 0 Then
             Me.Close()
             Me.Dispose()
+            Exit Sub
         End If
         With Me.ClientSize
             datateigi.maeheight = .Height
