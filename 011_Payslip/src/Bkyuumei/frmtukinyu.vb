@@ -43,6 +43,7 @@ Public Class Frmtukinyu
     End Sub
 
     Private Sub XCmdBtn1_Click(sender As Object, e As EventArgs) Handles xCmdBtn1.Click
+        Datanyu0_LostFocus(datanyu3, EventArgs.Empty)
         Nyusen.Datanyusen(10) '+++  --> 10 行く先
         datateigi.dummytuki = datateigi.keisantuki
         Me.Visible = False
@@ -76,7 +77,7 @@ Public Class Frmtukinyu
             If part > 31 Or part < 1 Then
                 datanyu3.Text = 31
             End If
-            ' These values are set only when the day box loses focus.
+            ' These values are set when the day box loses focus or the confirm button is clicked.
             datateigi.keisantuki = Val(datanyu0.Text)
 
             Dim strnen As String
