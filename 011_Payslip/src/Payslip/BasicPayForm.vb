@@ -118,6 +118,7 @@ Public Class frmkihonB
         If UBound(sts) > 0 Then
             Me.Close()
             Me.Dispose()
+            Exit Sub
         End If
 
         size = ClientSize
