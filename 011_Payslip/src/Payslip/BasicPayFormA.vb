@@ -131,6 +131,7 @@ Public Class frmkihonA
         If UBound(myProcs) > 0 Then
             Me.Close()
             Me.Dispose()
+            Exit Sub
         End If
 
         ' The size must be captured before maximizing so kakudai can scale from the old size to
