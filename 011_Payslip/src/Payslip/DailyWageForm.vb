@@ -99,6 +99,7 @@ Public Class frmhikyu
         If UBound(obj) > 0 Then
             Me.Close()
             Me.Dispose()
+            Exit Sub
         End If
 
         Dim a As Size
