@@ -47,6 +47,7 @@ Public Class frmkyuujitu
         If UBound(Process.GetProcessesByName(myName)) > 0 Then
             Me.Close()
             Me.Dispose()
+            Exit Sub
         End If
         ' The design-time size must be captured before maximizing, because kakudai is given both
         ' the old and the new size.
