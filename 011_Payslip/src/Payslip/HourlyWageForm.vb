@@ -112,6 +112,7 @@ Public Class frmjikyu
         If UBound(myProcesses) > 0 Then
             Me.Close()
             Me.Dispose()
+            Exit Sub
         End If
         ' The size must be read before maximizing, because kakudai scales from the old size to the
         ' new one.
