@@ -11,6 +11,7 @@ Public Class frmnamaekyu
         If UBound(p) > 0 Then
             Me.Close()
             Me.Dispose()
+            Exit Sub
         End If
 
         ' The design-time size must be read before maximizing, because kakudai scales every
