@@ -13,6 +13,7 @@ Public Class frmzangyou
             '二重起動なので終了
             Me.Close()
             Me.Dispose()
+            Exit Sub
         End If
         ' The client size has to be saved before maximizing, because kakudai scales the controls
         ' from the saved size to the maximized size.
