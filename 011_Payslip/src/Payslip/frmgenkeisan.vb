@@ -2,13 +2,17 @@ Namespace Payslip
 Public Class frmgenkeisan
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        ' Saves what the fields show rather than the stored amounts, so every field must hold a
-        ' number here.
+        ' Saves the balance and tax the fields show rather than the stored amounts and recomputes
+        ' the rest, so both fields must hold a number here.
         teigengaku.maegenzeizan = CDec(datanyu1.Text)
         teigengaku.maegensenzei = CDec(datanyu2.Text)
-        teigengaku.toukoujo = CDec(datanyu3.Text)
-        teigengaku.sasihikigensen = CDec(datanyu4.Text)
-        teigengaku.touzanteigen = CDec(datanyu5.Text)
+        If teigengaku.maegenzeizan < teigengaku.maegensenzei Then
+            teigengaku.toukoujo = teigengaku.maegenzeizan
+        Else
+            teigengaku.toukoujo = teigengaku.maegensenzei
+        End If
+        teigengaku.sasihikigensen = teigengaku.maegensenzei - teigengaku.toukoujo
+        teigengaku.touzanteigen = teigengaku.maegenzeizan - teigengaku.toukoujo
         kyuyo.gensen = teigengaku.sasihikigensen
 
         teigengaku.shikyuhi = shikyuhi
