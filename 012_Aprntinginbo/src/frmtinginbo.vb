@@ -536,6 +536,8 @@ Public Class frmtinginbo
                     msg = "アルバイト"
                 Case 6
                     msg = "パート"
+                Case Else
+                    msg = ""
             End Select
             .hyoujitext(77, 21, msg, mojishu, lm, tm, sfont, sdrawformat, 0, g)
             .hyoujitext(122, 18, datateigi.kojindata.shayuu, mojishu, lm, tm, sfont, sdrawformat, 0, g)
@@ -659,7 +661,7 @@ Public Class frmtinginbo
 
             ' 支給日
 
-            msg = "H" & Mid(datateigi.shouyo.shikyuhi, 1, 2) & "." & Mid(datateigi.shouyo.shikyuhi, 3, 2) & "." & Mid(datateigi.shouyo.shikyuhi, 5, 2)
+            msg = "R" & Mid(datateigi.shouyo.shikyuhi, 1, 2) & "." & Mid(datateigi.shouyo.shikyuhi, 3, 2) & "." & Mid(datateigi.shouyo.shikyuhi, 5, 2)
 
             .hyoujitext(x + 198 - 8, y + 4.5, msg, mojishu, lm, tm, sfont, sdrawformat, 0, g)
 
@@ -791,7 +793,7 @@ Public Class frmtinginbo
 
             ' 支給日
 
-            msg = "H" & Mid(datateigi.kyuyo.shikyuhi, 1, 2) & "." & Mid(datateigi.kyuyo.shikyuhi, 3, 2) & "." & Mid(datateigi.kyuyo.shikyuhi, 5, 2)
+            msg = "R" & Mid(datateigi.kyuyo.shikyuhi, 1, 2) & "." & Mid(datateigi.kyuyo.shikyuhi, 3, 2) & "." & Mid(datateigi.kyuyo.shikyuhi, 5, 2)
 
             .hyoujitext(x + 234 - 12, y + 4.5, msg, mojishu, lm, tm, sfont, sdrawformat, 0, g)
 
