@@ -120,6 +120,7 @@ Public Class Frmkyukuri
                 noch = ""
             End If
             If kurikubun(no).kubun = 1 Or kurikubun(no).kubun = 0 Then
+                shanyunyu = ""
                 Select Case kurikubun(no).shanyugen
                     Case 4
                         ' The date text is YYMMDD by position, so "310415" shows as 平成31年04月15日. A
@@ -248,13 +249,14 @@ Public Class Frmkyukuri
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Dim filenm As String = ""
         Dim yyyy As String = ""
+        Dim sentaku As Boolean = False
         ' Only IOException is caught here; other exceptions still propagate.
         Try
             yyyy = Trim(Str(CInt(kaidata.nen + 1)))
             filenm = HDdrv & "\Ginkyuyo\" & yyyy & "kyuyo"
-            ' Every occurrence of the current year's text in the path is replaced with the next
-            ' year. With a year of 5, "\5kyuyo\A" becomes "\6kyuyo\A".
-            kuriname = Fname.Replace(Trim(kaidata.nen), yyyy)
+            ' The current year's folder in the path is replaced with the next year's folder.
+            ' With a year of 5, "\5kyuyo\A" becomes "\6kyuyo\A".
+            kuriname = Fname.Replace("\" & Trim(kaidata.nen) & "kyuyo\", "\" & yyyy & "kyuyo\")
             ' The year folder is created before the data folder that sits inside it.
             If Not Directory.Exists(filenm) Then Directory.CreateDirectory(filenm)
             If Directory.Exists(kuriname) = False Then
@@ -267,6 +269,7 @@ Public Class Frmkyukuri
                 ' left to Panel3 (Button50 or Button51).
                 If Directory.Exists(kuriname) = True Then
                     Panel3.Visible = True
+                    sentaku = True
                 End If
             End If
             ' The data-location file for the new year is written whatever branch was taken above.
@@ -278,8 +281,9 @@ Public Class Frmkyukuri
             FileClose(1)
             Textex1.Text = Fname
         Catch exx As IOException
+            MsgBox(exx.Message)
         End Try
-        End
+        If Not sentaku Then End
     End Sub
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         Dim i As Integer
@@ -371,6 +375,7 @@ Public Class Frmkyukuri
             Me.Close()
             Me.Dispose()
         Catch exx As IOException
+            MsgBox(exx.Message)
         End Try
         End
     End Sub
@@ -379,6 +384,7 @@ Public Class Frmkyukuri
         Dim j As Integer
         ' This handles only the z files for months 1–12; unlike Button2, no month 0 file is
         ' copied.
+        Try
         For i = 1 To 12
             FileCopy(Fname & "\tukikyuyo.z" & Trim(Str(i)), Fname & "\dumtukikyuyo.t" & Trim(Str(i)))
         Next
@@ -457,6 +463,9 @@ Public Class Frmkyukuri
         FileClose(3)
         Me.Close()
         Me.Dispose()
+        Finally
+            FileClose(1, 2, 3)
+        End Try
         End
     End Sub
 End Class
