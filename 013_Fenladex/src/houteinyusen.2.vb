@@ -116,6 +116,7 @@ Module Houteinyusen
                     ' Str puts a leading space before a positive number, so LTrim is needed to get
                     ' file names like tukikyuyo.t3.
                     Tname = datadrv + "\" + "tukikyuyo.t" + LTrim(Str(i))
+                    kyuyo.nyukakunin = 0
                     FileOpen(1, Tname, OpenMode.Random, , , Len(kyuyo))
                     ' The employee number kojindata.shano is the record number, so it must be 1 or
                     ' more.
@@ -132,6 +133,7 @@ Module Houteinyusen
                 For j = 1 To 12
                     For k = 1 To 4
                         Tname = Fname + "\" + "shouyo.k" + LTrim(Str(k))
+                        shouyo.nyukakunin = 0
                         FileOpen(1, Tname, OpenMode.Random, , , Len(shouyo))
                         FileGet(1, shouyo, kojindata.shano)
                         FileClose(1)
