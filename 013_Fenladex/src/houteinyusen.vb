@@ -93,6 +93,7 @@ Module houteinyusen
                 ' with the employee number as the record position.
                 For i = 1 To 12
                     houteifile = datadrv & "\tukikyuyo.t" & LTrim(Str(i))
+                    kyuyo.nyukakunin = 0
                     FileOpen(1, houteifile, OpenMode.Random, , , Len(kyuyo))
                     FileGet(1, kyuyo, kojindata.shano)
 
@@ -121,6 +122,7 @@ Module houteinyusen
 
                         houteifile = Fname & "\shouyo.k" & LTrim(Str(kk))
 
+                        shouyo.nyukakunin = 0
                         FileOpen(1, houteifile, OpenMode.Random, , , Len(shouyo))
                         FileGet(1, shouyo, kojindata.shano)
                         FileClose(1)
