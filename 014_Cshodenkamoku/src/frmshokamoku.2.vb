@@ -352,23 +352,23 @@ Public Class Frmshokamoku
         If nyussh = 0 Then
             Select Case Val(h)
                 Case Is = 1
-                    value = CStr(Textex1.Text = "318")
+                    Textex1.Text = "318" : value = Textex1.Text
                 Case Is = 2
-                    value = CStr(Textex2.Text = "318")
+                    Textex2.Text = "318" : value = Textex2.Text
                 Case Is = 3
-                    value = CStr(Textex3.Text = "836")
+                    Textex3.Text = "836" : value = Textex3.Text
                 Case Is = 4
-                    value = CStr(Textex4.Text = "736")
+                    Textex4.Text = "736" : value = Textex4.Text
                 Case Is = 5
-                    value = CStr(Textex5.Text = "318")
+                    Textex5.Text = "318" : value = Textex5.Text
                 Case Is = 6
-                    value = CStr(Textex6.Text = "")
+                    Textex6.Text = "" : value = Textex6.Text
                 Case Is = 7
-                    value = CStr(Textex7.Text = "")
+                    Textex7.Text = "" : value = Textex7.Text
                 Case Is = 8
-                    value = CStr(Textex8.Text = "")
+                    Textex8.Text = "" : value = Textex8.Text
                 Case Is = 9
-                    value = CStr(Textex9.Text = "314")
+                    Textex9.Text = "314" : value = Textex9.Text
             End Select
         End If
 
