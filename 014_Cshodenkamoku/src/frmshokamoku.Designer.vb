@@ -202,7 +202,7 @@ Partial Class frmshokamoku
         Me.Textex2.Shosu = False
         Me.Textex2.Size = New System.Drawing.Size(117, 19)
         Me.Textex2.TabEnter = True
-        Me.Textex2.TabIndex = 63
+        Me.Textex2.TabIndex = 54
         Me.Textex2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.Textex2.Value = "0"
         Me.Textex2.zeroketa = 4
