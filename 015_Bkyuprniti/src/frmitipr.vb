@@ -38,6 +38,7 @@ Public Class frmitipr
             CsmDocument1.PrinterSettings = PrintDialog1.PrinterSettings
             '用紙の向きを指定
             CsmDocument1.DefaultPageSettings.Landscape = True
+            datateigi.shainbangou = datateigi.shano1 * 7 - 6
             'ユーザーが用紙で"OK"を押せば印刷
             CsmDocument1.Print()
         End If
@@ -703,10 +704,11 @@ Public Class frmitipr
                 e.HasMorePages = False
             Else
                 ' A full sheet with names still left, or a full sheet ending exactly on the last
-                ' name, asks for one more page. The totals are handled when that page is printed.
+                ' name, asks for one more page unless the end page has been printed; after the last
+                ' name it always does. The totals are handled when that page is printed.
                 row = 0
                 'ページの数を調整するために一ページの数を＋＋する。
-                e.HasMorePages = True
+                e.HasMorePages = (datateigi.shainbangou <= datateigi.shano2 * 7 Or datateigi.shainbangou = datateigi.namaemax + 1)
             End If
         End With
         ' PrintPage runs once per sheet, and the pen, brush, font and format are created anew each
