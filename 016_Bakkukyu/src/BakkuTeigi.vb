@@ -200,10 +200,8 @@ Module BakkuTeigi
 		Next ff
 
 		'年調用データについて
-		ofile = datateigi.Fname & "\nentyousei" & Trim(Str(datateigi.kaidata.nen)) & ".kyu"
-		' Both names include the year from kaidata.nen. For example, a nen of 5 gives
-		' nentyousei5.kyu.
-		bfile = datateigi.Bakkudrv & "\nentyousei" & Trim(Str(datateigi.kaidata.nen)) & ".kyu"
+		ofile = datateigi.Fname & "\nentyousei.kyu"
+		bfile = datateigi.Bakkudrv & "\nentyousei.kyu"
 		File.Copy(bfile, ofile, True)
 
 		'50音索引ファイルについて
