@@ -34,6 +34,7 @@ Partial Public Class frmbakku
         Dim ac As Integer
         Dim buf As String
 
+        Try
         datateigi.Bakkudrv = Label2.Text
         ' Trim drops stray spaces around the label text before the subfolder is appended. For
         ' example, " D:\bak " becomes "D:\bak\kyucsv". CreateDirectory also creates any missing
@@ -706,7 +707,6 @@ Partial Public Class frmbakku
             FileClose(2)
         End If
 
-        datateigi.kaidata.maxhoudata = 0
         buf = datateigi.Fname + "\housyu.kyu"
         If System.IO.File.Exists(buf) And datateigi.kaidata.maxhoudata >= 1 Then
             FileOpen(2, buf, OpenMode.Random, , , Len(datateigi.dummyhoudata))
@@ -727,6 +727,7 @@ Partial Public Class frmbakku
             FileClose(1)
             FileClose(2)
         End If
+        datateigi.kaidata.maxhoudata = 0
 
         kubunstr = datateigi.Bakkudrv + "\databasho.txt"
         FileOpen(2, kubunstr, OpenMode.Output)
@@ -738,6 +739,9 @@ Partial Public Class frmbakku
 
         ' Focus returns to Button3 once every file number has been closed.
         Button3.Focus()
+        Finally
+            FileClose(1, 2)
+        End Try
     End Sub
 
 End Class
