@@ -13,6 +13,7 @@ Partial Public Class frmbakku
     ''' </summary>
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
 
+        Try
         datateigi.Bakkudrv = Label2.Text
 
 
@@ -294,6 +295,20 @@ Partial Public Class frmbakku
         FileClose(1)
         FileClose(2)
 
+        ' Each monthly record takes its pay class from the employee record in the same slot.
+        For i = 1 To 12
+            tkckmname = datateigi.Fname + "\tukikyuyo.z" & LTrim(Str$(i))
+            FileOpen(1, tkckmname, OpenMode.Random, , , Len(datateigi.kyuyo))
+            FileOpen(3, datateigi.Fname + "\kojinkiso.zen", OpenMode.Random, , , Len(datateigi.kojindata))
+            For j = 1 To datateigi.kaidata.maxsha
+                FileGet(1, datateigi.kyuyo, j)
+                FileGet(3, datateigi.kojindata, j)
+                datateigi.kyuyo.shakyuku = datateigi.kojindata.shakyuku
+                FilePut(1, datateigi.kyuyo, j)
+            Next j
+            FileClose(1, 3)
+        Next i
+
         '会社所在データ
         shockmname = datateigi.Bakkudrv + "\shogo.txt"
         ' Reading shogo.txt again replaces the company fields loaded from shogo.zen. From here on,
@@ -473,6 +488,7 @@ Partial Public Class frmbakku
         FileClose(1)
 
         '基本給与データ
+        FileOpen(3, datateigi.Fname + "\kojinkiso.kyu", OpenMode.Random, , , Len(datateigi.kojindata))
         For i = 0 To 12
             shokmname = datateigi.Bakkudrv + "\tukikyuyo" & LTrim(Str$(i)) & ".txt"
             'データファイルを開く
@@ -543,12 +559,14 @@ Partial Public Class frmbakku
                 Input(2, datateigi.kyuyo.tyougensen)
                 Input(2, datateigi.kyuyo.dummyhikazei1)
                 Input(2, datateigi.kyuyo.dummykoyou)
+                FileGet(3, datateigi.kojindata, j)
                 datateigi.kyuyo.shakyuku = datateigi.kojindata.shakyuku
                 FilePut(1, datateigi.kyuyo, j)
             Next j
             FileClose(1)
             FileClose(2)
         Next i
+        FileClose(3)
 
         '社保データ
         shokmname = datateigi.Bakkudrv + "\shaho.txt"
@@ -825,6 +843,9 @@ Partial Public Class frmbakku
         End If
 
         Button3.Focus()
+        Finally
+            FileClose(1, 2, 3)
+        End Try
 
     End Sub
 
