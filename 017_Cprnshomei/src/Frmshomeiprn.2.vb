@@ -38,7 +38,13 @@ Public Class Frmshomeiprn
         ' The year label and the four bonus names are refreshed each time the bonus box gets
         ' focus.
         datateigi.keisannen = datateigi.kaidata.nen
-        Label7.Text = "令和 " & datateigi.keisannen & " 年"
+        Dim wrknen As String
+        If datateigi.kaidata.nen >= 31 Then
+            wrknen = Str$(Val(datateigi.kaidata.nen) - 30)
+        Else
+            wrknen = datateigi.kaidata.nen
+        End If
+        Label7.Text = "令和 " & Trim(wrknen) & " 年"
         ' 名称読込み
         Call Nyusen.Datanyusen(16)
         Me.hyoumeisyou1.Text = "１．" + datateigi.shomeishou(1)
@@ -393,7 +399,7 @@ Public Class Frmshomeiprn
             ' the second outer box spans 160 to 285. The loop stops after every second employee
             ' counted from shano1, or at shano2. For example, shano1 = 3 and shano2 = 7 gives
             ' pages of 3–4, 5–6 and 7.
-            If ((datateigi.shainbangou - datateigi.shano1 + 1) Mod 2 = 0) Or (datateigi.shainbangou = datateigi.shano2) Then
+            If ((datateigi.shainbangou - datateigi.shano1 + 1) Mod 2 = 0) Or (datateigi.shainbangou >= datateigi.shano2) Then
                 Exit Do
             End If
             datateigi.shainbangou = datateigi.shainbangou + 1
@@ -401,7 +407,7 @@ Public Class Frmshomeiprn
         ' Once shano2 has printed, shainbangou goes back to shano1 so a later Print starts from
         ' the first employee again. Otherwise the next page starts at the employee after the last
         ' one drawn.
-        If datateigi.shainbangou = datateigi.shano2 Then
+        If datateigi.shainbangou >= datateigi.shano2 Then
             datateigi.shainbangou = datateigi.shano1
             e.HasMorePages = False
         Else
