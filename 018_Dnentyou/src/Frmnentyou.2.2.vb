@@ -360,6 +360,7 @@ Partial Public Class Frmnentyou
                         Textex27.Text = 0
                         Textex28.Text = 0
                         Textex29.Text = 0
+                        datateigi.nentyoudata.sonotahuyou = 0
                         datateigi.nentyoudata.taitushougai = 0
                         datateigi.nentyoudata.tatokushougai = 0
                         datateigi.nentyoudata.tadoutokushougai = 0
