@@ -272,7 +272,7 @@ Partial Public Class Frmnentyou
             Case 30
 
                 kaisetu1 = "住宅取得特別控除"
-                kaisetu2 = "平成" & kaidata.nen & "年分の住宅取得等特別控除申告書により計算した金額を"
+                kaisetu2 = "令和" & kaidata.nen & "年分の住宅取得等特別控除申告書により計算した金額を"
                 kaisetu3 = "入力してください。"
 
         End Select
@@ -294,7 +294,7 @@ Partial Public Class Frmnentyou
 
 
     ''' <summary>
-    ''' Sets haiguugaku from spouse income haisyotoku, earner income honsyotoku and spouse code
+    ''' Sets haiguugaku from spouse income haisyotoku, earner total income (honsyotoku plus hon_ta_syotoku) and spouse code
     ''' haiguu, then sets the extra amount honrounen.
     ''' </summary>
     Private Sub Haiguukeisan()
@@ -302,11 +302,13 @@ Partial Public Class Frmnentyou
 
         Dim kingaku As Long
 
+        Dim goukei As Long = nentyoudata.hon_ta_syotoku + nentyoudata.honsyotoku
+
         ' Above 480,000 of spouse income nothing is allowed, whatever the earner's income. A
         ' haiguu code outside 1 to 4 also leaves the amount at 0.
         If nentyoudata.haisyotoku > 480000 Then
             kingaku = 0
-        ElseIf nentyoudata.honsyotoku <= 9000000 Then
+        ElseIf goukei <= 9000000 Then
 
             Select Case nentyoudata.haiguu
                 Case 1, 3
@@ -317,7 +319,7 @@ Partial Public Class Frmnentyou
 
             End Select
 
-        ElseIf nentyoudata.honsyotoku >= 9000001 And nentyoudata.honsyotoku <= 9500000 Then
+        ElseIf goukei >= 9000001 And goukei <= 9500000 Then
             Select Case nentyoudata.haiguu
                 Case 1, 3
                     kingaku = 260000
@@ -327,7 +329,7 @@ Partial Public Class Frmnentyou
 
             End Select
 
-        ElseIf nentyoudata.honsyotoku >= 9500001 And nentyoudata.honsyotoku <= 10000000 Then
+        ElseIf goukei >= 9500001 And goukei <= 10000000 Then
 
             Select Case nentyoudata.haiguu
                 Case 1, 3
@@ -338,7 +340,7 @@ Partial Public Class Frmnentyou
 
             End Select
 
-        ElseIf nentyoudata.honsyotoku >= 10000001 Then
+        ElseIf goukei >= 10000001 Then
             Select Case nentyoudata.haiguu
                 Case 1, 3
                     kingaku = 0
@@ -377,7 +379,7 @@ Partial Public Class Frmnentyou
 
         Dim kingaku As Long
 
-        ' Unlike Haiguukeisan, which tests honsyotoku alone, the earner's total here includes
+        ' As in Haiguukeisan, the earner's total here includes
         ' hon_ta_syotoku.
         Dim goukei As Long = nentyoudata.hon_ta_syotoku + nentyoudata.honsyotoku
 
