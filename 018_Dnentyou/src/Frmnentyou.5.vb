@@ -11,6 +11,7 @@ Partial Public Class Frmnentyou
         If UBound(System.Diagnostics.Process.GetProcessesByName(System.Diagnostics.Process.GetCurrentProcess.ProcessName)) > 0 Then
             Me.Close()
             Me.Dispose()
+            Exit Sub
         End If
 
         ' The client size must be read before maximizing, because Kakudai scales the controls from
