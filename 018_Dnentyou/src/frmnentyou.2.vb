@@ -406,6 +406,7 @@ Partial Public Class frmnentyou
                     Textex27.Text = 0
                     Textex28.Text = 0
                     Textex29.Text = 0
+                    nentyoudata.sonotahuyou = 0
                     nentyoudata.taitushougai = 0
                     nentyoudata.tatokushougai = 0
                     nentyoudata.tadoutokushougai = 0
