@@ -183,7 +183,7 @@ Partial Public Class frmnentyou
                 kaiha3 = "特別障害者のうち、同居している人数を入力してください。"
             Case 25
                 kaihyou = "その他の扶養親族"
-                kaiha1 = "合計所得金額が３８万円以下の人をいいます。"
+                kaiha1 = "合計所得金額が４８万円以下の人をいいます。"
                 kaiha2 = "控除の対象にならない扶養親族を含めてください。"
                 kaiha3 = "該当する人数を入力してください。"
             Case 26
@@ -213,7 +213,7 @@ Partial Public Class frmnentyou
                 kaiha3 = "特別障害者のうち、所得者と同居している人数を入力してください。"
             Case 30
                 kaihyou = "住宅取得特別控除"
-                kaiha1 = "平成" + kaidata.nen + "年分の住宅取得等特別控除申告書により計算した金額を"
+                kaiha1 = "令和" + kaidata.nen + "年分の住宅取得等特別控除申告書により計算した金額を"
                 kaiha2 = "入力してください。"
         End Select
         ' The heading shows kaidata.nen as stored, while the case bodies above convert it with
@@ -244,7 +244,7 @@ Partial Public Class frmnentyou
     '-----------------------------------------------------------------------------------------------------
     '戻り値：無し
     Private Sub haiguukeisan()
-        ' haiku starts at 0, so spouse codes other than 1 to 4 (such as 0, 5, 6 or 9) leave the
+        ' haiku starts at 0, so spouse codes other than 1 to 5 (such as 0, 6 or 9) leave the
         ' spouse deduction at 0.
         Dim haiku As Long
 
@@ -254,33 +254,33 @@ Partial Public Class frmnentyou
             GoTo end1
         Else
             '自己の所得によって計算式を変える
-            Select Case nentyoudata.honsyotoku
-                ' These bands use honsyotoku only, not the total with hon_ta_syotoku that
-                ' haitokukeisan uses. Example: honsyotoku 9,300,000 with haiguu 2 gives 320000.
+            Select Case nentyoudata.honsyotoku + nentyoudata.hon_ta_syotoku
+                ' These bands use honsyotoku plus hon_ta_syotoku, the same total that
+                ' haitokukeisan uses. Example: a total of 9,300,000 with haiguu 2 gives 320000.
                 Case Is <= 9000000
                     Select Case nentyoudata.haiguu
-                        Case 1, 3
+                        Case 1, 3, 5
                             haiku = 380000
                         Case 2, 4
                             haiku = 480000
                     End Select
                 Case 9000001 To 9500000
                     Select Case nentyoudata.haiguu
-                        Case 1, 3
+                        Case 1, 3, 5
                             haiku = 260000
                         Case 2, 4
                             haiku = 320000
                     End Select
                 Case 9500001 To 10000000
                     Select Case nentyoudata.haiguu
-                        Case 1, 3
+                        Case 1, 3, 5
                             haiku = 130000
                         Case 2, 4
                             haiku = 160000
                     End Select
                 Case Is >= 10000001
                     Select Case nentyoudata.haiguu
-                        Case 1, 3
+                        Case 1, 3, 5
                             haiku = 0
                         Case 2, 4
                             haiku = 0
@@ -601,7 +601,9 @@ end1:
                 Select Case nentyoudata.haiguu
                     Case 3
                         kin2 = kin2 + 270000
-                    Case 4, 5
+                    Case 4
+                        kin2 = kin2 + 750000
+                    Case 5
                         kin2 = kin2 + 400000
                 End Select
                 Select Case nentyoudata.honsyougai
