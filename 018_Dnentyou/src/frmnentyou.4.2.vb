@@ -20,6 +20,7 @@ Partial Public Class Frmnentyou
                 dummykyuyo.gensen = 0
                 For tuki_yousu_no = 1 To 12
                     fnum = FreeFile()
+                    kyuyo.nyukakunin = 0
                     ' Str puts a leading space before a positive number and LTrim removes it, so
                     ' month 1 opens "tukikyuyo.t1", not "tukikyuyo.t 1".
                     kyuyofilename = datateigi.Fname & "\tukikyuyo.t" & LTrim(Str(tuki_yousu_no))
@@ -53,6 +54,7 @@ Partial Public Class Frmnentyou
                 ' which opens shouyo.k1 through shouyo.k4.
                 For tuki_yousu_no = 14 To 17
                     fnum = FreeFile()
+                    shouyo.nyukakunin = 0
                     shouyofilename = datateigi.Fname & "\shouyo.k" & LTrim(Str(tuki_yousu_no2))
                     FileOpen(fnum, shouyofilename, _
                              OpenMode.Random, , , Len(shouyo))
@@ -92,10 +94,9 @@ Partial Public Class Frmnentyou
                 datateigi.nentyoudata.kyugen += dummykyuyo.gensen
                 datateigi.nentyoudata.kyushaho += dummykyuyo.shakei
 
-                ' These add to whatever genkei and kyukei already hold. Kubun 1 rebuilds them as
-                ' monthly plus bonus instead.
-                datateigi.nentyoudata.genkei += datateigi.nentyoudata.shougen
-                datateigi.nentyoudata.kyukei += datateigi.nentyoudata.shouyo
+                ' These rebuild genkei and kyukei as monthly plus bonus, as Kubun 1 does.
+                datateigi.nentyoudata.genkei = datateigi.nentyoudata.kyugen + datateigi.nentyoudata.shougen
+                datateigi.nentyoudata.kyukei = datateigi.nentyoudata.kyuyo + datateigi.nentyoudata.shouyo
 
                 ' This must come after kyukei is complete. The result is the first value minus the
                 ' second, so 4,000,000 and 100,000 give 3,900,000.
