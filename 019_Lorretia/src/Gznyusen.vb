@@ -141,7 +141,7 @@ Public Module Gznyusen
                         teigendata.shano = kojindata.shano
                         teigendata.shacode = kojindata.shacode
                         teigendata.shanamae = kojindata.shanamae
-                        teigendata.shahuri = kojindata.shacode
+                        teigendata.shahuri = kojindata.shahuri
                         FilePut(b, teigendata, i)
                     Next
                     FileClose(5)
@@ -285,7 +285,7 @@ Public Module Gznyusen
                 teigendata.shano = kojindata.shano
                 teigendata.shacode = kojindata.shacode
                 teigendata.shanamae = kojindata.shanamae
-                teigendata.shahuri = kojindata.shacode
+                teigendata.shahuri = kojindata.shahuri
 
                 FilePut(1, teigendata, kojindata.shano)
 
