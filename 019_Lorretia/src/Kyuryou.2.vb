@@ -14,55 +14,55 @@ Module Kyuryou
                 Case 1
                     ' The test uses the per-month amount, which is the integer division of the
                     ' total by the months. Within the limit the full total is returned; otherwise
-                    ' the one-month limit is returned. E.g. for route 4, 60000 over 3 months is
-                    ' 20000 a month, so 60000 comes back; 90000 over 3 months is 30000 a month, so
-                    ' 24400 comes back.
+                    ' the one-month limit times the months is returned. E.g. for route 4, 60000
+                    ' over 3 months is 20000 a month, so 60000 comes back; 90000 over 3 months is
+                    ' 30000 a month, so 73200 comes back.
                     If Int(tuukingaku \ tuukintuki) <= 150000 Then
                         ans1 = tuukingaku
                     Else
-                        ans1 = 150000
+                        ans1 = 150000 * tuukintuki
                     End If
                 Case 2
                     If Int(tuukingaku \ tuukintuki) <= 31600 Then
                         ans1 = tuukingaku
                     Else
-                        ans1 = 31600
+                        ans1 = 31600 * tuukintuki
                     End If
                 Case 3
                     If Int(tuukingaku \ tuukintuki) <= 28000 Then
                         ans1 = tuukingaku
                     Else
-                        ans1 = 28000
+                        ans1 = 28000 * tuukintuki
                     End If
                 Case 4
                     If Int(tuukingaku \ tuukintuki) <= 24400 Then
                         ans1 = tuukingaku
                     Else
-                        ans1 = 24400
+                        ans1 = 24400 * tuukintuki
                     End If
                 Case 5
                     If Int(tuukingaku \ tuukintuki) <= 18700 Then
                         ans1 = tuukingaku
                     Else
-                        ans1 = 18700
+                        ans1 = 18700 * tuukintuki
                     End If
                 Case 6
                     If Int(tuukingaku \ tuukintuki) <= 12900 Then
                         ans1 = tuukingaku
                     Else
-                        ans1 = 12900
+                        ans1 = 12900 * tuukintuki
                     End If
                 Case 7
                     If Int(tuukingaku \ tuukintuki) <= 7100 Then
                         ans1 = tuukingaku
                     Else
-                        ans1 = 7100
+                        ans1 = 7100 * tuukintuki
                     End If
                 Case 8
                     If Int(tuukingaku \ tuukintuki) <= 4200 Then
                         ans1 = tuukingaku
                     Else
-                        ans1 = 4200
+                        ans1 = 4200 * tuukintuki
                     End If
                 Case Else
                     ans1 = 0
@@ -120,7 +120,8 @@ Module Kyuryou
                     flg = 1
 
                     ' Each band adds a rate on the excess over the band start to a base amount
-                    ' chosen by fuyou 0 to 7. E.g. kyukin 800000 with fuyou 0 gives 81560 + 20000
+                    ' chosen by fuyou 0 to 7, less 1610 per dependent beyond seven. E.g. kyukin
+                    ' 800000 with fuyou 0 gives 81560 + 20000
                     ' × 0.23483 = 86256.6, truncated to 86256.
                     Select Case kyukin
                         Case 740000 To 779999
@@ -141,6 +142,8 @@ Module Kyuryou
                                     ans1 = 34580
                                 Case 7     '扶養親族等の数が7人の場合
                                     ans1 = 28120
+                                Case Is > 7
+                                    ans1 = 28120 - ((fuyou - 7) * 1610)
                             End Select
                             ans1 = Hasuusyori(ans1 + ((kyukin - 740000) * 0.2042), 2)
                         Case 780000 To 949999
@@ -161,6 +164,8 @@ Module Kyuryou
                                     ans1 = 42750
                                 Case 7     '扶養親族等の数が7人の場合
                                     ans1 = 36290
+                                Case Is > 7
+                                    ans1 = 36290 - ((fuyou - 7) * 1610)
                             End Select
                             ans1 = Hasuusyori(ans1 + ((kyukin - 780000) * 0.23483), 2)
                         Case 950000 To 1699999
@@ -181,6 +186,8 @@ Module Kyuryou
                                     ans1 = 82670
                                 Case 7     '扶養親族等の数が7人の場合
                                     ans1 = 76210
+                                Case Is > 7
+                                    ans1 = 76210 - ((fuyou - 7) * 1610)
                             End Select
                             ans1 = Hasuusyori(ans1 + ((kyukin - 950000) * 0.33693), 2)
                         Case 1700000 To 2169999
@@ -201,6 +208,8 @@ Module Kyuryou
                                     ans1 = 335370
                                 Case 7     '扶養親族等の数が7人の場合
                                     ans1 = 328910
+                                Case Is > 7
+                                    ans1 = 328910 - ((fuyou - 7) * 1610)
                             End Select
                             ans1 = Hasuusyori(ans1 + ((kyukin - 1700000) * 0.4084), 2)
                         Case 2170000 To 2209999
@@ -221,6 +230,8 @@ Module Kyuryou
                                     ans1 = 532760
                                 Case 7     '扶養親族等の数が7人の場合
                                     ans1 = 526290
+                                Case Is > 7
+                                    ans1 = 526290 - ((fuyou - 7) * 1610)
                             End Select
                             ans1 = Hasuusyori(ans1 + ((kyukin - 2170000) * 0.4084), 2)
                         Case 2210000 To 2249999
@@ -241,6 +252,8 @@ Module Kyuryou
                                     ans1 = 554540
                                 Case 7     '扶養親族等の数が7人の場合
                                     ans1 = 548070
+                                Case Is > 7
+                                    ans1 = 548070 - ((fuyou - 7) * 1610)
                             End Select
                             ans1 = Hasuusyori(ans1 + ((kyukin - 2210000) * 0.4084), 2)
                         Case 2250000 To 3499999
@@ -261,6 +274,8 @@ Module Kyuryou
                                     ans1 = 576310
                                 Case 7     '扶養親族等の数が7人の場合
                                     ans1 = 569850
+                                Case Is > 7
+                                    ans1 = 569850 - ((fuyou - 7) * 1610)
                             End Select
                             ans1 = Hasuusyori(ans1 + ((kyukin - 2250000) * 0.4084), 2)
                         Case Is >= 3500000
@@ -281,6 +296,8 @@ Module Kyuryou
                                     ans1 = 1086810
                                 Case 7     '扶養親族等の数が7人の場合
                                     ans1 = 1080350
+                                Case Is > 7
+                                    ans1 = 1080350 - ((fuyou - 7) * 1610)
                             End Select
                             ans1 = Hasuusyori(ans1 + ((kyukin - 3500000) * 0.45945), 2)
                     End Select
