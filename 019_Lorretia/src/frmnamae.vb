@@ -16,6 +16,7 @@ Public Class frmnamae
 
             Me.Close()
             Me.Dispose()
+            Exit Sub
         End If
 
         ' The design size must be captured before maximizing so kakudai can scale every control
