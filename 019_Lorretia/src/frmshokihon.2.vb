@@ -13,6 +13,7 @@ Public Class Frmshokihon
         If UBound(p) > 0 Then
             Me.Close()
             MyBase.Dispose()
+            Exit Sub
         End If
 
         ' The design size is kept before maximizing so Kakudai can scale from it to the maximized
@@ -63,7 +64,7 @@ Public Class Frmshokihon
                         For i As Integer = 1 To 4 Step 1
                             dummytuki = i
                             datanyusen(19)
-                            If shouyo.nyukakunin = 1 And Val(Trim(Mid(shouyo.shikyuhi, 3, 4))) <= Val(Trim(Mid(shikyuhi, 3, 4))) Then
+                            If shouyo.nyukakunin = 1 And Val(Trim(Mid(shouyo.shikyuhi, 3, 4))) < Val(Trim(Mid(shikyuhi, 3, 4))) Then
                                 Shoukeisan.shouyoruikei = Shoukeisan.shouyoruikei + shouyo.sougaku
                             End If
                         Next
