@@ -16,6 +16,7 @@ Public Class frmshokintai
             '自分を終了する
             Me.Close()
             Me.Dispose()
+            Exit Sub
         End If
 
         ' 現在のフォームの大きさを MAEWIDTH, MAEHEIGHT に記録
