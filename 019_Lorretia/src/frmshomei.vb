@@ -21,7 +21,7 @@ Public Class frmshomei
         System.Diagnostics.Process.GetProcessesByName(procName)
         ' GetProcessesByName includes this process, so UBound > 0 means at least one other copy is
         ' running.
-        If UBound(ps) > 0 Then Me.Close() : Me.Dispose()
+        If UBound(ps) > 0 Then Me.Close() : Me.Dispose() : Exit Sub
 
         ' The size must be taken before maximizing, because kakudai scales every control by the
         ' ratio of old to new size.
