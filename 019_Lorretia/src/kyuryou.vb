@@ -21,49 +21,49 @@ Public Module kyuryou
                 ' month in band 5 is above 18700, so 18700 is returned. At or below the cap the
                 ' amount passed in is returned as it is, not divided.
                 If Int(CLng(tuukingaku) / tuukintuki) > 150000 Then
-                    tuukinkeisan = 150000
+                    tuukinkeisan = 150000 * tuukintuki
                 Else
                     tuukinkeisan = tuukingaku
                 End If
             Case 2
                 If Int(CLng(tuukingaku) / tuukintuki) > 31600 Then
-                    tuukinkeisan = 31600
+                    tuukinkeisan = 31600 * tuukintuki
                 Else
                     tuukinkeisan = tuukingaku
                 End If
             Case 3
                 If Int(CLng(tuukingaku) / tuukintuki) > 28000 Then
-                    tuukinkeisan = 28000
+                    tuukinkeisan = 28000 * tuukintuki
                 Else
                     tuukinkeisan = tuukingaku
                 End If
             Case 4
                 If Int(CLng(tuukingaku) / tuukintuki) > 24400 Then
-                    tuukinkeisan = 24400
+                    tuukinkeisan = 24400 * tuukintuki
                 Else
                     tuukinkeisan = tuukingaku
                 End If
             Case 5
                 If Int(CLng(tuukingaku) / tuukintuki) > 18700 Then
-                    tuukinkeisan = 18700
+                    tuukinkeisan = 18700 * tuukintuki
                 Else
                     tuukinkeisan = tuukingaku
                 End If
             Case 6
                 If Int(CLng(tuukingaku) / tuukintuki) > 12900 Then
-                    tuukinkeisan = 12900
+                    tuukinkeisan = 12900 * tuukintuki
                 Else
                     tuukinkeisan = tuukingaku
                 End If
             Case 7
                 If Int(CLng(tuukingaku) / tuukintuki) > 7100 Then
-                    tuukinkeisan = 7100
+                    tuukinkeisan = 7100 * tuukintuki
                 Else
                     tuukinkeisan = tuukingaku
                 End If
             Case 8
                 If Int(CLng(tuukingaku) / tuukintuki) > 4200 Then
-                    tuukinkeisan = 4200
+                    tuukinkeisan = 4200 * tuukintuki
                 Else
                     tuukinkeisan = tuukingaku
                 End If
@@ -120,7 +120,7 @@ Public Module kyuryou
                     mode = 1
                     Select Case kyukin
                         Case 740000 To 779999
-                            ' A dependant count outside 0 to 7 leaves p1 at 0, so only the rate
+                            ' A negative dependant count leaves p1 at 0, so only the rate
                             ' part is withheld.
                             Select Case fuyou
                                 Case 0
@@ -137,7 +137,7 @@ Public Module kyuryou
                                     p1 = 41050
                                 Case 6
                                     p1 = 34580
-                                Case 7
+                                Case Is >= 7
                                     p1 = 28120
                             End Select
                             ' Each band is a base for the dependant count plus a rate on the
@@ -159,7 +159,7 @@ Public Module kyuryou
                                     p1 = 49220
                                 Case 6
                                     p1 = 42750
-                                Case 7
+                                Case Is >= 7
                                     p1 = 36290
                             End Select
                             ' For example, 800000 with no dependants gives 20000 × 0.23483 + 81560
@@ -181,7 +181,7 @@ Public Module kyuryou
                                     p1 = 89140
                                 Case 6
                                     p1 = 82670
-                                Case 7
+                                Case Is >= 7
                                     p1 = 76210
                             End Select
                             csvgensen = hasuusyori((((kyukin - 950000) * 0.33693) + p1), 2)
@@ -201,7 +201,7 @@ Public Module kyuryou
                                     p1 = 341840
                                 Case 6
                                     p1 = 335370
-                                Case 7
+                                Case Is >= 7
                                     p1 = 328910
                             End Select
                             csvgensen = hasuusyori((((kyukin - 1700000) * 0.4084) + p1), 2)
@@ -221,7 +221,7 @@ Public Module kyuryou
                                     p1 = 539230
                                 Case 6
                                     p1 = 532760
-                                Case 7
+                                Case Is >= 7
                                     p1 = 526290
                             End Select
                             csvgensen = hasuusyori((((kyukin - 2170000) * 0.4084) + p1), 2)
@@ -241,7 +241,7 @@ Public Module kyuryou
                                     p1 = 561010
                                 Case 6
                                     p1 = 554540
-                                Case 7
+                                Case Is >= 7
                                     p1 = 548070
                             End Select
                             csvgensen = hasuusyori((((kyukin - 2210000) * 0.4084) + p1), 2)
@@ -261,7 +261,7 @@ Public Module kyuryou
                                     p1 = 582790
                                 Case 6
                                     p1 = 576310
-                                Case 7
+                                Case Is >= 7
                                     p1 = 569850
                             End Select
                             csvgensen = hasuusyori((((kyukin - 2250000) * 0.4084) + p1), 2)
@@ -281,11 +281,14 @@ Public Module kyuryou
                                     p1 = 1093290
                                 Case 6
                                     p1 = 1086810
-                                Case 7
+                                Case Is >= 7
                                     p1 = 1080350
                             End Select
                             csvgensen = hasuusyori((((kyukin - 3500000) * 0.45945) + p1), 2)
                     End Select
+                    If fuyou > 7 Then
+                        csvgensen = csvgensen - ((fuyou - 7) * 1610)
+                    End If
             End Select
         End If
         ' Only amounts no formula above settled reach the file. For genshu 1 or 2 that means
