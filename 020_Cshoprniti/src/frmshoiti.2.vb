@@ -547,8 +547,10 @@ Public Class Frmshoiti
         ' Each print starts from fresh default printer settings.
         PrintDialog1.PrinterSettings = New Printing.PrinterSettings
         If PrintDialog1.ShowDialog() = DialogResult.OK Then
+            CsmDocument1.PrinterSettings = PrintDialog1.PrinterSettings
             ' Landscape is set after the dialog and before Print, so every page prints landscape.
             CsmDocument1.DefaultPageSettings.Landscape = True
+            shainbangou = shano1
             CsmDocument1.Print()
         End If
         Button2.Focus()
