@@ -471,7 +471,7 @@ Public Class frmshoiti
             ' The grid is drawn first so the data is printed over it.
             hyoujiwaku(row, left, top, sfont, sdrawformat, spen, sbrush, g)
 
-            Do Until shainbangou = namaemax + 1
+            Do Until shainbangou = namaemax + 1 Or shainbangou = shano2 * 7 + 1
 
 
                 sentakushano = namae(shainbangou).shano
@@ -693,6 +693,8 @@ Public Class frmshoiti
             ' Landscape is set before every print because the seven-column layout needs the wide
             ' page.
             CsmDocument1.DefaultPageSettings.Landscape = True
+            shainbangou = (shano1 - 1) * 7 + 1
+            shano2 = Val(suutinyu2.Value)
             CsmDocument1.Print()
         End If
         Button2.Focus()
