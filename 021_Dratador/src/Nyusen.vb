@@ -313,6 +313,16 @@ Module Nyusen
                 Case 29
             End Select
         Catch ex As IO.IOException
+            ' Only what this case opened is closed: callers such as namaefile hold 1 open across
+            ' the cases that use fileno.
+            FileClose(fileno)
+            Select Case a
+                Case 6 : FileClose(3)
+                Case 7 : FileClose(4)
+                Case 13 : FileClose(1, 2)
+                Case 0, 9, 91, 18, 19, 31 To 35
+                Case Else : FileClose(1)
+            End Select
         End Try
 
     End Sub
