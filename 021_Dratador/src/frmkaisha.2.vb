@@ -170,6 +170,11 @@ Public Class Frmkaisha
         Else
             mstrout = mstr
         End If
+        If mstrout = "" Then
+            MsgBox("会社名を入力してください")
+            Me.Textmoji1.Focus()
+            Exit Sub
+        End If
         Fname = Fname & "\" & mstrout
 
         If Not System.IO.Directory.Exists(Fname) Then
@@ -219,6 +224,7 @@ Public Class Frmkaisha
         If UBound(myProcess) > 0 Then
             Me.Close()
             Me.Dispose()
+            Exit Sub
         End If
         Dim myDisplaySize As System.Drawing.Size
         myDisplaySize = Me.ClientSize
