@@ -175,9 +175,10 @@ Public Class Frmkaiteisei
 
         ' Leaving the employment insurance field with any value other than 1 forces the rate to 0
         ' and skips the rate field. Textex3 never gets focus here, so its LostFocus does not run
-        ' and Label18 is not refreshed.
+        ' and Label18 is cleared here instead.
         If Val(Textex2.Value) <> 1 And Temp.Name = "Textex2" Then
             Textex3.Text = "0"
+            Label18.Text = ""
             Textex4.Focus()
         End If
 
@@ -207,6 +208,7 @@ Public Class Frmkaiteisei
             '二重起動をチェックし、すでに起動していると判断された場合
             Me.Close()
             Me.Dispose()
+            Exit Sub
         End If
 
         '------------------------------------------------------------------
