@@ -179,6 +179,7 @@ Public Class frmkaiteisei
         ' skips past it to the social insurance field. This runs only after leaving Textex2.
         If Val(Textex2.Value) <> 1 And moto.Name = "Textex2" Then
             Textex3.Text = "0"
+            Label18.Text = ("")
             Textex4.Focus()
         End If
     End Sub
