@@ -605,7 +605,7 @@ Public Class frmgensenbo
 
             Dim infilename As String
 
-            ' Any failure here is ignored, and this method then leaves nentyoudata as it was.
+            ' On any failure here the file is closed and the year-end area prints only the frame.
             Try
 
                 ' Year-end data is read from a random-access file under Fname, with records
@@ -617,7 +617,8 @@ Public Class frmgensenbo
                 FileGet(9, nentyoudata, kojindata.shano)
                 FileClose(9)
             Catch ex As Exception
-
+                FileClose(9)
+                nentyoudata.nentyouku = 0
             End Try
 
             ' Everything from here through the previous-job section prints only when nentyouku is
