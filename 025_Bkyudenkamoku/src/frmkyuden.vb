@@ -130,8 +130,8 @@ Public Class frmkyuden
             Case Keys.Left, Keys.Right
                 Select Case e.KeyCode
                     Case Keys.Right
-                        ' The paging rule is the same as in the row handler. This path has no
-                        ' blanking for slots past 197.
+                        ' The paging rule is the same as in the row handler. Slots past 197 are
+                        ' blanked below.
                         If kamokuno + 15 < 197 Then
                             kamokuno = kamokuno + 15
                         Else
@@ -149,7 +149,11 @@ Public Class frmkyuden
                     ' Each label reads as code, a colon, then the first four characters of the
                     ' name. Str(318) gives " 318", and Trim removes the leading space before the
                     ' colon is added.
-                    kamokumei = Trim(Str(kamoku(kamokuno + s).kamokucode)) & ":" & Mid(kamoku(kamokuno + s).kamokumei, 1, 4)
+                    If kamokuno + s > 197 Then
+                        kamokumei = Space(12)
+                    Else
+                        kamokumei = Trim(Str(kamoku(kamokuno + s).kamokucode)) & ":" & Mid(kamoku(kamokuno + s).kamokumei, 1, 4)
+                    End If
                     lblkamoku(s, kamokumei)
                 Next
         End Select
@@ -225,6 +229,11 @@ Public Class frmkyuden
         pickamoku.Visible = True
         Dim kamokumei As String = ""
         For s As Integer = 1 To 15
+            If kamokuno + s > 197 Then
+                kamokumei = Space(12)
+                lblkamoku(s, kamokumei)
+                Continue For
+            End If
             kamokumei = Trim(Str(kamoku(kamokuno + s).kamokucode)) & ":" & Mid(kamoku(kamokuno + s).kamokumei, 1, 4)
             lblkamoku(s, kamokumei)
         Next
