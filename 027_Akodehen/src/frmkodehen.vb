@@ -26,9 +26,14 @@ Public Class frmkodehen
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        On Error Resume Next
+        On Error GoTo ErrHandler
         datateigi.shano1 = Val(suutinyu0.Value)
         datateigi.shano2 = Val(suutinyu1.Value)
+        ' A number outside the loaded list would swap with an empty or stale slot of namae.
+        If datateigi.shano1 < 1 Or datateigi.shano1 > datateigi.namaemax Or datateigi.shano2 < 1 Or datateigi.shano2 > datateigi.namaemax Then
+            Beep()
+            Exit Sub
+        End If
         Dim FN As String
         FN = datateigi.Fname + "\kojinkiso.kyu"
         Dim kojinF As Integer
@@ -55,6 +60,10 @@ Public Class frmkodehen
         namaefile.namaenyusen(1)
         Call namaehyouji(1)
         Me.Button2.Focus()
+        Exit Sub
+ErrHandler:
+        If kojinF <> 0 Then FileClose(kojinF)
+        MsgBox(Err.Description)
 
     End Sub
     Private Sub namaehyouji(ByVal hajime As Integer)
