@@ -598,7 +598,7 @@ Partial Class Frmshahoritu
         Me.Textex22.TabIndex = 21
         Me.Textex22.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.Textex22.Value = "0"
-        Me.Textex22.Zeroketa = 5
+        Me.Textex22.Zeroketa = 4
         '
         'Textex23
         '
