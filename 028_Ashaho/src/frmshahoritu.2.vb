@@ -102,7 +102,7 @@ Public Class Frmshahoritu
         For Each x As Control In Me.FlowLayoutPanel1.Controls
             If TypeOf x Is TextBox Then
                 cnt = cnt + 1
-                shahoren(cnt) = x.Text
+                shahoren(cnt) = Val(x.Text)
             End If
         Next x
         cnt = 1
@@ -143,13 +143,17 @@ Public Class Frmshahoritu
 
         Try
             web.DownloadFile(sfile, "c:\Veldario\7kyuyo\shahoritu.csv")
-            MessageBox.Show("料率一括変更します。よろしいですか？")
+            If MessageBox.Show("料率一括変更します。よろしいですか？", Me.Text, MessageBoxButtons.YesNo) <> DialogResult.Yes Then
+                Exit Sub
+            End If
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            Exit Sub
         End Try
 
         sfile = "c:\Veldario\7kyuyo\shahoritu.csv"
         FileOpen(5, sfile, OpenMode.Input)
+        Try
         Input(5, kaiyuu)
         Input(5, kenpohentuki)
         Input(5, koyouhentuki)
@@ -164,7 +168,12 @@ Public Class Frmshahoritu
         Input(5, ato_kouseiritu)
         Input(5, ato_koyourituA)
         Input(5, ato_koyourituB)
-        FileClose(5)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+            Exit Sub
+        Finally
+            FileClose(5)
+        End Try
 
 
         DATATEIGI.Datashoki(8)
