@@ -599,7 +599,7 @@ Partial Class frmshahoritu
         Me.Textex22.TabIndex = 21
         Me.Textex22.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.Textex22.Value = "0"
-        Me.Textex22.zeroketa = 5
+        Me.Textex22.zeroketa = 4
         '
         'Textex23
         '
