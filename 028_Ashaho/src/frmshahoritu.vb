@@ -112,7 +112,7 @@ Public Class frmshahoritu
         For Each ctl As Control In FlowLayoutPanel1.Controls
             If TypeOf ctl Is TextBox Then
                 index = index + 1
-                shahoren(index) = ctl.Text
+                shahoren(index) = Val(ctl.Text)
             End If
         Next
         Dim i As Integer
@@ -157,9 +157,12 @@ Public Class frmshahoritu
 
         Try
             wc.DownloadFile(strURL, "c:\Veldario\6kyuyo\6shahoritu.csv")
-            MessageBox.Show("料率一括変更します。よろしいですか？")
+            If MessageBox.Show("料率一括変更します。よろしいですか？", Me.Text, MessageBoxButtons.YesNo) <> DialogResult.Yes Then Exit Sub
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            Exit Sub
+        Finally
+            wc.Dispose()
         End Try
 
         strURL = "c:\Veldario\6kyuyo\6shahoritu.csv"

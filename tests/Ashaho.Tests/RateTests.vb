@@ -56,7 +56,7 @@ Public Class RateTests
         Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://localhost:" & RatesServer.RatesServer.DefaultPort)
         Try
             Dim f = Open()
-            Answer(DialogResult.OK)
+            Answer(DialogResult.Yes)
             Click(f, "Button4")
             Assert.True(f.IsDisposed)
         Finally
