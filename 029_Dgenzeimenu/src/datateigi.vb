@@ -686,6 +686,7 @@ Public Module datateigi
                 kaidata.maxsha = 0
                 kaidata.nen = Space(2)
                 kaidata.kcode = 0
+                kaidata.mynumber = 0
                 kaidata.shogo = Space(34)
                 kaidata.yuu1 = Space(3)
                 kaidata.yuu2 = Space(4)
@@ -906,6 +907,7 @@ Public Module datateigi
                 shouyo.gensen = 0            '源泉徴収計額
                 shouyo.koujo1 = 0            '控除額１
                 shouyo.koujo2 = 0            '控除額２
+                shouyo.koujo3 = 0            '控除額３
                 shouyo.koujokei = 0          '控除額3つの計
                 shouyo.shikyukingaku = 0
                 shouyo.genkinshikyugaku = 0
@@ -1198,7 +1200,7 @@ Public Module datateigi
 
                         ' File number 1 is fixed here rather than taken from FreeFile, so it must
                         ' not be open elsewhere when this runs. If a read fails after FileOpen,
-                        ' FileClose is skipped and number 1 stays open.
+                        ' number 1 is closed in the Catch.
                         FileOpen(1, filename, OpenMode.Input)
                         Input(1, menusentaku.passkakunin)
                         Input(1, menusentaku.kyupass)
@@ -1224,6 +1226,7 @@ Public Module datateigi
 
             End Select
         Catch ex As IOException
+            FileClose(1)
         End Try
     End Sub
     ''' <summary>
@@ -1293,7 +1296,7 @@ Public Module datateigi
                     FileClose(filehdl)
             End Select
         Catch ex As Exception
-
+            FileClose(filehdl)
         End Try
     End Sub
 End Module
