@@ -565,7 +565,7 @@ Public Class Frmkohokenprn
     End Sub
 
     ''' <summary>
-    ''' Shows the ten slots. The mark comes from kubun, not from prnflag.
+    ''' Shows the ten slots. Empty slots come from kubun, and the mark comes from prnflag.
     ''' </summary>
     Private Sub Kubunhyou()
         Dim shamei As String
@@ -583,12 +583,12 @@ Public Class Frmkohokenprn
         For i = 0 To 9
 
 
-            If kurikubun(i).kubun = 1 Then
+            If (kurikubun(i).kubun = 1 Or kurikubun(i).kubun = 0) And kurikubun(i).prnflag = 0 Then
                 kubunma = "×"
                 shano = Str(kurikubun(i).shano)
                 shamei = kurikubun(i).shanamae
 
-            ElseIf kurikubun(i).kubun = 0 Then
+            ElseIf kurikubun(i).kubun = 1 Or kurikubun(i).kubun = 0 Then
                 kubunma = "○"
                 shano = Str(kurikubun(i).shano)
                 shamei = kurikubun(i).shanamae
@@ -599,10 +599,10 @@ Public Class Frmkohokenprn
                 shano = ""
             End If
             If kurikubun(i).kubun = 1 Or kurikubun(i).kubun = 0 Then
+                nyubi = ""
                 Select Case kurikubun(i).shanyugen
-                    ' Only shanyugen 4 sets nyubi. For 1 to 3, nyubi is not assigned and keeps the
-                    ' text of the previous row. A date is shown only when its day part is 1 or
-                    ' more.
+                    ' Only shanyugen 4 sets nyubi. For 1 to 3, nyubi stays empty. A date is shown
+                    ' only when its day part is 1 or more.
                     Case 4
                         If Val(Trim(Mid(kurikubun(i).shanyusha, 5, 2))) >= 1 Then
                             nyubi = "平成" & Mid(kurikubun(i).shanyusha, 1, 2) & "年" & Mid(kurikubun(i).shanyusha, 3, 2) & "月" & Mid(kurikubun(i).shanyusha, 5, 2) & "日"
@@ -749,6 +749,7 @@ Public Class Frmkohokenprn
         ' Monthly change: notice month N comes from the month box, and pay months are N-3 to N-1.
         ' Months at 0 or below mean the previous year, so N = 2 gives -1, 0 and 1.
         If CheckBox2.Checked = True Then
+            hyoukeisantuki = CInt(Val(dentukinyu.Value))
             dummytuki = hyoukeisantuki
             shikyuhi = kaidata.nen & Format(dummytuki, "00") & "01"
             santeituki(0) = dummytuki
@@ -811,10 +812,10 @@ Public Class Frmkohokenprn
             hyoukeisantuki = CInt(Val(dentukinyu.Value))
         End If
 
-        ' prnmax counts every record with prnflag 1, including those with shashahoku 2 that the
-        ' loop below does not print.
+        ' prnmax counts every record after sentakushano with prnflag 1, including those with
+        ' shashahoku 2 that the loop below does not print.
         prnmax = 0
-        For i = 1 To kaidata.maxsha
+        For i = sentakushano + 1 To kaidata.maxsha
             Call Kubunnyusen(2, i)
             If dummykurikubun.prnflag = 1 Then
 
@@ -851,9 +852,10 @@ Public Class Frmkohokenprn
         If sentakushano = kaidata.maxsha Or prnmax = suzi Then
             'ページ印刷の終了を通知
             e.HasMorePages = False
-            ' Resetting sentakushano lets a second rendering, such as printing from the preview
-            ' window, start again from record 1.
+            ' Resetting sentakushano and tyousei lets a second rendering, such as printing from the
+            ' preview window, start again from record 1 with the heading.
             sentakushano = 0
+            tyousei = 60
 
         ElseIf suzi = 6 Then
             ' The next page starts a fresh row count and, with tyousei at 0, draws no heading.
@@ -1421,6 +1423,7 @@ Public Class Frmkohokenprn
         Dim namae As String
         Dim suuji As Integer
         suuji = Val(Trim(CType(sender, Button).Name.Replace("kubun", "")))
+        If kurikubun(suuji).datano < 1 Then Exit Sub
         namae = ""
         ' Toggles prnflag only. kubun, and the mark that Kubunhyou draws from it later, stay as
         ' they were.
@@ -1537,6 +1540,7 @@ Public Class Frmkohokenprn
             End If
 
             If CheckBox2.Checked = True Then
+                hyoukeisantuki = CInt(Val(dentukinyu.Value))
                 dummytuki = hyoukeisantuki
                 santeituki(0) = dummytuki
                 santeituki(1) = dummytuki - 3
