@@ -117,7 +117,7 @@ Public Class Frmkohyoujun
 
     Private Sub Textex1_KeyDown(sender As Object, e As KeyEventArgs) Handles Textex1.KeyDown
     End Sub
-    Private Sub Textex1_LostFocus(sender As Object, e As EventArgs) Handles Textex1.LostFocus, Textex2.LostFocus, Textex3.LostFocus, Textex4.LostFocus, Textex5.LostFocus, Textex6.LostFocus, Textex7.TextChanged, Textex8.LostFocus, Textex9.TextChanged, Textex10.LostFocus, Textex11.LostFocus, Textex12.LostFocus, Textex13.LostFocus, Textex14.LostFocus, Textex15.LostFocus, Textex16.LostFocus, Textex17.LostFocus, Textex18.LostFocus, Textex19.LostFocus, Textex20.LostFocus, Textex21.LostFocus, Textex22.LostFocus, Textex23.LostFocus, Textex24.LostFocus, Textex25.LostFocus, Textex26.LostFocus
+    Private Sub Textex1_LostFocus(sender As Object, e As EventArgs) Handles Textex1.LostFocus, Textex2.LostFocus, Textex3.LostFocus, Textex4.LostFocus, Textex5.LostFocus, Textex6.LostFocus, Textex7.LostFocus, Textex8.LostFocus, Textex9.LostFocus, Textex10.LostFocus, Textex11.LostFocus, Textex12.LostFocus, Textex13.LostFocus, Textex14.LostFocus, Textex15.LostFocus, Textex16.LostFocus, Textex17.LostFocus, Textex18.LostFocus, Textex19.LostFocus, Textex20.LostFocus, Textex21.LostFocus, Textex22.LostFocus, Textex23.LostFocus, Textex24.LostFocus, Textex25.LostFocus, Textex26.LostFocus
         Dim tekitex, tekikanoji As String
         Dim i, r As Integer
         ' The number in the control name is used as its position among the Textex controls in the
