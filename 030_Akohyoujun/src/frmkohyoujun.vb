@@ -100,7 +100,7 @@ Public Class frmkohyoujun
     Private Sub Textex1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Textex1.KeyDown
 
     End Sub
-    Private Sub Textex1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Textex1.LostFocus, Textex2.LostFocus, Textex26.LostFocus, Textex25.LostFocus, Textex24.LostFocus, Textex23.LostFocus, Textex22.LostFocus, Textex21.LostFocus, Textex20.LostFocus, Textex19.LostFocus, Textex18.LostFocus, Textex17.LostFocus, Textex16.LostFocus, Textex15.LostFocus, Textex14.LostFocus, Textex13.LostFocus, Textex12.LostFocus, Textex11.LostFocus, Textex10.LostFocus, Textex9.TextChanged, Textex8.LostFocus, Textex7.TextChanged, Textex6.LostFocus, Textex5.LostFocus, Textex4.LostFocus, Textex3.LostFocus
+    Private Sub Textex1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Textex1.LostFocus, Textex2.LostFocus, Textex26.LostFocus, Textex25.LostFocus, Textex24.LostFocus, Textex23.LostFocus, Textex22.LostFocus, Textex21.LostFocus, Textex20.LostFocus, Textex19.LostFocus, Textex18.LostFocus, Textex17.LostFocus, Textex16.LostFocus, Textex15.LostFocus, Textex14.LostFocus, Textex13.LostFocus, Textex12.LostFocus, Textex11.LostFocus, Textex10.LostFocus, Textex9.LostFocus, Textex8.LostFocus, Textex7.LostFocus, Textex6.LostFocus, Textex5.LostFocus, Textex4.LostFocus, Textex3.LostFocus
         'LostFocusイベントハンドラ
         'イベントを発生させたコントロールを取得
         Dim tb As TextBox = CType(sender, TextBox)
