@@ -304,7 +304,7 @@ Public Class Frmhoutei1
                 Call Houteigenbonyusen(1)
                 Textmoji4.Text = houteikaisha.kanashogo
                 Textmoji6.Text = houteikaisha.kanadaihyou
-                Textex5.Text = kaidata.mynumber
+                Textex5.Text = houteikaisha.houjinbangou
                 Textmoji7.Text = houteikaisha.daihyou
                 Textmoji2.Text = houteikaisha.gyousyu
                 ' Setting SelectedIndex throws ArgumentOutOfRangeException if the stored value is
@@ -461,6 +461,7 @@ Public Class Frmhoutei1
         sdrawformat.Dispose()
         pens.Dispose()
         brush.Dispose()
+        haikei.Dispose()
         drawFont.Dispose()
         ' e.Graphics belongs to the print controller: under Mono, disposing it here crashes the next print.
     End Sub
