@@ -302,6 +302,7 @@ Public Class RemunerationForm
                     houdata(n).kingaku = 0
                     houdata(n).gensen = 0
                 Next
+                Houdataokikae(1)            '配列の内容を画面に表示
                 FileClose(8)
             Case 13
                 ' The half-year is collapsed into one total row in slot 0. Its payee is the one
