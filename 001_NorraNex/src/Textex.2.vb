@@ -195,7 +195,7 @@ Public Class Textex
             End Try
         End If
 
-        If Me.Shosu = True Then
+        If Me.Shosu = True And strstr <> "" Then
             Try
                 ' Shoketa 1 or 2 selects that many decimals, and any other value gives 3. For
                 ' example, "3.14159" with Shoketa 2 becomes "3.14".
