@@ -314,13 +314,17 @@ Public Class FrmNum
 
 
 
+    Private yomikomizumi As Boolean
+
     ''' <summary>
-    ''' Runs each time datanumber1 gains focus. Its TabIndex is 0, so it runs as the form opens, and
-    ''' every return to the box rereads the record and refills all rows from the files.
+    ''' Runs the first time datanumber1 gains focus. Its TabIndex is 0, so it runs as the form opens;
+    ''' a return to the box keeps the rows as edited.
     ''' </summary>
     Private Sub Datanumber1_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles datanumber1.GotFocus
 
         Dim i, ente1 As Integer
+        If yomikomizumi Then Exit Sub
+        yomikomizumi = True
         ' One file number serves every open below. This only works because each FileOpen is closed
         ' before the next one.
         i = FreeFile()
