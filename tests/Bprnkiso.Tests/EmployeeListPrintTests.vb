@@ -41,4 +41,21 @@ Public Class EmployeeListPrintTests
         Click(f, "Button2")
         Assert.True(f.IsDisposed)
     End Sub
+
+    <Fact>
+    Public Sub PrintsOnePageWhenTheCompanyHasNoEmployees()
+        NewWorkFolder()
+        RegisterCompany()
+        Dim f As New Bprnkiso.frmkoprn()
+        f.Show()
+        Application.DoEvents()
+        ' PrintedSince allows a second for the file times, so the other test's list must be older than that.
+        Threading.Thread.Sleep(1100)
+        Dim since As DateTime = DateTime.Now
+        Answer(DialogResult.OK)
+        Click(f, "Button1")
+        Dim text As String = PrintedWith(since, "給料基礎データの一覧表")
+        Assert.Equal(1, text.Split(ChrW(12)).Count(Function(pg) pg.Trim().Length > 0))
+        f.Dispose()
+    End Sub
 End Class
