@@ -131,4 +131,19 @@ Public Class PaymentSlipTests
         Assert.Equal(100000D, Anouhusho.WithholdingPrintData.houdata(0).kingaku)
         Assert.Equal("山田税理士事務所", Anouhusho.WithholdingPrintData.houdata(0).siharaisaki.Trim())
     End Sub
+
+    <Fact>
+    Public Sub FeesFileWithoutTheMonthClearsTheRows()
+        Dim f = OpenJune()
+        Fill(f, "PayDate0", "70615")
+        Fill(f, "husiharaisaki0", "山田税理士事務所")
+        Fill(f, "hukin0", "100000")
+        FileOpen(9, "c:\csvhou\7houdata.txt", OpenMode.Output)
+        WriteLine(9, "テスト商事", "070710", "七月の事務所", "50000", "5105", "1", "1")
+        FileClose(9)
+        Click(f, "Button3")
+        Assert.Equal("", Ctl(f, "husiharaisaki0").Text.Trim())
+        Assert.Equal(0, Num(f, "hukin0"))
+        f.Dispose()
+    End Sub
 End Class
