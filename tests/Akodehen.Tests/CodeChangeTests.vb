@@ -56,4 +56,19 @@ Public Class CodeChangeTests
         Assert.Equal("1.社員1", Trim(Ctl(f, "lblnamae1").Text))
         f.Dispose()
     End Sub
+
+    <Fact>
+    Public Sub ANumberPastTheListChangesNoCode()
+        NewWorkFolder()
+        RegisterCompany()
+        Dim a As Integer = AddEmployee("山田太郎", "ﾔﾏﾀﾞﾀﾛｳ")
+        AddEmployee("鈴木花子", "ｽｽﾞｷﾊﾅｺ")
+        Dim ca As Integer = CodeOf(a)
+        Dim f = Open()
+        Fill(f, "suutinyu0", "1")
+        Fill(f, "suutinyu1", "5")
+        Click(f, "Button1")
+        Assert.Equal(ca, CodeOf(a))
+        f.Dispose()
+    End Sub
 End Class
