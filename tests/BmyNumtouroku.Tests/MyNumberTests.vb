@@ -81,4 +81,22 @@ Public Class MyNumberTests
         Assert.Equal("鈴木花子", Trim(dummymynumber1.shanamae2))
         CloseAll()
     End Sub
+
+    <Fact>
+    Public Sub GoingBackToTheFirstNumberKeepsTheRowsTyped()
+        NewWorkFolder()
+        RegisterCompany()
+        AddEmployee("山田太郎", "ヤマダタロウ")
+        Dim n = OpenNumbers(1)
+        Fill(n, "datanumber1", "123456789012")
+        Fill(n, "datanamae2", "山田花子")
+        Ctl(n, "datanumber1").Focus()
+        Application.DoEvents()
+        Click(n, "xcmdbtn1")
+        sentakushano = 1
+        datanyusen(32)
+        Assert.Equal("山田花子", Trim(dummymynumber1.shanamae2))
+        Assert.Equal(123456789012L, dummymynumber1.shamynumber1)
+        CloseAll()
+    End Sub
 End Class
