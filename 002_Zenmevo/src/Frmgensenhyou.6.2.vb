@@ -397,7 +397,7 @@ pagectr:
             End Select
         End If
 
-        If shainbangou = shano2 Then
+        If shainbangou >= shano2 Then
             GoTo pageend
         End If
         shainbangou = shainbangou + 1
