@@ -219,11 +219,11 @@ Partial Public Class frmgensenhyou
                     gaku = nentyoudata.koujokei
                     moji = gaku
                     .hyoujinum(116 + x, 44 + y, moji, kurai, 12, lm, tm, sfont, sdrawformat, , g)
-                    ' A zero deduction total also gets a literal "0" drawn at 87, to the left of
-                    ' the number field.
+                    ' A zero deduction total also gets a literal "0" drawn at 114, in the deduction
+                    ' total field.
                     If moji = 0 Then
                         FileName1 = "0"
-                        .hyoujitext(87 + x, 44 + y, FileName1, kurai, lm, tm, sfont, sdrawformat, 0, g)
+                        .hyoujitext(114 + x, 44 + y, FileName1, kurai, lm, tm, sfont, sdrawformat, 0, g)
                     End If
 
                     gaku = nentyoudata.sasihikinenzei
