@@ -103,37 +103,37 @@ Partial Public Class frmgensenhyou
         Dim atai As Long
         If Len(moji) < 20 And Len(moji) > 1 Then
             prngensen.tekiyougyou = prngensen.tekiyougyou + 1
-            moji = moji & "（" & Trim(Str(prngensen.tekiyougyou)) & ")" & Trim(dummymynumber1.shanamae8)
+            setarinen = setarinen & "（" & Trim(Str(prngensen.tekiyougyou)) & ")" & Trim(dummymynumber1.shanamae8)
             If dummymynumber1.shakubun8 = 1 Then
-                moji = moji & "(非居住者)"
+                setarinen = setarinen & "(非居住者)"
             End If
         End If
         moji = Trim(dummymynumber1.shanamae9)
         If Len(moji) < 20 And Len(moji) > 1 Then
             prngensen.tekiyougyou = prngensen.tekiyougyou + 1
-            moji = moji & "(" & Trim(Str(prngensen.tekiyougyou)) & ")" & Trim(dummymynumber1.shanamae9)
+            setarinen = setarinen & "(" & Trim(Str(prngensen.tekiyougyou)) & ")" & Trim(dummymynumber1.shanamae9)
             If dummymynumber1.shakubun9 = 1 Then
-                moji = moji & "(非居住者)"
+                setarinen = setarinen & "(非居住者)"
             End If
         End If
         moji = Trim(dummymynumber2.shanamae14)
         If Len(moji) < 20 And Len(moji) > 1 Then
             prngensen.tekiyougyou = prngensen.tekiyougyou + 1
-            moji = moji & "(" & Trim(Str(prngensen.tekiyougyou)) & ")" & Trim(dummymynumber2.shanamae14) & "(年少)"
+            setarinen = setarinen & "(" & Trim(Str(prngensen.tekiyougyou)) & ")" & Trim(dummymynumber2.shanamae14) & "(年少)"
             If dummymynumber2.shakubun14 = 1 Then
-                moji = moji & "(非居住者)"
+                setarinen = setarinen & "(非居住者)"
             End If
         End If
         moji = Trim(dummymynumber2.shanamae15)
         If Len(moji) < 20 And Len(moji) > 1 Then
             prngensen.tekiyougyou = prngensen.tekiyougyou + 1
-            moji = moji & "(" & Trim(Str(prngensen.tekiyougyou)) & ")" & Trim(dummymynumber2.shanamae15) & "(年少)"
+            setarinen = setarinen & "(" & Trim(Str(prngensen.tekiyougyou)) & ")" & Trim(dummymynumber2.shanamae15) & "(年少)"
             If dummymynumber2.shakubun15 = 1 Then
-                moji = moji & "(非居住者)"
+                setarinen = setarinen & "(非居住者)"
             End If
         End If
-        ' genzeibikou starts from setarinen, which is "" at this point. It is written as ""
-        ' unless a note is built below.
+        ' genzeibikou starts from setarinen, the numbered list of the names above. A note built
+        ' below replaces it.
         genzeibikou = setarinen
         ' Zero or a negative value leaves houjinbangou as "". The value written is the unpadded
         ' digits with T in front.
@@ -292,9 +292,9 @@ Partial Public Class frmgensenhyou
         shakun7 = ""
         shakubun7 = ""
         shamynumber7 = ""
-        ' This slot is gated on the number rather than the name, so a name without a number
-        ' leaves all four fields "".
-        If dummymynumber1.shamynumber7 >= 1 Then
+        ' Like the other slots, this one is gated on the name. The category and number are
+        ' filled only when the number is 1 or more.
+        If Len(Trim(dummymynumber1.shanamae7)) >= 1 Then
             moji = dummymynumber1.shahuri7
             moji = StrConv(Trim(moji), VbStrConv.Wide, 0)
             shahuri7 = moji
