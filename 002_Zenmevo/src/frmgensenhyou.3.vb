@@ -135,8 +135,8 @@ Partial Public Class frmgensenhyou
         ' genzeibikou starts from setarinen, the numbered list of the names above. A note built
         ' below replaces it.
         genzeibikou = setarinen
-        ' Zero or a negative value leaves houjinbangou as "". The value written is the unpadded
-        ' digits with T in front.
+        ' Zero or a negative value leaves houjinbangou as "". The value written is the digits
+        ' padded to 13 with T in front.
         If kaidata.mynumber >= 1 Then
             suuti = Trim(Str(kaidata.mynumber))
             Select Case Len(suuti)
@@ -146,8 +146,7 @@ Partial Public Class frmgensenhyou
                     suuti = "0" & suuti
             End Select
 
-            moji = Trim(Str(kaidata.mynumber))
-            houjinbangou = "T" & moji
+            houjinbangou = "T" & suuti
         End If
         '支払先
         'NO－1
