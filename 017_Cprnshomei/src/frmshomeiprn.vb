@@ -39,7 +39,11 @@ Public Class frmshomeiprn
         datateigi.drvkakunin()
         datateigi.kaidatanyusen(1)
         datateigi.keisannen = datateigi.kaidata.nen
-        Me.Label7.Text = "令和 " & datateigi.keisannen & " 年"
+        If datateigi.kaidata.nen >= 31 Then
+            Me.Label7.Text = "令和 " & Trim(Str(Val(datateigi.kaidata.nen) - 30)) & " 年"
+        Else
+            Me.Label7.Text = "令和 " & datateigi.keisannen & " 年"
+        End If
         nyusen.datanyusen(16)
 
         hyoumeisyou1.Text = "１．" & datateigi.shomeishou(1)
