@@ -425,7 +425,7 @@ Public Class frmshomeiprn
                 End If
                 ' A page ends after every second employee counted from shano1, or at shano2. For
                 ' example, with shano1 = 3, employees 3 and 4 share page one.
-                If (((datateigi.shainbangou - datateigi.shano1) + 1) Mod 2 = 0) Or (datateigi.shainbangou = datateigi.shano2) Then
+                If (((datateigi.shainbangou - datateigi.shano1) + 1) Mod 2 = 0) Or (datateigi.shainbangou >= datateigi.shano2) Then
                     Exit Do
                 End If
                 datateigi.shainbangou = datateigi.shainbangou + 1
@@ -435,7 +435,7 @@ Public Class frmshomeiprn
             ' After the last employee the position goes back to shano1, so a later print starts
             ' from the start of the range again. Otherwise the next page starts with the following
             ' employee.
-            If datateigi.shainbangou = datateigi.shano2 Then
+            If datateigi.shainbangou >= datateigi.shano2 Then
                 datateigi.shainbangou = datateigi.shano1
                 e.HasMorePages = False
             Else
