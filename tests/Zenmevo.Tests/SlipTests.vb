@@ -93,6 +93,49 @@ Public Class SlipTests
         f.Dispose()
     End Sub
 
+    ''' <summary>An end number typed below the start prints the start employee alone and ends the job.</summary>
+    <Fact>
+    Public Sub EndBelowStartPrintsTheStartEmployeeOnly()
+        NewWorkFolder()
+        RegisterCompany()
+        EnterSalary(6, AddEmployee("徴収一郎", "ﾁｮｳｼｭｳｲﾁﾛｳ"), 300000)
+        EnterSalary(6, AddEmployee("高橋次郎", "ﾀｶﾊｼｼﾞﾛｳ"), 300000)
+        Dim f = Choose("senbtn0")
+        Fill(f, "suutinyu0", "2")
+        Fill(f, "suutinyu1", "1")
+        Ctl(f, "insatukaku1").Focus()
+        Dim doc = DirectCast(f.GetType().GetProperty("CsmDocument1", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), Drawing.Printing.PrintDocument)
+        Dim printed As New List(Of String)
+        AddHandler doc.PrintPage, Sub(s, e)
+                                      printed.Add(Trim(kojindata.shanamae))
+                                      If printed.Count = 3 Then e.HasMorePages = False
+                                  End Sub
+        Answer(DialogResult.OK)
+        Click(f, "insatukaku1")
+        Assert.Equal({"高橋次郎"}, printed)
+        f.Dispose()
+    End Sub
+
+    ''' <summary>Born in 平成 (era code 4 on the employee screen): the slip prints 平成 for the birth date.</summary>
+    <Fact>
+    Public Sub PrintsAHeiseiBirthDateAsHeisei()
+        NewWorkFolder()
+        RegisterCompany()
+        Dim e As Integer = AddEmployee("山田花子", "ﾔﾏﾀﾞﾊﾅｺ")
+        Dim k As Form = OpenEmployee(e)
+        Fill(k, "datanyu5", "4")
+        Fill(k, "datanyu6", "100520")
+        Click(k, "Button1")
+        CloseBkisonyu()
+        EnterSalary(6, e, 300000)
+        Dim f = Choose("senbtn0")
+        Dim since = DateTime.Now
+        Answer(DialogResult.OK)
+        Click(f, "insatukaku1")
+        Assert.Contains("平成", Printed(since, "ﾔﾏﾀﾞﾊﾅｺ"))
+        f.Dispose()
+    End Sub
+
     <Fact>
     Public Sub EndCloses()
         MakeYear()
