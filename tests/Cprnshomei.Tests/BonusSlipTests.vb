@@ -28,4 +28,30 @@ Public Class BonusSlipTests
         Click(f, "Button2")
         Assert.True(f.IsDisposed)
     End Sub
+
+    ''' <summary>An end code typed below the start prints the start employee alone and ends the job.</summary>
+    <Fact>
+    Public Sub EndBelowStartPrintsTheStartEmployeeOnly()
+        NewWorkFolder()
+        RegisterCompany()
+        For Each n As String In {"青木一郎", "井上二郎"}
+            EnterBonus(1, AddEmployee(n, "ｶﾅ"), 600000)
+        Next
+        Dim f As New Cprnshomei.frmshomeiprn()
+        f.Show()
+        Application.DoEvents()
+        Fill(f, "meisentaku", "1")
+        Fill(f, "suutinyu1", "2")
+        Fill(f, "suutinyu2", "1")
+        Dim doc = DirectCast(f.GetType().GetProperty("CsmDocument1", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), Drawing.Printing.PrintDocument)
+        Dim printed As New List(Of String)
+        AddHandler doc.PrintPage, Sub(s, e)
+                                      printed.Add(Trim(kojindata.shanamae))
+                                      If printed.Count = 3 Then e.HasMorePages = False
+                                  End Sub
+        Answer(DialogResult.OK)
+        Click(f, "Button1")
+        Assert.Equal({"井上二郎"}, printed)
+        f.Dispose()
+    End Sub
 End Class
