@@ -45,6 +45,20 @@ Public Class WageLedgerTests
         Assert.True(f.IsDisposed)
     End Sub
 
+    ''' <summary>The pay dates of April and May and the bonus date (令和7年) print with the R era prefix.</summary>
+    <Fact>
+    Public Sub PrintsPayDatesInReiwa()
+        Dim f = OpenLedger()
+        Dim since = DateTime.Now
+        Answer(DialogResult.OK)
+        Click(f, "Button1")
+        Dim page = PrintedWith(since, "社員1").Split(ChrW(12))(0)
+        ' Digits of these dates come out of the PDF text as other letters; the era letter and dots stay.
+        Assert.Equal(3, Text.RegularExpressions.Regex.Matches(page, "R\S\S\.\S+\.\S+").Count)
+        Assert.DoesNotMatch("H\S\S\.\S+\.", page)
+        f.Dispose()
+    End Sub
+
     <Fact>
     Public Sub PreviewShowsTheSamePages()
         Dim f = OpenLedger()
