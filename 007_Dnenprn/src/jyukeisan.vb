@@ -851,7 +851,7 @@ Module jyukeisan
                 End If
 
                 '' その他の扶養親族
-                If nentyoudata.sonotahuyou >= 1 Then
+                If nentyoudata.tahuyou >= 1 Then
                     jyu_nentyoukeisan = jyu_nentyoukeisan + (nentyoudata.sonotahuyou * 330000)
                     jyu_nentyoukeisan = jyu_nentyoukeisan + (nentyoudata.taitushougai * 260000)
                     jyu_nentyoukeisan = jyu_nentyoukeisan + (nentyoudata.tatokushougai * 300000)
