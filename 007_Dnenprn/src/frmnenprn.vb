@@ -1276,7 +1276,7 @@ Public Class frmnenprn
                 .hyoujitext(20, 25 + (row * 10), "前職データの合計", hyoumoji, lm, tm, sfont, sdrawformat, 0, g)
                 .setsuumoji(1, sdrawformat)
                 .hyoujinum(85, 22 + (row * 10), prngenbo.goukeizenshokudata.kazei, hyoumoji, 12, lm, tm, sfont, sdrawformat, 0.0, g)
-                .hyoujinum(110, 26 + (row * 10), prngenbo.goukeizenshokudata.shakei, hyoumoji, 12, lm, tm, sfont, sdrawformat, 0.0, g)
+                .hyoujinum(130, 26 + (row * 10), prngenbo.goukeizenshokudata.shakei, hyoumoji, 12, lm, tm, sfont, sdrawformat, 0.0, g)
                 .hyoujinum(85, 26 + (row * 10), prngenbo.goukeizenshokudata.gensen, hyoumoji, 12, lm, tm, sfont, sdrawformat, 0.0, g)
 
             End If
