@@ -384,7 +384,7 @@ Partial Public Class VoucherPrintForm
                 kasikamoku10.Text = kamokumei
                 kasicode10.Text = kamokucode
                 kasikingaku10.Text = kingakudata
-                CreditMemo0.Text = tekiyoudata
+                CreditMemo10.Text = tekiyoudata
 
         End Select
     End Sub
