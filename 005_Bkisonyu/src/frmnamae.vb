@@ -88,7 +88,11 @@ Public Class frmnamae
         Dim namae As String = ""
         Dim i As Integer
         For i = 1 To 10
-            namae = Str(i) & "." & Trim(datateigi.namae(i).shanamae)
+            If i > namaemax Then
+                namae = ""
+            Else
+                namae = Str(i) & "." & Trim(datateigi.namae(i).shanamae)
+            End If
             Select Case i
                 Case 1
                     Me.lblnamae1.Text = namae
@@ -125,7 +129,11 @@ Public Class frmnamae
         Dim namae As String = ""
         Dim i As Integer
         For i = 1 To 10
-            namae = Str(i) & "." & Trim(datateigi.namae(i).shanamae)
+            If i > namaemax Then
+                namae = ""
+            Else
+                namae = Str(i) & "." & Trim(datateigi.namae(i).shanamae)
+            End If
             Select Case i
                 Case 1
                     Me.lblnamae1.Text = namae
