@@ -170,7 +170,11 @@ Public Class frmshokamoku
                 Dim kamokumei As String
                 kamokumei = ""
                 For bb = 1 To 15
-                    kamokumei = Trim(Str(kamoku(kamokuno + bb).kamokucode)) + ":" + Mid(kamoku(kamokuno + bb).kamokumei, 1, 4)
+                    If kamokuno + bb > 197 Then
+                        kamokumei = Space(12)
+                    Else
+                        kamokumei = Trim(Str(kamoku(kamokuno + bb).kamokucode)) + ":" + Mid(kamoku(kamokuno + bb).kamokumei, 1, 4)
+                    End If
                     Call lblkamoku(bb, kamokumei)
                 Next
         End Select
@@ -245,7 +249,11 @@ Public Class frmshokamoku
         Dim kamokumei As String
         kamokumei = ""
         For bb = 1 To 15
-            kamokumei = Trim(Str(kamoku(kamokuno + bb).kamokucode)) + ":" + Mid(kamoku(kamokuno + bb).kamokumei, 1, 4)
+            If kamokuno + bb > 197 Then
+                kamokumei = Space(12)
+            Else
+                kamokumei = Trim(Str(kamoku(kamokuno + bb).kamokucode)) + ":" + Mid(kamoku(kamokuno + bb).kamokumei, 1, 4)
+            End If
             Call lblkamoku(bb, kamokumei)
         Next
     End Sub
