@@ -185,7 +185,11 @@ Public Class Frmshokamoku
                 End Select
                 Dim igamoku As String = ""
                 For i = 1 To 15
-                    igamoku = Trim(Str(kamoku(kamokuno + i).kamokucode)) & ":" & Mid(kamoku(kamokuno + i).kamokumei, 1, 4)
+                    If i + kamokuno > 197 Then
+                        igamoku = Space(12)
+                    Else
+                        igamoku = Trim(Str(kamoku(kamokuno + i).kamokucode)) & ":" & Mid(kamoku(kamokuno + i).kamokumei, 1, 4)
+                    End If
                     Lblkamoku(i, igamoku)
                 Next
         End Select
@@ -264,7 +268,11 @@ Public Class Frmshokamoku
         Dim i As Integer
         Dim igamoku As String = ""
         For i = 1 To 15
-            igamoku = Trim(Str(kamoku(kamokuno + i).kamokucode)) & ":" & Mid(kamoku(kamokuno + i).kamokumei, 1, 4)
+            If i + kamokuno > 197 Then
+                igamoku = Space(12)
+            Else
+                igamoku = Trim(Str(kamoku(kamokuno + i).kamokucode)) & ":" & Mid(kamoku(kamokuno + i).kamokumei, 1, 4)
+            End If
             Lblkamoku(i, igamoku)
         Next
     End Sub
