@@ -149,4 +149,41 @@ Public Class EmployeeEntryTests
         Assert.Equal("", zenshokudata.shogo.Trim(" "c, ChrW(0)))
         Assert.Equal(0D, zenshokudata.kazei)
     End Sub
+
+    <Fact>
+    Public Sub TheAccountListPagesToItsLastPageInTheRenameBox()
+        NewWorkFolder()
+        RegisterCompany()
+        AddEmployee("山田太郎", "ヤマダタロウ")
+        Dim k = OpenEmployee(1)
+        Click(k, "Button3")
+        Dim m = Application.OpenForms("frmkamoku")
+        PressKey(m, "datanyu1", Keys.F1)
+        For i As Integer = 1 To 3
+            PressKey(m, "kamocodenyu", Keys.PageUp)
+        Next
+        Assert.StartsWith(CStr(kamoku(190).kamokucode) & ":", Ctl(m, "lblkamoku1").Text)
+        Assert.Equal("", Ctl(m, "lblkamoku15").Text)
+        CloseBkisonyu()
+    End Sub
+
+    <Fact>
+    Public Sub PreviousEmployerTypingIsKeptWhenTheNameBoxIsEnteredAgain()
+        NewWorkFolder()
+        RegisterCompany()
+        AddEmployee("山田太郎", "ヤマダタロウ")
+        Dim k = OpenEmployee(1)
+        Click(k, "Button4")
+        Dim z = Application.OpenForms("frmzenshoku")
+        Fill(z, "zenkainyu", "前職商事")
+        Fill(z, "zendatanyu1", "2000000")
+        Ctl(z, "zenkainyu").Focus()
+        Application.DoEvents()
+        Click(z, "zenbtn1")
+        CloseBkisonyu()
+        sentakushano = 1
+        namaefile.namaenyusen(22)
+        Assert.Equal("前職商事", Trim(zenshokudata.shogo))
+        Assert.Equal(2000000D, zenshokudata.kazei)
+    End Sub
 End Class
