@@ -42,4 +42,31 @@ Public Class BonusAccountTests
         datanyusen(2)
         Assert.Equal("賞与引当金", kamoku(7).kamokumei.Trim())
     End Sub
+
+    <Fact>
+    Public Sub EnterMovesFromTheFirstItemToTheSecond()
+        NewWorkFolder()
+        RegisterCompany()
+        Dim f = Open()
+        Ctl(f, "Textex1").Focus()
+        Application.DoEvents()
+        PressKey(f, "Textex1", Keys.Enter)
+        Assert.True(Ctl(f, "Textex2").Focused)
+        f.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub TheRenameBoxPagesTheAccountListToItsLastPage()
+        NewWorkFolder()
+        RegisterCompany()
+        Dim f = Open()
+        Ctl(f, "Textex1").Focus()
+        PressKey(f, "Textex1", Keys.F1)
+        For i As Integer = 1 To 13
+            PressKey(f, "kamocodenyu", Keys.Right)
+        Next
+        Assert.StartsWith(CStr(kamoku(196).kamokucode) & ":", Ctl(f, "lblkamoku1").Text)
+        Assert.Equal("", Ctl(f, "lblkamoku15").Text.Trim())
+        f.Dispose()
+    End Sub
 End Class
