@@ -105,4 +105,28 @@ Public Class YearEndPrintTests
             f.Dispose()
         End Try
     End Sub
+
+    <Fact>
+    Public Sub ResidentTaxWithAnUnusedHousingCreditAndOfAnUnlistedArea()
+        Dim f As Form = Open()
+        Try
+            ' 山田太郎 lives in a listed area (〒100) and has a housing loan credit beyond his income tax, 佐藤花子 in no listed area.
+            Dim k As Form = OpenEmployee(1)
+            Fill(k, "datanyu8", "100-0001")
+            Click(k, "Button1")
+            CloseBkisonyu()
+            Dim nen As Form = OpenNentyou(1)
+            Fill(nen, "Textex30", "100000")
+            Ctl(nen, "Textex35").Focus()
+            Ctl(nen, "kakunin1").Focus()
+            Click(nen, "kakunin1")
+            CloseDnentyou()
+            Dim pages() As String = Print(f, "insatukakunin3", "住民税計算書")
+            ' His ward tax: 0 - 1,500 + 3,500, no credit on a taxable income of 0; her sheet has none of his 均等割 3,500.
+            Assert.Matches("合計\s+2,000", pages(0))
+            Assert.Single(Text.RegularExpressions.Regex.Matches(pages(0), "3,500"))
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
 End Class
