@@ -75,6 +75,7 @@ Public Class frmtukinyu
     End Sub
 
     Private Sub xCmdBtn1_Click(sender As Object, e As EventArgs) Handles xCmdBtn1.Click
+        Call datanyu0_LostFocus(datanyu3, EventArgs.Empty)
         Call datanyusen(10)
         dummytuki = keisantuki
         If cdnen = 6 And keisantuki >= 6 Then
@@ -137,8 +138,8 @@ Public Class frmtukinyu
                 If hi > 31 Or hi < 1 Then
                     datanyu3.Text = 31
                 End If
-                ' These values are read only when the day field loses focus, so the year and month
-                ' entered earlier are taken as they stand at that moment.
+                ' These values are read when the day field loses focus or the confirm button is
+                ' clicked, so the year and month are taken as they stand at that moment.
                 keisantuki = Val(datanyu0.Text)
                 If Len(Trim(datanyu1.Text)) = 1 Then
                     strkyu0 = "0" & Trim(datanyu1.Text)
