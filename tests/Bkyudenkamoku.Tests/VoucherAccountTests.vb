@@ -56,4 +56,21 @@ Public Class VoucherAccountTests
         datanyusen(2)
         Assert.Equal("給料手当", Trim(kamoku(146).kamokumei))
     End Sub
+
+    <Fact>
+    Public Sub RightToTheLastPageOfAccountsBlanksTheSlotsPastTheList()
+        NewWorkFolder()
+        Dim f = Open()
+        Ctl(f, "Textex1").Focus()
+        PressKey(f, "Textex1", Keys.F1)
+        For i As Integer = 1 To 13
+            PressKey(f, "kamocodenyu", Keys.Right)
+        Next
+        Assert.Equal(195, kamokuno)
+        Assert.Equal("", Ctl(f, "lblkamoku3").Text.Trim())
+        Ctl(f, "Textex1").Focus()
+        Application.DoEvents()
+        Assert.Equal("", Ctl(f, "lblkamoku15").Text.Trim())
+        f.Dispose()
+    End Sub
 End Class
