@@ -34,4 +34,33 @@ Public Class SalaryListTests
         Click(f, "Button2")
         Assert.True(f.IsDisposed)
     End Sub
+
+    <Fact>
+    Public Sub PrintsUpToTheEndPageEachTime()
+        NewWorkFolder()
+        RegisterCompany()
+        For i As Integer = 1 To 8
+            EnterSalary(4, AddEmployee("社員" & i, "ｼｬｲﾝ"), 300000)
+        Next
+        Dim f As New Bkyuprniti.frmitipr()
+        f.Show()
+        Application.DoEvents()
+        Fill(f, "Textex1", "4")
+        Fill(f, "Textex2", "1")
+        Fill(f, "Textex3", "1")
+        Ctl(f, "Button1").Focus()
+        Application.DoEvents()
+        For n As Integer = 1 To 2
+            ' The PDFs are told apart by their time, to the second.
+            Threading.Thread.Sleep(1100)
+            Dim since = DateTime.Now
+            Answer(DialogResult.OK)
+            Click(f, "Button1")
+            Dim text = PrintedWith(since, "明 細 一 覧")
+            Assert.Equal(1, text.Split(ChrW(12)).Count(Function(pg) pg.Trim().Length > 0))
+            Assert.Contains("社員1", text)
+            Assert.DoesNotContain("社員8", text)
+        Next
+        f.Dispose()
+    End Sub
 End Class
