@@ -66,6 +66,37 @@ Public Class BonusListTests
         Assert.DoesNotContain("社員2", PdfText(pdf))
     End Sub
 
+    <Fact>
+    Public Sub PrintsUpToTheEndPageEachTime()
+        NewWorkFolder()
+        RegisterCompany()
+        For i As Integer = 1 To 8
+            AddEmployee("社員" & i, "ｼｬｲﾝ")
+        Next
+        EnterSalary(5, 8, 300000)
+        For i As Integer = 1 To 8
+            EnterBonus(2, i, 100000)
+        Next
+        Dim f As New Cshoprniti.frmshoiti()
+        f.Show()
+        Application.DoEvents()
+        Fill(f, "meisentaku", "2")
+        Fill(f, "suutinyu1", "1")
+        Fill(f, "suutinyu2", "1")
+        Ctl(f, "Button1").Focus()
+        For n As Integer = 1 To 2
+            ' The PDFs are told apart by their time, to the second.
+            Threading.Thread.Sleep(1100)
+            Dim since = DateTime.Now
+            Answer(DialogResult.OK)
+            Click(f, "Button1")
+            Dim text = PrintedWith(since, "冬期賞与")
+            Assert.Contains("社員1", text)
+            Assert.DoesNotContain("社員8", text)
+        Next
+        f.Dispose()
+    End Sub
+
     ''' <summary>Only bonus numbers 1 to 4 exist: 5 beeps and falls back to 1.</summary>
     <Fact>
     Public Sub NumberFiveFallsBackToOne()
