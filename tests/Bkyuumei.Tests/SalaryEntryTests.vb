@@ -138,6 +138,48 @@ Public Class SalaryEntryTests
     End Sub
 
     <Fact>
+    Public Sub TheMonthTypedLastIsTheMonthEntered()
+        NewWorkFolder()
+        RegisterCompany()
+        AddEmployee("山田太郎", "ヤマダタロウ")
+        Dim start As New Payslip.frmtukinyu()
+        start.Show()
+        Application.DoEvents()
+        Fill(start, "datanyu1", "7")
+        Fill(start, "datanyu2", "5")
+        Fill(start, "datanyu3", "25")
+        Fill(start, "datanyu0", "5")
+        Ctl(start, "xCmdBtn1").Focus()
+        Application.DoEvents()
+        Click(start, "xCmdBtn1")
+        Assert.Contains("5 月分", Ctl(OpenBkyuumeiForm("NameSelectionForm"), "midasi1").Text)
+        CloseBkyuumei()
+    End Sub
+
+    <Fact>
+    Public Sub NonTaxableEditsSurviveGoingBackToTheFirstBox()
+        NewWorkFolder()
+        RegisterCompany()
+        Dim no = AddEmployee("山田太郎", "ヤマダタロウ")
+        EnterSalary(4, no, 300000, Sub(f)
+                                       OnDialogs(Sub(c) CloseDialog(c, "SettingsButton"),
+                                                 Sub(h)
+                                                     Ctl(h, "datanyu0").Focus()
+                                                     Application.DoEvents()
+                                                     Fill(h, "datanyu1", "3000")
+                                                     Ctl(h, "datanyu0").Focus()
+                                                     Application.DoEvents()
+                                                     CloseDialog(h, "NextButton")
+                                                 End Sub,
+                                                 Sub(k) CloseDialog(k, "xCmdkenpo1"))
+                                       PressKey(f, "suutinyu7", Keys.Enter)
+                                   End Sub)
+        ReadSalary(4, no)
+        Assert.Equal(3000D, kyuyo.hikazei2)
+        Assert.Equal(kyuyo.hikazei1 + 3000D, kyuyo.hikazei0)
+    End Sub
+
+    <Fact>
     Public Sub HaiSavesTheMonthAndMarksTheEmployeeDone()
         NewWorkFolder()
         RegisterCompany()
