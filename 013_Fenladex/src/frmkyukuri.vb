@@ -139,6 +139,7 @@ Public Class frmkyukuri
 
             If (kurikubun(lp).kubun = 1) Or (kurikubun(lp).kubun = 0) Then
                 ' The entry date is formatted only when shanyugen is 4.
+                nyuusya = ""
                 Select Case kurikubun(lp).shanyugen
                     Case 1
                     Case 2
@@ -292,9 +293,9 @@ Public Class frmkyukuri
             ' "7kyuyo", not " 7kyuyo".
             strnen = Trim(Str(year))
             strfoldname = HDdrv & "\Ginkyuyo\" & strnen & "kyuyo"
-            ' Every occurrence of the current year's digits in Fname is replaced. For example,
-            ' with nen = 6, each "6" becomes "7".
-            kuriname = Fname.Replace(Trim(kaidata.nen), strnen)
+            ' The current year's folder in Fname is replaced with the next year's. For example,
+            ' with nen = 6, "\6kyuyo\" becomes "\7kyuyo\".
+            kuriname = Fname.Replace("\" & Trim(kaidata.nen) & "kyuyo\", "\" & strnen & "kyuyo\")
             If System.IO.Directory.Exists(strfoldname) = False Then
                 System.IO.Directory.CreateDirectory(strfoldname)
             End If
@@ -321,6 +322,7 @@ Public Class frmkyukuri
             Textex1.Text = Fname
 
         Catch ioex As System.IO.IOException
+            MsgBox(ioex.Message)
         End Try
 
     End Sub
@@ -416,6 +418,7 @@ Public Class frmkyukuri
             Me.Close()
             Me.Dispose()
         Catch ioex As System.IO.IOException
+            MsgBox(ioex.Message)
         End Try
         End
 
@@ -427,6 +430,7 @@ Public Class frmkyukuri
     ''' conversion.
     ''' </summary>
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
+        Try
         For ct = 1 To 12
             FileCopy(Fname & "\tukikyuyo.z" & Trim(Str(ct)), Fname & "\dumtukikyuyo.t" & Trim(Str(ct)))
         Next ct
@@ -506,6 +510,9 @@ Public Class frmkyukuri
         FileClose(3)
         Me.Close()
         Me.Dispose()
+        Finally
+            FileClose(1, 2, 3)
+        End Try
         End
     End Sub
 
