@@ -118,4 +118,22 @@ Public Class CarryOverTests
         Assert.True(f.IsDisposed)
         Assert.False(Directory.Exists(NextYear))
     End Sub
+
+    <Fact>
+    Public Sub ADigitLikeTheYearInTheCompanyNameIsKept()
+        NewWorkFolder()
+        Dim k As New Dratador.frmkaisha()
+        k.Show()
+        Application.DoEvents()
+        Fill(k, "Textex1", "1")
+        Fill(k, "Textmoji1", "株式会社7号商事")
+        Fill(k, "Textex2", "1")
+        Fill(k, "Textex3", "1")
+        Fill(k, "Textex4", "1")
+        Click(k, "Button1")
+        datanyusen(0)
+        Click(Open(), "Button1")
+        Assert.Equal("C:\Ginkyuyo\8kyuyo\7号商事", ReadDatabasho("C:\Ginkyuyo\8kyuyo\databasho.txt"))
+        Assert.True(File.Exists("C:\Ginkyuyo\8kyuyo\7号商事\kyushogo.kyu"))
+    End Sub
 End Class
