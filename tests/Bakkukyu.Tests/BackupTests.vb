@@ -71,4 +71,31 @@ Public Class BackupTests
         datanyusen(6)
         Assert.Equal("基本手当", Trim(kyuyoteate(1)))
     End Sub
+
+    <Fact>
+    Public Sub RestoreGivesEachMonthRecordItsOwnEmployeesPayClass()
+        Dim d = NewWorkFolder()
+        RegisterCompany()
+        AddEmployee("山田太郎", "ﾔﾏﾀﾞﾀﾛｳ")
+        AddEmployee("鈴木花子", "ｽｽﾞｷﾊﾅｺ")
+        Dim k As Form = OpenEmployee(2)
+        Fill(k, "datanyu12", "2")
+        Click(k, "Button1")
+        CloseBkisonyu()
+        Dim f = Open()
+        Choose(f, d)
+        Click(f, "Button6")
+        f.Dispose()
+        NewWorkFolder()
+        f = Open()
+        Choose(f, d & "\kyucsv")
+        Click(f, "Button4")
+        f.Dispose()
+        FileOpen(1, "C:\Ginkyuyo\7kyuyo\テスト商\tukikyuyo.t1", OpenMode.Random, , , Len(kyuyo))
+        FileGet(1, kyuyo, 1)
+        Dim first As Integer = kyuyo.shakyuku
+        FileGet(1, kyuyo, 2)
+        FileClose(1)
+        Assert.Equal({1, 2}, {first, kyuyo.shakyuku})
+    End Sub
 End Class
