@@ -351,7 +351,15 @@ Public Module nyusen
 
         Catch ex As System.IO.IOException
             ' Mono's FileGet throws past the last record (Windows reads an empty record): close the file it left open.
+            ' Only what this case opened: namaefile holds 1 open across the cases that use fn.
             FileClose(fn)
+            Select Case a
+                Case 6 : FileClose(3)
+                Case 7 : FileClose(4)
+                Case 13 : FileClose(1, 2)
+                Case 0, 9, 91, 18, 19, 31 To 35
+                Case Else : FileClose(1)
+            End Select
             GoTo errshori1
         End Try
 errshori1:
