@@ -165,6 +165,11 @@ Public Class frmkaisha
         Else
             foldamei = kaishamei
         End If
+        If foldamei = "" Then
+            MsgBox("会社名を入力してください")
+            Textmoji1.Focus()
+            Exit Sub
+        End If
 
         datateigi.Fname = datateigi.Fname + "\" + foldamei
         ' An existing folder is reused as is, so a same-named company writes into it.
