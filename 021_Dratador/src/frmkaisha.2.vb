@@ -133,6 +133,7 @@ Public Class Frmkaisha
         ' skips straight to the social-insurance field.
         If Val(Me.Textex2.Value) <> 1 And myTextBox.Name = "Textex2" Then
             Me.Textex3.Text = "0"
+            Me.Label18.Text = ""
             Me.Textex4.Focus()
         End If
 

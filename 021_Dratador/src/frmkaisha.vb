@@ -134,6 +134,7 @@ Public Class frmkaisha
         ' straight to the social insurance field.
         If Val(Textex2.Value) <> 1 And PTB.Name = "Textex2" Then
             Textex3.Text = "0"
+            Label18.Text = ""
             Textex4.Focus()
         End If
 
