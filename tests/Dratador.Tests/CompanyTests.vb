@@ -44,6 +44,20 @@ Public Class CompanyTests
     End Sub
 
     <Fact>
+    Public Sub ANameOfOnlyTheLegalFormIsRefused()
+        NewWorkFolder()
+        Dim f As New Dratador.frmkaisha()
+        f.Show()
+        Application.DoEvents()
+        Fill(f, "Textmoji1", "株式会社")
+        Answer(DialogResult.OK)
+        Click(f, "Button1")
+        Assert.False(f.IsDisposed)
+        Assert.False(File.Exists("C:\Ginkyuyo\7kyuyo\databasho.txt"))
+        Click(f, "Button3")
+    End Sub
+
+    <Fact>
     Public Sub CorrectionShowsTheRecordAndWritesTheChanges()
         NewWorkFolder()
         RegisterCompany()
