@@ -2946,7 +2946,7 @@ namespace FhouteiGoukeihyou
 					houteinyusen.houteigenbonyusen(1);
 					this.Textmoji4.Text = houteinyusen.houteikaisha.kanashogo;
 					this.Textmoji6.Text = houteinyusen.houteikaisha.kanadaihyou;
-					this.Textex5.Text = Conversions.ToString(datateigi.kaidata.mynumber);
+					this.Textex5.Text = Conversions.ToString(houteinyusen.houteikaisha.houjinbangou);
 					this.Textmoji7.Text = houteinyusen.houteikaisha.daihyou;
 					this.Textmoji2.Text = houteinyusen.houteikaisha.gyousyu;
 					this.ComboBox1.SelectedIndex = houteinyusen.houteikaisha.teisyutukubun;
@@ -3112,6 +3112,7 @@ namespace FhouteiGoukeihyou
 			this.printsyousai(row, leftmargin, topmargin, font, stringFormat, graphics);
 			e.HasMorePages = false;
 			stringFormat.Dispose();
+			image.Dispose();
 			font.Dispose();
 			graphics.Dispose();
 		}
