@@ -12,6 +12,7 @@ Partial Public Class frmnentyou
         If UBound(p) > 0 Then
             Me.Close()
             Me.Dispose()
+            Exit Sub
         End If
 
         ' The client size before and after maximizing is kept so kakudai can scale the
