@@ -235,7 +235,7 @@ Partial Public Class Frmnentyou
             Case 25
 
                 kaisetu1 = "その他の扶養親族"
-                kaisetu2 = "合計所得金額が３８万円以下の人をいいます。"
+                kaisetu2 = "合計所得金額が４８万円以下の人をいいます。"
                 kaisetu3 = "控除の対象にならない扶養親族を含めてください。"
                 kaisetu4 = "該当する人数を入力してください。"
 
