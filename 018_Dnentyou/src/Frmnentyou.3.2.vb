@@ -311,7 +311,7 @@ Partial Public Class Frmnentyou
         ElseIf goukei <= 9000000 Then
 
             Select Case nentyoudata.haiguu
-                Case 1, 3
+                Case 1, 3, 5
                     kingaku = 380000
 
                 Case 2, 4
@@ -321,7 +321,7 @@ Partial Public Class Frmnentyou
 
         ElseIf goukei >= 9000001 And goukei <= 9500000 Then
             Select Case nentyoudata.haiguu
-                Case 1, 3
+                Case 1, 3, 5
                     kingaku = 260000
 
                 Case 2, 4
@@ -332,7 +332,7 @@ Partial Public Class Frmnentyou
         ElseIf goukei >= 9500001 And goukei <= 10000000 Then
 
             Select Case nentyoudata.haiguu
-                Case 1, 3
+                Case 1, 3, 5
                     kingaku = 130000
 
                 Case 2, 4
@@ -342,7 +342,7 @@ Partial Public Class Frmnentyou
 
         ElseIf goukei >= 10000001 Then
             Select Case nentyoudata.haiguu
-                Case 1, 3
+                Case 1, 3, 5
                     kingaku = 0
 
                 Case 2, 4
@@ -653,7 +653,9 @@ Partial Public Class Frmnentyou
 
                     Case 3
                         kingaku = kingaku + 270000
-                    Case 4, 5
+                    Case 4
+                        kingaku = kingaku + 750000
+                    Case 5
                         kingaku = kingaku + 400000
 
                 End Select
