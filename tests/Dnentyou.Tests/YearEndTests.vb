@@ -184,4 +184,40 @@ Public Class YearEndTests
             CloseDnentyou()
         End Try
     End Sub
+
+    <Fact>
+    Public Sub TheSpouseDeductionFollowsTheTotalIncomeAndCode5()
+        Dim f As Form = OpenNentyou(Employee())
+        Try
+            ' code 5 (general spouse, special disability) is a general spouse: 380,000
+            Fill(f, "Textex13", "5")
+            Fill(f, "Textex12", "0")
+            Assert.Equal(380000D, nentyoudata.haiguugaku)
+            ' wage income 3,000,000 plus other income 6,500,000: a total of 9,500,000 gives 260,000
+            Fill(f, "Textex31", "3000000")
+            Fill(f, "Textex33", "6500000")
+            Fill(f, "Textex13", "1")
+            Fill(f, "Textex12", "0")
+            Assert.Equal(260000D, nentyoudata.haiguugaku)
+        Finally
+            CloseDnentyou()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub NoOtherDependantsAlsoClearsTheirBreakdown()
+        Dim f As Form = OpenNentyou(Employee())
+        Try
+            Dim before As Long = Num(f, "suukin10")
+            Fill(f, "Textex25", "1")
+            Fill(f, "Textex26", "1")
+            Fill(f, "Textex27", "0")
+            Fill(f, "Textex25", "0")
+            Fill(f, "Textex12", "0")
+            Assert.Equal(0, Num(f, "Textex26"))
+            Assert.Equal(before, Num(f, "suukin10"))
+        Finally
+            CloseDnentyou()
+        End Try
+    End Sub
 End Class
