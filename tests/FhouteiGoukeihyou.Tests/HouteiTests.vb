@@ -102,4 +102,18 @@ Public Class HouteiTests
         Assert.Contains("卸売業", text)
         f.Dispose()
     End Sub
+
+    <Fact>
+    Public Sub ReadBringsBackTheSavedCorporateNumber()
+        NewWorkFolder()
+        RegisterCompany()
+        Dim f = Open()
+        Fill(f, "Textex5", "1234567890123")
+        Click(f, "Button3")
+        f.Dispose()
+        f = Open()
+        Click(f, "Button2")
+        Assert.Equal("1234567890123", Ctl(f, "Textex5").Text)
+        f.Dispose()
+    End Sub
 End Class
