@@ -123,7 +123,7 @@ Module gznyusen
                             teigendata.shano = kojindata.shano
                             teigendata.shacode = kojindata.shacode
                             teigendata.shanamae = kojindata.shanamae
-                            teigendata.shahuri = CStr(kojindata.shacode)
+                            teigendata.shahuri = kojindata.shahuri
                             FilePut(sentaku, teigendata, cnt1)
                         Next
                         FileClose(5)
@@ -286,7 +286,7 @@ Module gznyusen
                 teigendata.shano = kojindata.shano
                 teigendata.shacode = kojindata.shacode
                 teigendata.shanamae = kojindata.shanamae
-                teigendata.shahuri = CStr(kojindata.shacode)
+                teigendata.shahuri = kojindata.shahuri
                 FilePut(1, teigendata, kojindata.shano)
                 FileClose(5)
                 '閉じる
