@@ -17,6 +17,7 @@ Public Class frmshokihon
         If intUbound > 0 Then
             Me.Close()
             Me.Dispose()
+            Exit Sub
         End If
 
         'フォーム画面の大きさの変更 
@@ -64,7 +65,7 @@ Public Class frmshokihon
                         End If
                     Next
 
-                    ' Pay months 1 to 3 add slots 1 to 4 paid up to and including the current pay
+                    ' Pay months 1 to 3 add slots 1 to 4 paid before the current pay
                     ' date.
                     If datateigi.shikyutuki <= 3 Then
                         Dim tuki As Integer
@@ -72,7 +73,7 @@ Public Class frmshokihon
                             datateigi.dummytuki = tuki
                             nyusen.datanyusen(19) '読込み
                             If datateigi.shouyo.nyukakunin = 1 _
-                            And Val(Trim(Mid(datateigi.shouyo.shikyuhi, 3, 4))) <= Val(Trim(Mid(datateigi.shikyuhi, 3, 4))) _
+                            And Val(Trim(Mid(datateigi.shouyo.shikyuhi, 3, 4))) < Val(Trim(Mid(datateigi.shikyuhi, 3, 4))) _
                             Then
                                 shoukeisan.shouyoruikei = shoukeisan.shouyoruikei + datateigi.shouyo.sougaku
                             End If
