@@ -99,6 +99,18 @@ Public Class BonusEntryTests
     End Sub
 
     <Fact>
+    Public Sub ReenteringAMarchBonusLeavesItOutOfTheYearTotal()
+        NewWorkFolder()
+        RegisterCompany()
+        Dim e As Integer = AddEmployee("山田太郎", "ﾔﾏﾀﾞﾀﾛｳ")
+        EnterBonus(4, e, 3000000, #3/10/2025#)
+        Dim first As Decimal = Saved(4, e).kenpo
+        ' The same bonus entered again: its own amount must not fill the yearly health cap.
+        EnterBonus(4, e, 3000000, #3/10/2025#)
+        Assert.Equal(first, Saved(4, e).kenpo)
+    End Sub
+
+    <Fact>
     Public Sub WithholdingFollowsTheBonusTable()
         NewWorkFolder()
         ' 甲, previous month's pay after insurance 300,000: 0 dependants 8.168%, 2 dependants 4.084%.
