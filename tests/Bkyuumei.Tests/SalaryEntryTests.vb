@@ -237,4 +237,16 @@ Public Class SalaryEntryTests
         Assert.Equal(8420D, kyuryou.csvgensen(299000, 0, 1))
         Assert.Equal(73390D, kyuryou.csvgensen(740000, 0, 1))
     End Sub
+
+    <Fact>
+    Public Sub PayOverTheTableTakes1610OffPerDependantBeyondSeven()
+        NewWorkFolder()
+        Assert.Equal(kyuryou.csvgensen(800000, 7, 1) - 3220D, kyuryou.csvgensen(800000, 9, 1))
+    End Sub
+
+    <Fact>
+    Public Sub APassOverSeveralMonthsIsTaxFreeUpToTheCapForEachMonth()
+        ' Car commute of 25 to 35 km, 90,000 for three months: 3 x 18,700 free of tax.
+        Assert.Equal(56100D, kyuryou.tuukinkeisan(5, 90000, 3))
+    End Sub
 End Class
