@@ -168,6 +168,7 @@ Public Class frmshahoritu
         strURL = "c:\Veldario\6kyuyo\6shahoritu.csv"
         Dim i As Integer
         FileOpen(5, strURL, OpenMode.Input)
+        Try
         Input(5, kaiyuu)
         Input(5, kenpohentuki)
         Input(5, koyouhentuki)
@@ -183,7 +184,12 @@ Public Class frmshahoritu
         Input(5, ato_koyourituA)
         Input(5, ato_koyourituB)
 
-        FileClose(5)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+            Exit Sub
+        Finally
+            FileClose(5)
+        End Try
         'shahodataの読み込み
         datashoki(8)
         dummyshahodata.kenporitu = mae_kenporitu
