@@ -71,4 +71,24 @@ Public Class RateTests
         Assert.Equal(6.5, shahodata(12).koyourituB)
         Assert.Equal(183.0, shahodata(12).kouseiritu)
     End Sub
+
+    <Fact>
+    Public Sub NoAtTheBulkChangeQuestionKeepsTheRates()
+        NewWorkFolder()
+        RegisterCompany()
+        Dim server = RatesServer.RatesServer.Start()
+        Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://localhost:" & RatesServer.RatesServer.DefaultPort)
+        Try
+            Dim f = Open()
+            Answer(DialogResult.No)
+            Click(f, "Button4")
+            Assert.False(f.IsDisposed)
+            f.Dispose()
+        Finally
+            server.Stop()
+        End Try
+        nyusen.datanyusen(10)
+        Assert.Equal(99.8, shahodata(12).kenporitu)
+        Assert.Equal(16.0, shahodata(12).kaigoritu)
+    End Sub
 End Class
