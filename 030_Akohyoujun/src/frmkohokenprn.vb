@@ -550,6 +550,7 @@ Public Class frmkohokenprn
                 sanshano = ""
             End If
             If kurikubun(i).kubun = 1 Or kurikubun(i).kubun = 0 Then
+                nyusyabi = ""
                 ' Only era code 4 sets the entry date text here.
                 Select Case kurikubun(i).shanyugen
                     Case 1
@@ -667,6 +668,7 @@ Public Class frmkohokenprn
         ' The pay-change filing for month m reads pay from months m-3 to m-1. For example, month 2
         ' reads -1, 0 and 1, which kubunnyusen case 4 maps to 11, 12 and 1.
         If CheckBox2.Checked = True Then
+            hyoukeisantuki = Val(dentukinyu.Value)
             dummytuki = hyoukeisantuki
             shikyuhi = kaidata.nen & Format(dummytuki, "00") & "01"
             santeituki(0) = dummytuki
@@ -744,7 +746,7 @@ Public Class frmkohokenprn
         ' Counts the selected employees so the loop can stop on the page holding the last one.
         ' Each record is reread from kurikubun.dum, so selections made with the kubun buttons are
         ' included.
-        For i = 1 To kaidata.maxsha
+        For i = sentakushano + 1 To kaidata.maxsha
             Call kubunnyusen(2, i)
             If dummykurikubun.prnflag = 1 Then prnmax += 1
         Next
@@ -786,6 +788,7 @@ Public Class frmkohokenprn
             If sentakushano = kaidata.maxsha Or prnmax = row Then
                 e.HasMorePages = False
                 sentakushano = 0
+                tyousei = 60
 
             ElseIf row = 6 Then
                 row = 0
@@ -1219,6 +1222,7 @@ Public Class frmkohokenprn
 
         pp = Trim(btn.Name.Replace("kubun", ""))
         ii = Val(pp)
+        If kurikubun(ii).datano < 1 Then Exit Sub
         kubunmei = ""
 
         If kurikubun(ii).prnflag = 0 Then
@@ -1324,6 +1328,7 @@ Public Class frmkohokenprn
 
             End If
             If CheckBox2.Checked = True Then
+                hyoukeisantuki = Val(dentukinyu.Value)
                 dummytuki = hyoukeisantuki
                 santeituki(0) = dummytuki
                 santeituki(1) = dummytuki - 3
