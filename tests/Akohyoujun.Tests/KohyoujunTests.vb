@@ -133,4 +133,59 @@ Public Class KohyoujunTests
         Assert.DoesNotContain("除外次郎", text)
         Assert.Contains("月より変更します", text)
     End Sub
+
+    <Fact>
+    Public Sub AnEmptySlotsMarkDoesNothing()
+        NewWorkFolder()
+        RegisterCompany()
+        AddEmployee("標準一郎", "ヒョウジュンイチロウ")
+        Dim f = Start()
+        Click(f, "Button2")
+        Dim p = Application.OpenForms("frmkohokenprn")
+        Click(p, "kubun5")
+        Assert.Equal("", Ctl(p, "kubun5").Text)
+        Click(p, "kubun0")
+        Assert.Equal("×", Ctl(p, "kubun0").Text)
+    End Sub
+
+    <Fact>
+    Public Sub GetsugakuHenkoAfterANoticeTakesTheMonthBox()
+        Dim p = PrintScreenAfterPay(5, 350000)
+        Fill(p, "dentukinyu", "8")
+        Ctl(p, "kubun0").Focus()
+        Dim t = DateTime.Now
+        Answer(DialogResult.OK)
+        Click(p, "Button2")
+        Assert.Contains("標準一郎", PrintedWith(t, "標準一郎"))
+        DirectCast(Ctl(p, "CheckBox2"), CheckBox).Checked = True
+        t = DateTime.Now
+        Answer(DialogResult.OK)
+        Click(p, "Button2")
+        Dim text = PrintedWith(t, "「月額変更」資料")
+        Assert.Contains("25 等級", text)
+        Assert.Contains("8 月より変更します", text)
+    End Sub
+
+    <Fact>
+    Public Sub TwelveMarkedBeforeAnUnmarkedOneFillTwoPages()
+        NewWorkFolder()
+        RegisterCompany()
+        For n = 1 To 13
+            AddEmployee("社員" & n, "シャイン")
+        Next
+        Dim f = Start()
+        Click(f, "Button2")
+        Dim p = Application.OpenForms("frmkohokenprn")
+        For n = 1 To 3
+            Click(p, "Button5")
+        Next
+        Click(p, "kubun9")
+        Assert.Equal("×", Ctl(p, "kubun9").Text)
+        Dim t = DateTime.Now
+        Answer(DialogResult.OK)
+        Click(p, "Button2")
+        Dim pdf = PrintedSince(t).Last()
+        Assert.Contains("社員12", PdfText(pdf))
+        Assert.Equal(2, PdfPages(pdf))
+    End Sub
 End Class
