@@ -8,8 +8,8 @@ Public Class textex
     Inherits System.Windows.Forms.TextBox
 
     ''' <summary>
-    ''' Stays 0 until a period is typed in decimal mode. After that, KeyPress accepts only digits
-    ''' and minus, so a second period is refused.
+    ''' Stays 0 until a period is typed in decimal mode or the box gets focus with a period already
+    ''' in its text. After that, KeyPress accepts only digits and minus, so a second period is refused.
     ''' </summary>
     Private shoflag As Integer = 0
     Private strketa As Integer
