@@ -4,8 +4,8 @@ Public Class frmhikazei
     Private loaded As Boolean
 
     ''' <summary>
-    ''' The first focus loads the boxes from the pay record and copies the recomputed total to the
-    ''' payslip screen.
+    ''' The first focus after each showing loads the boxes from the pay record and copies the
+    ''' recomputed total to the payslip screen.
     ''' </summary>
     Private Sub datanyu0_GotFocus(sender As Object, e As EventArgs) Handles datanyu0.GotFocus
         FlowLayoutPanel1.Width = kamoku0.Width + datanyu0.Width + 2
@@ -20,7 +20,7 @@ Public Class frmhikazei
     End Sub
 
     Private Sub datanyu0_LostFocus(sender As Object, e As EventArgs) Handles datanyu0.LostFocus
-        ' The total box is recomputed only here, and Next saves whatever it shows.
+        ' The total box is recomputed here and again by Next, which saves the sum of the two boxes.
         datanyu2.Text = Val(datanyu0.Value) + Val(datanyu1.Value)
     End Sub
 
