@@ -183,7 +183,6 @@ Partial Public Class frmgensenhyou
                 denden = denden & "(非居住者)"
             End If
         End If
-        ii = Trim(datateigi.dummymynumber2.shanamae15)
         ' For entry 15 the test is shamynumber15 rather than the name length.
         If datateigi.dummymynumber2.shamynumber15 >= 1 Then
             prngensen.tekiyougyou = prngensen.tekiyougyou + 1
@@ -221,8 +220,7 @@ Partial Public Class frmgensenhyou
                 Case 12
                     ii = "0" & ii
             End Select
-            denden = ii
-            houjinbangou = "T" & denden
+            houjinbangou = "T" & ii
         End If
         honninbangou = ""
         ' Str gives a leading space for non-negative numbers, so Trim is needed before measuring
