@@ -147,7 +147,6 @@ Partial Public Class Frmgensenhyou
                 waname = waname + "(非居住者)"
             End If
         End If
-        yobi = Trim(datateigi.dummymynumber2.shanamae15)
         ' This slot is picked when its number is 1 or more, not by the length of its name.
         If datateigi.dummymynumber2.shamynumber15 >= 1 Then
             tekiyougyou = tekiyougyou + 1
@@ -199,7 +198,6 @@ Partial Public Class Frmgensenhyou
                 Case 12
                     yobi = "0" + yobi
             End Select
-            waname = Trim(Str(datateigi.kaidata.mynumber))
             kaisyabangou = "T" & yobi
         End If
 
