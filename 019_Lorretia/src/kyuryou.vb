@@ -18,8 +18,9 @@ Public Module kyuryou
             Case 1
                 ' The cap is checked against the per-month figure. CLng rounds the amount to whole
                 ' yen, then it is divided by the months and floored. For example, 100000 over 1
-                ' month in band 5 is above 18700, so 18700 is returned. At or below the cap the
-                ' amount passed in is returned as it is, not divided.
+                ' month in band 5 is above 18700, so 18700 is returned. Above the cap the result is
+                ' the cap times the months; at or below it the amount passed in is returned as it
+                ' is, not divided.
                 If Int(CLng(tuukingaku) / tuukintuki) > 150000 Then
                     tuukinkeisan = 150000 * tuukintuki
                 Else
