@@ -305,7 +305,7 @@ Partial Public Class Frmnentyou
         Dim goukei As Long = nentyoudata.hon_ta_syotoku + nentyoudata.honsyotoku
 
         ' Above 480,000 of spouse income nothing is allowed, whatever the earner's income. A
-        ' haiguu code outside 1 to 4 also leaves the amount at 0.
+        ' haiguu code outside 1 to 5 also leaves the amount at 0.
         If nentyoudata.haisyotoku > 480000 Then
             kingaku = 0
         ElseIf goukei <= 9000000 Then
