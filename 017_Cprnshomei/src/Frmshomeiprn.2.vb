@@ -397,16 +397,16 @@ Public Class Frmshomeiprn
             End If
             ' Two slips share a page: the first is drawn at row 0 and the second at row 150, so
             ' the second outer box spans 160 to 285. The loop stops after every second employee
-            ' counted from shano1, or at shano2. For example, shano1 = 3 and shano2 = 7 gives
-            ' pages of 3–4, 5–6 and 7.
+            ' counted from shano1, or at or past shano2. For example, shano1 = 3 and shano2 = 7
+            ' gives pages of 3–4, 5–6 and 7.
             If ((datateigi.shainbangou - datateigi.shano1 + 1) Mod 2 = 0) Or (datateigi.shainbangou >= datateigi.shano2) Then
                 Exit Do
             End If
             datateigi.shainbangou = datateigi.shainbangou + 1
         Loop
-        ' Once shano2 has printed, shainbangou goes back to shano1 so a later Print starts from
-        ' the first employee again. Otherwise the next page starts at the employee after the last
-        ' one drawn.
+        ' Once shano2 or a later employee has printed, shainbangou goes back to shano1 so a later
+        ' Print starts from the first employee again. Otherwise the next page starts at the
+        ' employee after the last one drawn.
         If datateigi.shainbangou >= datateigi.shano2 Then
             datateigi.shainbangou = datateigi.shano1
             e.HasMorePages = False

@@ -423,8 +423,8 @@ Public Class frmshomeiprn
                 Else
                     row = 0
                 End If
-                ' A page ends after every second employee counted from shano1, or at shano2. For
-                ' example, with shano1 = 3, employees 3 and 4 share page one.
+                ' A page ends after every second employee counted from shano1, or at or past shano2.
+                ' For example, with shano1 = 3, employees 3 and 4 share page one.
                 If (((datateigi.shainbangou - datateigi.shano1) + 1) Mod 2 = 0) Or (datateigi.shainbangou >= datateigi.shano2) Then
                     Exit Do
                 End If
