@@ -626,8 +626,7 @@ Public Class frmitipr
 
         datateigi.shano2 = Textex3.Value
         ' This is the first name on the start page. For example, page 3 gives 3 * 7 - 6 = 15.
-        ' Printing starts here, so this field must lose focus before Button1 prints. Pressing
-        ' Enter here moves focus to Button1, which does that.
+        ' Button1 sets it the same way again before each printout.
         datateigi.shainbangou = datateigi.shano1 * 7 - 6
 
     End Sub
