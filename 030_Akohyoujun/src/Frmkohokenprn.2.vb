@@ -1425,8 +1425,7 @@ Public Class Frmkohokenprn
         suuji = Val(Trim(CType(sender, Button).Name.Replace("kubun", "")))
         If kurikubun(suuji).datano < 1 Then Exit Sub
         namae = ""
-        ' Toggles prnflag only. kubun, and the mark that Kubunhyou draws from it later, stay as
-        ' they were.
+        ' Toggles prnflag only. kubun stays as it was; Kubunhyou draws the mark from prnflag.
         If kurikubun(suuji).prnflag = 0 Then
             kurikubun(suuji).prnflag = 1
             namae = "○"
