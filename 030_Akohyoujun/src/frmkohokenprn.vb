@@ -743,7 +743,8 @@ Public Class frmkohokenprn
         End If
         prnmax = 0
 
-        ' Counts the selected employees so the loop can stop on the page holding the last one.
+        ' Counts the selected employees after sentakushano so the loop can stop on the page
+        ' holding the last one.
         ' Each record is reread from kurikubun.dum, so selections made with the kubun buttons are
         ' included.
         For i = sentakushano + 1 To kaidata.maxsha
@@ -783,8 +784,8 @@ Public Class frmkohokenprn
 
             Loop
 
-            ' Resetting sentakushano to 0 after the last page lets the same document be printed
-            ' again after the preview.
+            ' Resetting sentakushano to 0 and tyousei to 60 after the last page lets the same
+            ' document be printed again, with its heading, after the preview.
             If sentakushano = kaidata.maxsha Or prnmax = row Then
                 e.HasMorePages = False
                 sentakushano = 0
