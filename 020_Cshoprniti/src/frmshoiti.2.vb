@@ -349,8 +349,8 @@ Public Class Frmshoiti
     End Sub
 
     ''' <summary>
-    ''' Called once per page. Printing starts at shainbangou, which Suutinyu1_LostFocus sets, and
-    ''' shainbangou carries over between pages. Each call advances it by up to seven.
+    ''' Called once per page. Printing starts at shainbangou, which Button1_Click sets to shano1,
+    ''' and shainbangou carries over between pages. Each call advances it by up to seven.
     ''' </summary>
     Private Sub CsmDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles CsmDocument1.PrintPage
 
