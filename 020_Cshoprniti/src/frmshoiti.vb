@@ -493,7 +493,7 @@ Public Class frmshoiti
                 zenkyuyo = kyuyo
 
                 ' Both counters advance before drawing so the first employee goes in column 1 and
-                ' the loop ends at namaemax+1.
+                ' the loop ends at namaemax+1 or shano2*7+1.
                 row += 1
                 shainbangou += 1
                 hyoujidata(row, left, top, sfont, sdrawformat, g)
