@@ -296,18 +296,19 @@ Partial Public Class frmbakku
         FileClose(2)
 
         ' Each monthly record takes its pay class from the employee record in the same slot.
+        FileOpen(3, datateigi.Fname + "\kojinkiso.zen", OpenMode.Random, , , Len(datateigi.kojindata))
         For i = 1 To 12
             tkckmname = datateigi.Fname + "\tukikyuyo.z" & LTrim(Str$(i))
             FileOpen(1, tkckmname, OpenMode.Random, , , Len(datateigi.kyuyo))
-            FileOpen(3, datateigi.Fname + "\kojinkiso.zen", OpenMode.Random, , , Len(datateigi.kojindata))
             For j = 1 To datateigi.kaidata.maxsha
                 FileGet(1, datateigi.kyuyo, j)
                 FileGet(3, datateigi.kojindata, j)
                 datateigi.kyuyo.shakyuku = datateigi.kojindata.shakyuku
                 FilePut(1, datateigi.kyuyo, j)
             Next j
-            FileClose(1, 3)
+            FileClose(1)
         Next i
+        FileClose(3)
 
         '会社所在データ
         shockmname = datateigi.Bakkudrv + "\shogo.txt"
