@@ -62,7 +62,7 @@ Public Class WageLedgerTests
     <Fact>
     Public Sub PreviewShowsTheSamePages()
         Dim f = OpenLedger()
-        Dim doc = DirectCast(f.GetType().GetProperty("CsmDocument1", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), PrintDocument)
+        Dim doc = Document(f)
         Dim printed As New List(Of String)
         AddHandler doc.PrintPage, Sub(s, e) printed.Add(Trim(kojindata.shanamae))
         Answer(DialogResult.Cancel)
@@ -94,7 +94,7 @@ Public Class WageLedgerTests
                            End Sub
         t.Start()
         Click(f, "Button1")
-        Dim doc = DirectCast(f.GetType().GetProperty("CsmDocument1", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), PrintDocument)
+        Dim doc = Document(f)
         Dim previewed As New List(Of Boolean)
         AddHandler doc.PrintPage, Sub(s, e) previewed.Add(doc.PrintController.IsPreview)
         Answer(DialogResult.Cancel)

@@ -43,12 +43,7 @@ Public Class BonusSlipTests
         Fill(f, "meisentaku", "1")
         Fill(f, "suutinyu1", "2")
         Fill(f, "suutinyu2", "1")
-        Dim doc = DirectCast(f.GetType().GetProperty("CsmDocument1", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), Drawing.Printing.PrintDocument)
-        Dim printed As New List(Of String)
-        AddHandler doc.PrintPage, Sub(s, e)
-                                      printed.Add(Trim(kojindata.shanamae))
-                                      If printed.Count = 3 Then e.HasMorePages = False
-                                  End Sub
+        Dim printed = NamesPrinted(f)
         Answer(DialogResult.OK)
         Click(f, "Button1")
         Assert.Equal({"井上二郎"}, printed)

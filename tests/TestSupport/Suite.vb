@@ -1,4 +1,5 @@
 Imports System.IO
+Imports Dgenzeimenu
 
 ''' <summary>
 ''' What the suite's tests share: a working folder of their own, the controls of a form by name,
@@ -100,6 +101,21 @@ Public Module Suite
             Next
         Next
         Return ""
+    End Function
+
+    ''' <summary>The form's print document, CsmDocument1 (a component, so Ctl does not find it).</summary>
+    Public Function Document(ByVal f As Form) As Drawing.Printing.PrintDocument
+        Return DirectCast(f.GetType().GetProperty("CsmDocument1", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), Drawing.Printing.PrintDocument)
+    End Function
+
+    ''' <summary>The employee (kojindata.shanamae) of each page the form prints; the job stops after three pages, so a print that runs on fails instead of hanging.</summary>
+    Public Function NamesPrinted(ByVal f As Form) As List(Of String)
+        Dim printed As New List(Of String)
+        AddHandler Document(f).PrintPage, Sub(s, e)
+                                              printed.Add(Trim(kojindata.shanamae))
+                                              If printed.Count = 3 Then e.HasMorePages = False
+                                          End Sub
+        Return printed
     End Function
 
     ''' <summary>The text of a PDF, page by page in reading order (pdftotext -layout).</summary>

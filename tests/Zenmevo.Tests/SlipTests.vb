@@ -104,12 +104,7 @@ Public Class SlipTests
         Fill(f, "suutinyu0", "2")
         Fill(f, "suutinyu1", "1")
         Ctl(f, "insatukaku1").Focus()
-        Dim doc = DirectCast(f.GetType().GetProperty("CsmDocument1", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), Drawing.Printing.PrintDocument)
-        Dim printed As New List(Of String)
-        AddHandler doc.PrintPage, Sub(s, e)
-                                      printed.Add(Trim(kojindata.shanamae))
-                                      If printed.Count = 3 Then e.HasMorePages = False
-                                  End Sub
+        Dim printed = NamesPrinted(f)
         Answer(DialogResult.OK)
         Click(f, "insatukaku1")
         Assert.Equal({"高橋次郎"}, printed)
