@@ -2,8 +2,8 @@ Imports Xunit
 
 ''' <summary>015 Bkyuprniti: the month's salary list, seven employees a landscape page, with a totals column.</summary>
 Public Class SalaryListTests
-    <Fact>
-    Public Sub PrintsSevenAPageAndTotals()
+    ''' <summary>Eight employees paid in April, and the list opened for April from page 1.</summary>
+    Private Function OpenAprilList() As Bkyuprniti.frmitipr
         NewWorkFolder()
         RegisterCompany()
         For i As Integer = 1 To 8
@@ -14,6 +14,12 @@ Public Class SalaryListTests
         Application.DoEvents()
         Fill(f, "Textex1", "4")
         Fill(f, "Textex2", "1")
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub PrintsSevenAPageAndTotals()
+        Dim f = OpenAprilList()
         Assert.Equal("8.社員8", Ctl(f, "lblnamae8").Text.Trim())
         Assert.Equal("2ページ", Ctl(f, "Label12").Text.Trim())
         Fill(f, "Textex3", "2")
@@ -37,16 +43,7 @@ Public Class SalaryListTests
 
     <Fact>
     Public Sub PrintsUpToTheEndPageEachTime()
-        NewWorkFolder()
-        RegisterCompany()
-        For i As Integer = 1 To 8
-            EnterSalary(4, AddEmployee("社員" & i, "ｼｬｲﾝ"), 300000)
-        Next
-        Dim f As New Bkyuprniti.frmitipr()
-        f.Show()
-        Application.DoEvents()
-        Fill(f, "Textex1", "4")
-        Fill(f, "Textex2", "1")
+        Dim f = OpenAprilList()
         Fill(f, "Textex3", "1")
         Ctl(f, "Button1").Focus()
         Application.DoEvents()

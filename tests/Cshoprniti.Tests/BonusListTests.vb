@@ -2,8 +2,8 @@ Imports Xunit
 
 ''' <summary>020 Cshoprniti: the bonus list, seven employees a landscape page, with a totals column.</summary>
 Public Class BonusListTests
-    <Fact>
-    Public Sub PrintsSevenAPageAndTotals()
+    ''' <summary>Eight employees with winter bonuses of 100,000 to 800,000, and the list opened for the winter bonus.</summary>
+    Private Function OpenWinterList() As Cshoprniti.frmshoiti
         NewWorkFolder()
         RegisterCompany()
         For i As Integer = 1 To 8
@@ -18,6 +18,12 @@ Public Class BonusListTests
         f.Show()
         Application.DoEvents()
         Fill(f, "meisentaku", "2")
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub PrintsSevenAPageAndTotals()
+        Dim f = OpenWinterList()
         Fill(f, "suutinyu1", "1")
         Assert.Equal("8.社員8", Ctl(f, "lblnamae8").Text.Trim())
         Fill(f, "suutinyu2", "2")
@@ -40,20 +46,7 @@ Public Class BonusListTests
 
     <Fact>
     Public Sub StartsAtTheChosenPage()
-        NewWorkFolder()
-        RegisterCompany()
-        For i As Integer = 1 To 8
-            AddEmployee("社員" & i, "ｼｬｲﾝ")
-        Next
-        ' May's salary file (the list reads the month before the bonus) runs to the last employee.
-        EnterSalary(5, 8, 300000)
-        For i As Integer = 1 To 8
-            EnterBonus(2, i, 100000)
-        Next
-        Dim f As New Cshoprniti.frmshoiti()
-        f.Show()
-        Application.DoEvents()
-        Fill(f, "meisentaku", "2")
+        Dim f = OpenWinterList()
         Fill(f, "suutinyu1", "2")
         Fill(f, "suutinyu2", "2")
         Ctl(f, "Button1").Focus()
@@ -68,19 +61,7 @@ Public Class BonusListTests
 
     <Fact>
     Public Sub PrintsUpToTheEndPageEachTime()
-        NewWorkFolder()
-        RegisterCompany()
-        For i As Integer = 1 To 8
-            AddEmployee("社員" & i, "ｼｬｲﾝ")
-        Next
-        EnterSalary(5, 8, 300000)
-        For i As Integer = 1 To 8
-            EnterBonus(2, i, 100000)
-        Next
-        Dim f As New Cshoprniti.frmshoiti()
-        f.Show()
-        Application.DoEvents()
-        Fill(f, "meisentaku", "2")
+        Dim f = OpenWinterList()
         Fill(f, "suutinyu1", "1")
         Fill(f, "suutinyu2", "1")
         Ctl(f, "Button1").Focus()
