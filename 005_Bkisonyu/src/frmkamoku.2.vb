@@ -1,5 +1,7 @@
 Public Class Frmkamoku
 
+    Private kamokuyomikomizumi As Boolean = False
+
     Private Sub Frmkamoku_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' More than one running process with this executable name means another instance is open,
         ' so this dialog closes.
@@ -65,28 +67,33 @@ Public Class Frmkamoku
         End Select
     End Sub
     Private Sub Datanyu1_GotFocus(sender As Object, e As EventArgs) Handles datanyu1.GotFocus
-        ' Every time this box gets focus, the page resets to entries 145–159 and both boxes are
-        ' reloaded from Frmkiso, so returning focus here discards unsaved edits.
-        kamokuno = 144
+        ' The first time this box gets focus, the page starts at entries 145–159 and both boxes are
+        ' loaded from Frmkiso; later the current page is redrawn and unsaved edits are kept.
+        If Not kamokuyomikomizumi Then kamokuno = 144
         Dim kamokujtai As String = ""
         For i As Integer = 1 To 15 Step 1
-            kamokujtai = Trim(Str(kamoku(kamokuno + i).kamokucode)) & ":" & Mid(kamoku(kamokuno + i).kamokumei, 1, 4)
-            Lblkamoku(i, kamokujtai)
+            If kamokuno + i <= 197 Then
+                kamokujtai = Trim(Str(kamoku(kamokuno + i).kamokucode)) & ":" & Mid(kamoku(kamokuno + i).kamokumei, 1, 4)
+                Lblkamoku(i, kamokujtai)
+            Else
+                Lblkamoku(i, "")
+            End If
         Next
-        datanyu1.Text = Frmkiso.datanyu21.Text
+        If Not kamokuyomikomizumi Then datanyu1.Text = Frmkiso.datanyu21.Text
         For i As Integer = 1 To 197 Step 1
             If Val(datanyu1.Value) = kamoku(i).kamokucode Then
                 lblkyukamoku.Text = kamoku(i).kamokumei
                 Exit For
             End If
         Next
-        datanyu2.Text = Frmkiso.datanyu22.Text
+        If Not kamokuyomikomizumi Then datanyu2.Text = Frmkiso.datanyu22.Text
         For i As Integer = 1 To 197 Step 1
             If Val(datanyu2.Value) = kamoku(i).kamokucode Then
                 lblshokamoku.Text = kamoku(i).kamokumei
                 Exit For
             End If
         Next
+        kamokuyomikomizumi = True
     End Sub
     Private Sub Datanyu1_KeyDown(sender As Object, e As KeyEventArgs) Handles datanyu1.KeyDown, datanyu2.KeyDown
         Select Case e.KeyCode

@@ -2,6 +2,9 @@ Imports System.Drawing.Drawing2D
 Imports Microsoft.Win32
 
 Public Class frmkamoku
+
+    Private kamokuyomikomizumi As Boolean = False
+
     Private Sub frmkamoku_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim thisProcessName As String
@@ -67,8 +70,9 @@ Public Class frmkamoku
     End Sub
 
     Private Sub datanyu1_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles datanyu1.GotFocus
-        ' A base of 144 makes the first page show entries 145 to 159.
-        datateigi.kamokuno = 144
+        ' The first time, a base of 144 makes the first page show entries 145 to 159 and both codes
+        ' come from frmkiso; later the current page is redrawn and the typed codes are kept.
+        If Not kamokuyomikomizumi Then datateigi.kamokuno = 144
 
         Dim buf As String
         buf = ""
@@ -76,11 +80,15 @@ Public Class frmkamoku
         For ix = 1 To 15
             ' Each cell shows the code, a colon, then the first four characters of the name, e.g.
             ' code 832 gives "832:" plus four characters.
-            buf = Trim(Str(datateigi.kamoku(datateigi.kamokuno + ix).kamokucode)) & ":" & Mid(datateigi.kamoku(datateigi.kamokuno + ix).kamokumei, 1, 4)
-            lblkamoku(ix, buf)
+            If datateigi.kamokuno + ix <= 197 Then
+                buf = Trim(Str(datateigi.kamoku(datateigi.kamokuno + ix).kamokucode)) & ":" & Mid(datateigi.kamoku(datateigi.kamokuno + ix).kamokumei, 1, 4)
+                lblkamoku(ix, buf)
+            Else
+                lblkamoku(ix, "")
+            End If
         Next ix
 
-        datanyu1.Text = frmkiso.datanyu21.Text
+        If Not kamokuyomikomizumi Then datanyu1.Text = frmkiso.datanyu21.Text
         ' Only entries 1 to 197 are searched, and the first matching code wins. With no match the
         ' label keeps its old text.
         For ix = 1 To 197
@@ -89,13 +97,14 @@ Public Class frmkamoku
                 Exit For
             End If
         Next ix
-        datanyu2.Text = frmkiso.datanyu22.Text
+        If Not kamokuyomikomizumi Then datanyu2.Text = frmkiso.datanyu22.Text
         For ix = 1 To 197
             If Val(datanyu2.Value) = datateigi.kamoku(ix).kamokucode Then
                 lblshokamoku.Text = datateigi.kamoku(ix).kamokumei
                 Exit For
             End If
         Next ix
+        kamokuyomikomizumi = True
 
 
     End Sub

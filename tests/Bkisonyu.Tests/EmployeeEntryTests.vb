@@ -168,6 +168,22 @@ Public Class EmployeeEntryTests
     End Sub
 
     <Fact>
+    Public Sub TypedAccountCodesAreKeptWhenTheSalaryCodeBoxIsEnteredAgain()
+        NewWorkFolder()
+        RegisterCompany()
+        AddEmployee("山田太郎", "ヤマダタロウ")
+        Dim k = OpenEmployee(1)
+        Click(k, "Button3")
+        Dim m = Application.OpenForms("frmkamoku")
+        Fill(m, "datanyu1", "831")
+        Fill(m, "datanyu2", "835")
+        Click(m, "Button2")
+        Click(m, "Button1")
+        Assert.Equal({"831", "835"}, {Ctl(k, "datanyu21").Text, Ctl(k, "datanyu22").Text})
+        CloseBkisonyu()
+    End Sub
+
+    <Fact>
     Public Sub PreviousEmployerTypingIsKeptWhenTheNameBoxIsEnteredAgain()
         NewWorkFolder()
         RegisterCompany()
