@@ -237,18 +237,19 @@ Handles CsmDocument1.PrintPage
                   '免除高年齢の抽出  65歳に達していないもの
                   ss1 = CLng(1988 + Val(kaidata.nen))  ' 初年度の４月１日時点で65歳になる生まれ年
                   ss2 = 4 ' 月
-                  If kojindata.shaseigen = 3 Then
+                  s1 = ss1 ' no era code, so no birth date: not taken as exempt
+                  If kojindata.shaseigen >= 1 And kojindata.shaseigen <= 5 Then
                     ' shaseinen is read as a two-digit year, month and day in characters 1–2, 3–4
-                    ' and 5–6. One day is taken off here, and the two rollovers below carry the
-                    ' borrow into the month and then the year, so "010101" ends as year 1925,
-                    ' month 12, day 31.
+                    ' and 5–6, the year within the era code (1 明治 to 5 令和). One day is taken off
+                    ' here, and the two rollovers below carry the borrow into the month and then the
+                    ' year, so 昭和 "010101" ends as year 1925, month 12, day 31.
                     ss3 = CLng(Val(Mid(kojindata.shaseinen, 5, 2)) - 1)  '//日にちより１日前日
                     s2 = CLng(Val(Mid(kojindata.shaseinen, 3, 2)))
                     If ss3 = 0 Then
                       s2 = s2 - 1
                       ss3 = 31
                     End If
-                    s1 = CLng(1925 + Val(Mid(kojindata.shaseinen, 1, 2)))
+                    s1 = CLng(Choose(kojindata.shaseigen, 1867, 1911, 1925, 1988, 2018) + Val(Mid(kojindata.shaseinen, 1, 2)))
                     If s2 = 0 Then
                       s1 = s1 - 1
                       s2 = 12
@@ -329,14 +330,15 @@ Handles CsmDocument1.PrintPage
                     '免除高年齢の抽出  65歳に達していないもの
                     ss1 = CLng(1988 + Val(kaidata.nen))  ' 初年度の４月１日時点で65歳になる生まれ年
                     ss2 = 4 ' 月
-                    If kojindata.shaseigen = 3 Then
+                    s1 = ss1 ' no era code, so no birth date: not taken as exempt
+                    If kojindata.shaseigen >= 1 And kojindata.shaseigen <= 5 Then
                       ss3 = CLng(Val(Mid(kojindata.shaseinen, 5, 2)) - 1)  '//日にちより１日前日
                       s2 = CLng(Val(Mid(kojindata.shaseinen, 3, 2)))
                       If ss3 = 0 Then
                         s2 = s2 - 1
                         ss3 = 31
                       End If
-                      s1 = CLng(1925 + Val(Mid(kojindata.shaseinen, 1, 2)))
+                      s1 = CLng(Choose(kojindata.shaseigen, 1867, 1911, 1925, 1988, 2018) + Val(Mid(kojindata.shaseinen, 1, 2)))
                       If s2 = 0 Then
                         s1 = s1 - 1
                         s2 = 12
@@ -403,14 +405,15 @@ Handles CsmDocument1.PrintPage
                     '免除高年齢の抽出  65歳に達していないもの
                     ss1 = CLng(1988 + Val(kaidata.nen))  ' 初年度の４月１日時点で65歳になる生まれ年
                     ss2 = 4 ' 月
-                    If kojindata.shaseigen = 3 Then
+                    s1 = ss1 ' no era code, so no birth date: not taken as exempt
+                    If kojindata.shaseigen >= 1 And kojindata.shaseigen <= 5 Then
                       ss3 = CLng(Val(Mid(kojindata.shaseinen, 5, 2)) - 1)  '//日にちより１日前日
                       s2 = CLng(Val(Mid(kojindata.shaseinen, 3, 2)))
                       If ss3 = 0 Then
                         s2 = s2 - 1
                         ss3 = 31
                       End If
-                      s1 = CLng(1925 + Val(Mid(kojindata.shaseinen, 1, 2)))
+                      s1 = CLng(Choose(kojindata.shaseigen, 1867, 1911, 1925, 1988, 2018) + Val(Mid(kojindata.shaseinen, 1, 2)))
                       If s2 = 0 Then
                         s1 = s1 - 1
                         s2 = 12

@@ -2,9 +2,11 @@ Imports Xunit
 
 ''' <summary>008 Melnora: the labour-insurance base-wage summary of the insurance year.</summary>
 Public Class RoudouTests
-    ''' <summary>Makes the (only) employee a regular employee (役職 4 社員) through 005's entry screen.</summary>
-    Private Sub MakeRegular(ByVal no As Integer)
+    ''' <summary>Makes the employee a regular employee (役職 4 社員) through 005's entry screen, born as given (era code, yymmdd).</summary>
+    Private Sub MakeRegular(ByVal no As Integer, Optional ByVal era As String = "3", Optional ByVal born As String = "630415")
         Dim k As Form = OpenEmployee(no)
+        Fill(k, "datanyu5", era)
+        Fill(k, "datanyu6", born)
         Fill(k, "datanyu11", "4")
         Click(k, "Button1")
         CloseBkisonyu()
@@ -32,5 +34,27 @@ Public Class RoudouTests
         Assert.Contains("一般経費", text)
         Click(f, "Button2")
         Assert.True(f.IsDisposed)
+    End Sub
+
+    ''' <summary>An employee born in 平成 after one born in 昭和5 is not counted as an exempt older worker (免除高年齢労働者, the last two columns).</summary>
+    <Fact>
+    Public Sub AnEmployeeOfAnotherEraIsNotTakenAsOldAsTheOneBefore()
+        NewWorkFolder()
+        RegisterCompany()
+        Dim older = AddEmployee("昭和太郎", "ショウワタロウ")
+        Dim younger = AddEmployee("平成次郎", "ヘイセイジロウ")
+        MakeRegular(older, "3", "050515")
+        MakeRegular(younger, "4", "020415")
+        EnterSalary(1, older, 300000)
+        EnterSalary(1, younger, 200000)
+        Dim f As New Melnora.Frmroudou()
+        f.Show()
+        Application.DoEvents()
+        Ctl(f, "Button1").Focus()
+        Dim t = DateTime.Now
+        Answer(DialogResult.OK)
+        Click(f, "Button1")
+        Assert.Matches("(?m)7年\s*1月\s+2\s+500,000.*\s1\s+300,000\s*$", PrintedWith(t, "製造経費"))
+        Click(f, "Button2")
     End Sub
 End Class
