@@ -70,8 +70,8 @@ Module Teigiroudou
     End Structure
 
     ''' <summary>
-    ''' Reads one record into kaidata, kyuyo, kojindata or shouyo, chosen by a; values outside 0 to
-    ''' 9 read nothing.
+    ''' Reads one record into kaidata, kyuyo, kojindata or shouyo, chosen by a; 2, 5 and values
+    ''' outside 0 to 9 read nothing.
     ''' </summary>
     Public Sub Roudounyusen(ByVal a As Integer)
         Dim f As Integer
