@@ -699,6 +699,7 @@ Partial Public Class Frmnentyou
                 kingaku = kingaku + (nentyoudata.tokuitushougai * 270000)
                 kingaku = kingaku + (nentyoudata.tokutokushougai * 400000)
                 kingaku = kingaku + (nentyoudata.tokudoutokushougai * 350000)
+                kingaku = kingaku + (nentyoudata.roujin * 480000)
                 kingaku = kingaku + (nentyoudata.douroujin * 100000)
                 kingaku = kingaku + (nentyoudata.rouitushougai * 270000)
                 kingaku = kingaku + (nentyoudata.routokushougai * 400000)
