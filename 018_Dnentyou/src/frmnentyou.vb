@@ -125,7 +125,7 @@ Partial Public Class frmnentyou
 
             ' The 1.021 factor adds a 2.1% surtax, e.g. 100,000 becomes 102,100.
             nentyoudata.sasihikinenzei = nentyoudata.nenshotokuzei * 1.021
-            If "6" = 6 Then
+            If cdnen = 6 Then
                 Textex36.Text = nenteigendata.genzeigaku
                 Textex37.Text = nenteigendata.nenshotokuzei
                 Textex38.Text = nenteigendata.zangaku

@@ -141,6 +141,19 @@ Public Class YearEndTests
     End Sub
 
     <Fact>
+    Public Sub OnLoadingTheYearOutsideTheFlatReductionTheFinalTaxIsTheTaxWithSurtax()
+        Dim f As Form = OpenNentyou(Employee())
+        Try
+            ' 令和7 has no 定額減税 (令和6 only): the year's tax with the 2.1% surtax, down to the hundred
+            Assert.True(Num(f, "suuzei5") > 0)
+            Assert.Equal(Int(Num(f, "suuzei5") * 1.021 / 100) * 100, Num(f, "suuzei6"))
+            Assert.Equal(Num(f, "suuzei6") - Num(f, "suuzei2"), Num(f, "suuzei9"))
+        Finally
+            CloseDnentyou()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub SpouseAndDependantsRules()
         Dim f As Form = OpenNentyou(Employee())
         Try
