@@ -408,7 +408,7 @@ Public Class frmmeipr
                 ' kyuhi is split into its hundreds and the remainder. For example, 830 prints as "
                 ' 8: 30", with Str's leading spaces.
                 kuchi = Val(kyuyo.kyuhi)
-                retu = Val(kyuyo.kyuhi) / 100
+                retu = Val(kyuyo.kyuhi) \ 100
                 jikekensuu100 = Val(retu) * 100
                 jikekensuu = kuchi - jikekensuu100
                 s = Str(retu) & ":" & Str(jikekensuu)
