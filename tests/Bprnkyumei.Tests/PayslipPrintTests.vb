@@ -37,4 +37,29 @@ Public Class PayslipPrintTests
         Click(f, "Button2")
         Assert.True(f.IsDisposed)
     End Sub
+
+    ''' <summary>Holiday hours are kept as hours * 100 + minutes (011's holiday screen): 7 h 50 min prints as 7:50.</summary>
+    <Fact>
+    Public Sub HolidayHoursPrintAsEntered()
+        NewWorkFolder()
+        RegisterCompany()
+        EnterSalary(4, AddEmployee("日曜出勤者", "ﾆﾁﾖｳ"), 250000, onHoliday:=Sub(h)
+                                                                             Fill(h, "suutinyu0", "7")
+                                                                             Fill(h, "suutinyu1", "50")
+                                                                             Fill(h, "suutinyu2", "1200")
+                                                                             Ctl(h, "Button1").Focus()
+                                                                         End Sub)
+        Dim f As New Bprnkyumei.frmmeipr()
+        f.Show()
+        Application.DoEvents()
+        Fill(f, "Textex1", "4")
+        Fill(f, "Textex2", "1")
+        Fill(f, "Textex3", "1")
+        Ctl(f, "Button1").Focus()
+        Application.DoEvents()
+        Dim since = DateTime.Now
+        Answer(DialogResult.OK)
+        Click(f, "Button1")
+        Assert.Contains("7:50", PrintedWith(since, "日曜出勤者").Replace(" ", ""))
+    End Sub
 End Class

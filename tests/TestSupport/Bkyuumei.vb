@@ -7,11 +7,12 @@ Public Module BkyuumeiSupport
     ''' the basic pay on the basic-pay screen, the overtime and holiday screens passed on, and はい on
     ''' the payslip grid. tukikyuyo.t{month} then holds the employee's record. onSlip, if given, runs
     ''' on the payslip grid before the answer (Button1 はい, Button2 いいえ, Button3 中止) is clicked;
-    ''' keepOpen leaves the name list open.
+    ''' keepOpen leaves the name list open. onHoliday, if given, runs on the holiday screen before
+    ''' it is passed on.
     ''' </summary>
     Public Sub EnterSalary(ByVal month As Integer, ByVal employee As Integer, ByVal basicPay As Long,
                            Optional ByVal onSlip As Action(Of Form) = Nothing, Optional ByVal answer As String = "Button1",
-                           Optional ByVal keepOpen As Boolean = False)
+                           Optional ByVal keepOpen As Boolean = False, Optional ByVal onHoliday As Action(Of Form) = Nothing)
         Dim list As Form = OpenSalaryList(month)
         Dim pos As Integer = Array.FindIndex(datateigi.namae, Function(n) n.shano = employee)
         Fill(list, "suutinyu", CStr(pos))
@@ -23,7 +24,9 @@ Public Module BkyuumeiSupport
         Application.DoEvents()
         Click(kihon, "Button1")
         Click(OpenBkyuumeiForm("OvertimeInputForm"), "Button2")
-        Click(OpenBkyuumeiForm("HolidayPayForm"), "Button1")
+        Dim holiday As Form = OpenBkyuumeiForm("HolidayPayForm")
+        If onHoliday IsNot Nothing Then onHoliday(holiday)
+        Click(holiday, "Button1")
         Dim slip As Form = OpenBkyuumeiForm("frmkyuuyo")
         If onSlip IsNot Nothing Then onSlip(slip)
         Click(slip, answer)
