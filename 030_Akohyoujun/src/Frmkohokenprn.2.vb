@@ -222,7 +222,9 @@ Public Class Frmkohokenprn
                 ' Finds the first month from 2 to 12 whose health standard amount differs from
                 ' January's. That month becomes henkoutuki, and the before and after months lie
                 ' three either side. Example: a change in month 9 gives santeituki(0) = 6 and
-                ' santeituki(3) = 12. When no month differs, henkoutuki and both santeituki
+                ' santeituki(3) = 12. Both stay within months 1 to 12 of this year's files: a change
+                ' in month 2 takes the before amounts from month 1, one in month 11 the after amounts
+                ' from month 12. When no month differs, henkoutuki and both santeituki
                 ' entries keep what they held before, which is either the print buttons' values or
                 ' an earlier employee's values in the same run.
                 For i = 2 To 12
@@ -230,8 +232,8 @@ Public Class Frmkohokenprn
                     Call Datanyusen(9)
                     If syohyoujun <> dummyhyoujunkenpo Then
                         henkoutuki = i
-                        santeituki(0) = henkoutuki - 3
-                        santeituki(3) = henkoutuki + 3
+                        santeituki(0) = Max(henkoutuki - 3, 1)
+                        santeituki(3) = Min(henkoutuki + 3, 12)
                         Exit For
                     End If
                 Next

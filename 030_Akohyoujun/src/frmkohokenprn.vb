@@ -243,16 +243,18 @@ Public Class frmkohokenprn
                 kyuzenngaku = kyuyo.hyoujunkenpo
                 ' Compares each month's hyoujunkenpo with January's, and the first month that
                 ' differs becomes henkoutuki. Example: a change first seen in month 5 gives
-                ' santeituki(0) = 2 and santeituki(3) = 8. If no month differs, santeituki keeps
-                ' the values set by Button1_Click or Button2_Click.
+                ' santeituki(0) = 2 and santeituki(3) = 8. Both stay within months 1 to 12 of this
+                ' year's files: a change in month 2 takes the old amounts from month 1, one in month
+                ' 11 the new amounts from month 12. If no month differs, santeituki keeps the values
+                ' set by Button1_Click or Button2_Click.
                 For i = 2 To 12
                     dummytuki = i
                     datanyusen(9)
                     If kyuzenngaku <> kyuyo.hyoujunkenpo Then
                         henkoutuki = i
 
-                        santeituki(0) = henkoutuki - 3
-                        santeituki(3) = henkoutuki + 3
+                        santeituki(0) = Math.Max(henkoutuki - 3, 1)
+                        santeituki(3) = Math.Min(henkoutuki + 3, 12)
                         Exit For
                     End If
                 Next
