@@ -218,7 +218,7 @@ Public Class Frmkohokenprn
                 dummytuki = 1
 
                 Call Datanyusen(9)
-                syohyoujun = dummyhyoujunkenpo
+                syohyoujun = kyuyo.hyoujunkenpo
                 ' Finds the first month from 2 to 12 whose health standard amount differs from
                 ' January's. That month becomes henkoutuki, and the before and after months lie
                 ' three either side. Example: a change in month 9 gives santeituki(0) = 6 and
@@ -230,7 +230,7 @@ Public Class Frmkohokenprn
                 For i = 2 To 12
                     dummytuki = i
                     Call Datanyusen(9)
-                    If syohyoujun <> dummyhyoujunkenpo Then
+                    If syohyoujun <> kyuyo.hyoujunkenpo Then
                         henkoutuki = i
                         santeituki(0) = Max(henkoutuki - 3, 1)
                         santeituki(3) = Min(henkoutuki + 3, 12)
