@@ -188,4 +188,39 @@ Public Class KohyoujunTests
         Assert.Contains("社員12", PdfText(pdf))
         Assert.Equal(2, PdfPages(pdf))
     End Sub
+
+    ''' <summary>Standard amounts 280 from 前１２月 and 300 from the month whose health box is given, for list entry n.</summary>
+    Private Sub ChangeIn(ByVal f As Form, ByVal n As Integer, ByVal box As Integer)
+        Fill(f, "suutinyu", CStr(n))
+        PressKey(f, "suutinyu", Keys.Enter)
+        Dim k = Application.OpenForms("frmkohyoujun")
+        Fill(k, "Textex1", "280")
+        Fill(k, "Textex2", "280")
+        Fill(k, "Textex" & box, "300")
+        Fill(k, "Textex" & box + 1, "300")
+        Ctl(k, "Textex3").Focus()
+        Click(k, "Button1")
+    End Sub
+
+    <Fact>
+    Public Sub NoticeOfAChangeInFebruaryOrNovemberTellsBothStandards()
+        NewWorkFolder()
+        RegisterCompany()
+        AddEmployee("二月変更", "ニガツ")
+        AddEmployee("十一月変更", "ジュウイチガツ")
+        Dim f = Start()
+        ChangeIn(f, 1, 5)
+        ChangeIn(f, 2, 23)
+        Click(f, "Button2")
+        Dim p = Application.OpenForms("frmkohokenprn")
+        Dim t = DateTime.Now
+        Answer(DialogResult.OK)
+        Click(p, "Button2")
+        Dim lines = PrintedWith(t, "十一月変更").Split(ChrW(10))
+        ' Each employee's row: the new amounts on the line above the name, the previous ones below it.
+        Dim row = Function(name As String, offset As Integer) Text.RegularExpressions.Regex.Replace(lines(Array.FindIndex(lines, Function(l) l.Contains(name)) + offset), "^\s*\d+\s\s|\d+ 月より変更します", "").Trim()
+        Assert.Equal(row("十一月変更", -1), row("二月変更", -1))
+        Assert.Equal(row("十一月変更", 1), row("二月変更", 1))
+        Assert.NotEqual(row("二月変更", -1), row("二月変更", 1))
+    End Sub
 End Class
