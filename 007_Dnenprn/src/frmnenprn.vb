@@ -1256,10 +1256,10 @@ Public Class frmnenprn
             .hyoujinum(227, 22 + (row * 10), datateigi.goukeinentyoudata.zyuutaku, hyoumoji, 12, lm, tm, sfont, sdrawformat, 0.0, g)
             .hyoujinum(227, 26 + (row * 10), datateigi.goukeinentyoudata.nenshotokuzei, hyoumoji, 12, lm, tm, sfont, sdrawformat, 0.0, g)
             If 6 = 6 Then
-                ' Whether the reduction totals print depends on nyukakunin in the record this call
-                ' loads, not on the totals themselves.
+                ' The reduction totals print when the rows hold a reduction, whatever the record
+                ' this call loads (the last employee's) holds.
                 Call gznyusen.gzdatanyusen(31)
-                If gznyusen.nenteigendata.nyukakunin = 1 Then
+                If gznyusen.goukeinenteigendata.genzeigaku <> 0 Then
                     .hyoujinum(247, 22 + (row * 10), gznyusen.goukeinenteigendata.genzeigaku, hyoumoji, 12, lm, tm, sfont, sdrawformat, 0.0, g)
                     .hyoujinum(247, 26 + (row * 10), gznyusen.goukeinenteigendata.nenshotokuzei, hyoumoji, 12, lm, tm, sfont, sdrawformat, 0.0, g)
                     .hyoujinum(267, 22 + (row * 10), gznyusen.goukeinenteigendata.zangaku, hyoumoji, 12, lm, tm, sfont, sdrawformat, 0.0, g)

@@ -78,6 +78,35 @@ Public Class YearEndPrintTests
         End Try
     End Sub
 
+    ''' <summary>Adjusts 佐藤花子 again with a 定額減税 of 31,000 (her tax is 0: all of it is left over).</summary>
+    Private Sub ReduceSato()
+        Dim nen As Form = OpenNentyou(2)
+        Fill(nen, "Textex36", "31000")
+        Ctl(nen, "Textex35").Focus()
+        Ctl(nen, "kakunin1").Focus()
+        Click(nen, "kakunin1")
+        CloseDnentyou()
+    End Sub
+
+    ''' <summary>How often 31,000 stands in the text.</summary>
+    Private Function Count31000(ByVal page As String) As Integer
+        Return Text.RegularExpressions.Regex.Matches(page, "(?<![\d,])31,000").Count
+    End Function
+
+    <Fact>
+    Public Sub ListTotalsOfTheReductionPrintThoughTheLastEmployeeUsedNone()
+        Dim f As Form = Open()
+        Try
+            ReduceSato()
+            Fill(f, "Textex2", "2")
+            Fill(f, "Textex3", "2")
+            ' Her row and the totals row: 減税額 and 控除しきれない額 31,000 each.
+            Assert.Equal(4, Count31000(Print(f, "insatukakunin1", "年末調整一覧表")(0)))
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub CalculationSheetsOfTheAdjustedTwoAPage()
         Dim f As Form = Open()
