@@ -201,6 +201,7 @@ Public Class frmnenprn
                     Do
                         datateigi.datashoki(7)
                         datateigi.datashoki(10)
+                        gznyusen.gzdatashoki(5)
 
                         ' sentakushano is chosen from the name table and namaenyusen(2) is called
                         ' before FileGet reads the record numbered by kojindata.shano. Keep that

@@ -108,6 +108,20 @@ Public Class YearEndPrintTests
     End Sub
 
     <Fact>
+    Public Sub ListTotalsAddNoReductionForAnUnadjustedEmployee()
+        Dim f As Form = Open()
+        Try
+            ReduceSato()
+            Fill(f, "Textex2", "2")
+            Fill(f, "Textex3", "3")
+            ' 社員ウ (not adjusted) follows her: the totals stay 31,000, not 62,000.
+            Assert.Equal(4, Count31000(Print(f, "insatukakunin1", "年末調整一覧表")(0)))
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub CalculationSheetsOfTheAdjustedTwoAPage()
         Dim f As Form = Open()
         Try
