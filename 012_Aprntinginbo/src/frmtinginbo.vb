@@ -499,8 +499,8 @@ Public Class frmtinginbo
 
             ' 入社年月日
 
-            If datateigi.kojindata.shanyugen = 4 And Val(Mid(datateigi.kojindata.shanyusha, 1, 2)) = Val(datateigi.kaidata.nen) And Val(Mid(datateigi.kojindata.shanyusha, 3, 2)) >= 1 Then
-                msg = "入社：H." & Mid(datateigi.kojindata.shanyusha, 1, 2) & "." & Mid(datateigi.kojindata.shanyusha, 3, 2) & "." & Mid(datateigi.kojindata.shanyusha, 5, 2)
+            If datateigi.kojindata.shanyugen = 5 And Val(Mid(datateigi.kojindata.shanyusha, 1, 2)) = Val(datateigi.kaidata.nen) And Val(Mid(datateigi.kojindata.shanyusha, 3, 2)) >= 1 Then
+                msg = "入社：R." & Mid(datateigi.kojindata.shanyusha, 1, 2) & "." & Mid(datateigi.kojindata.shanyusha, 3, 2) & "." & Mid(datateigi.kojindata.shanyusha, 5, 2)
             Else
                 msg = ""
             End If
@@ -510,8 +510,8 @@ Public Class frmtinginbo
             '
             ' 退社年月日
             '
-            If datateigi.kojindata.shataigen = 4 And Val(Mid(datateigi.kojindata.shataisha, 1, 2)) = Val(datateigi.kaidata.nen) And Val(Mid(datateigi.kojindata.shataisha, 3, 2)) >= 1 Then
-                msg = "退社：H." & Mid(datateigi.kojindata.shataisha, 1, 2) & "." & Mid(datateigi.kojindata.shataisha, 3, 2) & "." & Mid(datateigi.kojindata.shataisha, 5, 2)
+            If datateigi.kojindata.shataigen = 5 And Val(Mid(datateigi.kojindata.shataisha, 1, 2)) = Val(datateigi.kaidata.nen) And Val(Mid(datateigi.kojindata.shataisha, 3, 2)) >= 1 Then
+                msg = "退社：R." & Mid(datateigi.kojindata.shataisha, 1, 2) & "." & Mid(datateigi.kojindata.shataisha, 3, 2) & "." & Mid(datateigi.kojindata.shataisha, 5, 2)
             Else
                 msg = ""
             End If

@@ -59,6 +59,26 @@ Public Class WageLedgerTests
         f.Dispose()
     End Sub
 
+    ''' <summary>社員1 hired and leaving in 令和7 (era code 5, as 005's entry screen takes it): both dates print with R.</summary>
+    <Fact>
+    Public Sub PrintsHireAndLeaveInReiwa()
+        Dim f = OpenLedger()
+        Dim k As Form = OpenEmployee(1)
+        Fill(k, "datanyu17", "5")
+        Fill(k, "datanyu18", "070401")
+        Fill(k, "datanyu19", "5")
+        Fill(k, "datanyu20", "070930")
+        Click(k, "Button1")
+        CloseBkisonyu()
+        Dim since = DateTime.Now
+        Answer(DialogResult.OK)
+        Click(f, "Button1")
+        Dim page = PrintedWith(since, "社員1").Split(ChrW(12))(0)
+        Assert.Matches("入社：R\.\S\S\.", page)
+        Assert.Matches("退社：R\.\S\S\.", page)
+        f.Dispose()
+    End Sub
+
     <Fact>
     Public Sub PreviewShowsTheSamePages()
         Dim f = OpenLedger()
