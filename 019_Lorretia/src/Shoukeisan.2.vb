@@ -300,10 +300,12 @@ kei01:
         ' The month is taken from shikyuhi without the shahoku step-back used for monthly pay.
         zaiseki = Val(Mid(shikyuhi, 3, 2))
 
-        ' Only code 3 is read here. Any other code leaves kk and kaisi at 0, so the tests below
-        ' zero both the pension and the health premium.
-        If kojindata.shaseigen = 3 Then                    '取得年月判定 03/05/13
+        ' Codes 3, 4 and 5 (昭和, 平成, 令和) are read here. Any other code leaves kk and kaisi at 0,
+        ' so the tests below zero both the pension and the health premium.
+        If kojindata.shaseigen = 3 Or kojindata.shaseigen = 4 Or kojindata.shaseigen = 5 Then                    '取得年月判定 03/05/13
             kk = 1925 + Val(Mid(kojindata.shaseinen, 1, 2))
+            If kojindata.shaseigen = 4 Then kk = 1988 + Val(Mid(kojindata.shaseinen, 1, 2))
+            If kojindata.shaseigen = 5 Then kk = 2018 + Val(Mid(kojindata.shaseinen, 1, 2))
             seinen = Val(Mid(kojindata.shaseinen, 3, 2))
             sousa = Val(Mid(kojindata.shaseinen, 5, 2))
             kaisi = kk

@@ -75,9 +75,9 @@ Module Shakaikeisan
         End If
 
 
-        ' shaseinen holds a two-digit year, a month and a day. Code 3 adds 1925 to the year and
-        ' code 4 adds 2018. Any other code leaves kk at 0, so the age test below zeroes the
-        ' premium.
+        ' shaseinen holds a two-digit year, a month and a day. Code 3 adds 1925 to the year, code
+        ' 4 adds 1988 and code 5 adds 2018. Any other code leaves kk at 0, so the age test below
+        ' zeroes the premium.
         Select Case datateigi.kojindata.shaseigen
 
 
@@ -86,7 +86,7 @@ Module Shakaikeisan
                 genen = Val(Mid(kojindata.shaseinen, 5, 2)) - 1
                 seinen = Val(Mid(kojindata.shaseinen, 3, 2))
                 ' Someone born on the 1st counts from the previous month, and January wraps back
-                ' to December: 050101 under code 4 gives 2022, month 12.
+                ' to December: 050101 under code 5 gives 2022, month 12.
                 If (genen = 0) Then seinen = seinen - 1
                 If seinen = 0 Then
                     kk = kk - 1
@@ -94,8 +94,9 @@ Module Shakaikeisan
                 End If
 
 
-            Case 4
+            Case 4, 5
                 kk = 2018 + Val(Mid(kojindata.shaseinen, 1, 2))
+                If kojindata.shaseigen = 4 Then kk = 1988 + Val(Mid(kojindata.shaseinen, 1, 2))
                 genen = Val(Mid(kojindata.shaseinen, 5, 2)) - 1
                 seinen = Val(Mid(kojindata.shaseinen, 3, 2))
                 If (genen = 0) Then seinen = seinen - 1
@@ -152,7 +153,7 @@ Module Shakaikeisan
         End If
 
 
-        ' Any code other than 3 or 4 leaves kk and kaisi at 0, so the tests below zero
+        ' Any code other than 3 to 5 leaves kk and kaisi at 0, so the tests below zero
         ' nursing-care and health.
         Select Case datateigi.kojindata.shaseigen
 
@@ -173,8 +174,9 @@ Module Shakaikeisan
                     genen = 12
                 End If
 
-            Case 4
+            Case 4, 5
                 kk = 2018 + Val(Mid(datateigi.kojindata.shaseinen, 1, 2))
+                If datateigi.kojindata.shaseigen = 4 Then kk = 1988 + Val(Mid(datateigi.kojindata.shaseinen, 1, 2))
                 seinen = Val(Mid(datateigi.kojindata.shaseinen, 3, 2))
                 sousa = Val(Mid(datateigi.kojindata.shaseinen, 5, 2))
                 kaisi = kk

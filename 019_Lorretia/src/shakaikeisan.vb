@@ -56,7 +56,7 @@ Public Module shakaikeisan
 
         '厚生年金特殊処理（生年月日）
         Select Case kojindata.shaseigen
-            Case 3      '厚生年金　平成
+            Case 3      '厚生年金　昭和
                 ' The age counts from the day before the birthday. A birth on the 1st moves back a
                 ' month, and a January birth moves to December of the previous year. Only the
                 ' month is used afterwards.
@@ -71,10 +71,11 @@ Public Module shakaikeisan
                     wareki = wareki - 1
                     shaseiseki = 12
                 End If
-            Case 4      '厚生年金　令和
+            Case 4, 5      '厚生年金　平成 令和
                 shaseiday = Val(Mid(kojindata.shaseinen, 5, 2)) - 1    '誕生日の１日前
                 shaseiseki = Val(Mid(kojindata.shaseinen, 3, 2))
                 wareki = 2018 + Val(Mid(kojindata.shaseinen, 1, 2))
+                If kojindata.shaseigen = 4 Then wareki = 1988 + Val(Mid(kojindata.shaseinen, 1, 2))
                 If shaseiday = 0 Then
                     shaseiseki = shaseiseki - 1
                     shaseiday = 31
@@ -85,7 +86,7 @@ Public Module shakaikeisan
                 End If
         End Select
         ' Pension stops from the month the adjusted birth date reaches 70: in any later year, or
-        ' in that year once its month is at or before gencnt. A shaseigen other than 3 or 4 leaves
+        ' in that year once its month is at or before gencnt. A shaseigen other than 3 to 5 leaves
         ' wareki at 0, so the premium is always zeroed.
         If wareki + 70 < seireki Then
             kyuyo.kousei = 0
@@ -119,7 +120,7 @@ Public Module shakaikeisan
         End If
 
         Select Case kojindata.shaseigen
-            Case 3      '健康保険　平成
+            Case 3      '健康保険　昭和
                 wareki = 1925 + Val(Mid(kojindata.shaseinen, 1, 2))
                 kaigoseki = Val(Mid(kojindata.shaseinen, 3, 2))
                 kaigomin = Val(Mid(kojindata.shaseinen, 5, 2))
@@ -134,8 +135,9 @@ Public Module shakaikeisan
                     warekikaigomin = 12
                 End If
 
-            Case 4      '健康保険　令和
+            Case 4, 5      '健康保険　平成 令和
                 wareki = 2018 + Val(Mid(kojindata.shaseinen, 1, 2))
+                If kojindata.shaseigen = 4 Then wareki = 1988 + Val(Mid(kojindata.shaseinen, 1, 2))
                 kaigoseki = Val(Mid(kojindata.shaseinen, 3, 2))
                 kaigomin = Val(Mid(kojindata.shaseinen, 5, 2))
 

@@ -206,10 +206,11 @@ getout:
         tukihyo = Val(Mid(shikyuhi, 3, 2))
         '単純に社会支給支給月のみによる
         '特殊処理（生年月日により）
-        If kojindata.shaseigen = 3 Or kojindata.shaseigen = 4 Then      '厚生年金 平成
+        If kojindata.shaseigen = 3 Or kojindata.shaseigen = 4 Or kojindata.shaseigen = 5 Then      '厚生年金 昭和 平成 令和
 
             kenpoyobi = 1925 + Val(Mid(kojindata.shaseinen, 1, 2))
-            If kojindata.shaseigen = 4 Then kenpoyobi = 2018 + Val(Mid(kojindata.shaseinen, 1, 2))
+            If kojindata.shaseigen = 4 Then kenpoyobi = 1988 + Val(Mid(kojindata.shaseinen, 1, 2))
+            If kojindata.shaseigen = 5 Then kenpoyobi = 2018 + Val(Mid(kojindata.shaseinen, 1, 2))
             kaigoyobi = Val(Mid(kojindata.shaseinen, 3, 2))
             gakusyuuraizen = Val(Mid(kojindata.shaseinen, 5, 2))
 

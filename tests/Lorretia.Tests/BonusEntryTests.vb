@@ -146,4 +146,48 @@ Public Class BonusEntryTests
         shakaihokenkeisan()
         Assert.Equal(23160D, shouyo.kenpo)
     End Sub
+
+    ''' <summary>Era codes as on the employee screen: 4 平成 (H1 = 1989), 5 令和 (R1 = 2019).</summary>
+    Private Sub Born(ByVal era As Integer, ByVal yymmdd As String)
+        kaidata.nen = "11"
+        kaidata.shahoku = 1
+        keisantuki = 7
+        shikyuhi = "110710"
+        shahodata(7).kouseiritu = 183
+        shahodata(7).kenporitu = 99.8
+        shahodata(7).kaigoritu = 16
+        kojindata.shaseigen = era
+        kojindata.shaseinen = yymmdd
+    End Sub
+
+    <Fact>
+    Public Sub BonusInsuranceReadsHeiseiAndReiwaBirthYears()
+        NewWorkFolder()
+        shouyo.kazei = 500000
+        shoukeisan.shouyoruikei = 0
+        ' Born H1.04.15: 40 in April 2029, so care is added to July's bonus.
+        Born(4, "010415")
+        shakaihokenkeisan()
+        Assert.Equal(28950D, shouyo.kenpo)
+        ' Born R1.05.15: pension and health are charged.
+        Born(5, "010515")
+        shakaihokenkeisan()
+        Assert.Equal(45750D, shouyo.kousei)
+        Assert.Equal(24950D, shouyo.kenpo)
+    End Sub
+
+    <Fact>
+    Public Sub MonthlyInsuranceReadsHeiseiAndReiwaBirthYears()
+        NewWorkFolder()
+        dummyhyoujunkenpo = 300000
+        dummyhyoujunkousei = 300000
+        Born(4, "010415")
+        shakaikeisan.kenkoukeisan()
+        Assert.Equal(2400D, kyuyo.kaigo)
+        Born(5, "010515")
+        shakaikeisan.kenkoukeisan()
+        shakaikeisan.kouseikeisan()
+        Assert.Equal(14970D, kyuyo.kenpo)
+        Assert.Equal(27450D, kyuyo.kousei)
+    End Sub
 End Class
