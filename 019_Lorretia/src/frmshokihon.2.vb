@@ -139,9 +139,12 @@ Public Class Frmshokihon
 
 
 
+    Private yomikomizumi As Boolean
     Private Sub Suutinyu0_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles suutinyu0.GotFocus
-        ' This reloads every time the field gets focus, so the year total and previous figures are
-        ' rebuilt each time.
+        ' This loads only the first time the field gets focus, so returning to it keeps what was
+        ' typed.
+        If yomikomizumi Then Exit Sub
+        yomikomizumi = True
         Utiwakekeisan(0)
 
         Me.zenkihon.Text = zenkyuyo.kihongaku

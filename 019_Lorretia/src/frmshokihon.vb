@@ -147,12 +147,15 @@ Public Class frmshokihon
                 suutinyu2.Text = datateigi.shouyo.kihonkyu
         End Select
     End Sub
+    Private yomikomizumi As Boolean
     ''' <summary>
-    ''' Runs each time the first field gets focus, so returning to it rereads the data and replaces
-    ''' the amounts on screen.
+    ''' Reads the data only the first time the first field gets focus, so returning to it keeps the
+    ''' amounts typed on screen.
     ''' </summary>
     Private Sub suutinyu0_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles suutinyu0.GotFocus
 
+        If yomikomizumi Then Exit Sub
+        yomikomizumi = True
         utiwakekeisan(0) '基本額落込み
 
         zenkihon.Text = datateigi.zenkyuyo.kihongaku

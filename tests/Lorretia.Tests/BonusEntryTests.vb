@@ -79,6 +79,25 @@ Public Class BonusEntryTests
     End Sub
 
     <Fact>
+    Public Sub ReturningToTheBaseAmountKeepsWhatWasTyped()
+        NewWorkFolder()
+        RegisterCompany()
+        Dim e As Integer = AddEmployee("山田太郎", "ﾔﾏﾀﾞﾀﾛｳ")
+        Dim list = OpenList(1)
+        Fill(list, "suutinyu", CStr(e))
+        PressKey(list, "suutinyu", Keys.Enter)
+        Dim kihon = OpenLorretiaForm("frmshokihon")
+        Fill(kihon, "suutinyu0", "500000")
+        Fill(kihon, "suutinyu1", "2")
+        Ctl(kihon, "suutinyu0").Focus()
+        Application.DoEvents()
+        Assert.Equal(500000.0, Val(Ctl(kihon, "suutinyu0").Text.Replace(",", "")))
+        Assert.Equal(2.0, Val(Ctl(kihon, "suutinyu1").Text))
+        kihon.Dispose()
+        list.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub NoAndCancelLeaveItUnsaved()
         NewWorkFolder()
         RegisterCompany()
