@@ -88,6 +88,9 @@ pagectr:
                 Case 1 '税務署提出用
                     zeimuflag = 1
 
+                    ' Cleared first, as in mode 0: an employee past the file's last record (added after
+                    ' the year-end file was made) reads nothing under Mono, and the error is skipped.
+                    Call Datashoki(10)
                     FileGet(8, nentyoudata, kojindata.shano)
                     If (nentyoudata.nentyouku <> 1) Then
                         Call Genhyounyusen()
@@ -132,6 +135,7 @@ pagectr:
 
                 Case 3 '受給者・税務署
                     nentyoudata.nentyouku = 0
+                    Call Datashoki(10)
                     FileGet(8, nentyoudata, kojindata.shano)
                     If (nentyoudata.nentyouku <> 1) Then
                         Call Genhyounyusen()
@@ -175,6 +179,7 @@ pagectr:
                     zeimuflag = 1
                     nentyoudata.nentyouku = 0
 
+                    Call Datashoki(10)
                     FileGet(8, nentyoudata, kojindata.shano)
                     If (nentyoudata.nentyouku <> 1) Then
                         Call Genhyounyusen()

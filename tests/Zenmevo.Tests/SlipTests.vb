@@ -93,6 +93,28 @@ Public Class SlipTests
         f.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' An employee added after the year-end adjustment has no record in nentyousei.kyu: with pay
+    ''' under 5,000,000 he gets no tax office slip, not one with the previous employee's figures.
+    ''' </summary>
+    <Fact>
+    Public Sub TaxOfficeCopySkipsAnEmployeeAddedAfterTheAdjustment()
+        NewWorkFolder()
+        RegisterCompany()
+        Dim e As Integer = AddEmployee("高橋次郎", "ﾀｶﾊｼｼﾞﾛｳ")
+        EnterSalary(6, e, 5100000)
+        AdjustYearEnd(e)
+        EnterSalary(6, AddEmployee("徴収一郎", "ﾁｮｳｼｭｳｲﾁﾛｳ"), 300000)
+        Dim f = Choose("senbtn1", 2)
+        Dim since = DateTime.Now
+        Answer(DialogResult.OK)
+        Click(f, "insatukaku1")
+        Dim text = Printed(since, "高橋次郎")
+        Assert.Contains("5,100,000", text)
+        Assert.DoesNotContain("徴収一郎", text)
+        f.Dispose()
+    End Sub
+
     ''' <summary>An end number typed below the start prints the start employee alone and ends the job.</summary>
     <Fact>
     Public Sub EndBelowStartPrintsTheStartEmployeeOnly()
