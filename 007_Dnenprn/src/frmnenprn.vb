@@ -1257,9 +1257,7 @@ Public Class frmnenprn
             .hyoujinum(227, 22 + (row * 10), datateigi.goukeinentyoudata.zyuutaku, hyoumoji, 12, lm, tm, sfont, sdrawformat, 0.0, g)
             .hyoujinum(227, 26 + (row * 10), datateigi.goukeinentyoudata.nenshotokuzei, hyoumoji, 12, lm, tm, sfont, sdrawformat, 0.0, g)
             If 6 = 6 Then
-                ' The reduction totals print when the rows hold a reduction, whatever the record
-                ' this call loads (the last employee's) holds.
-                Call gznyusen.gzdatanyusen(31)
+                ' The reduction totals print when the rows hold a reduction.
                 If gznyusen.goukeinenteigendata.genzeigaku <> 0 Then
                     .hyoujinum(247, 22 + (row * 10), gznyusen.goukeinenteigendata.genzeigaku, hyoumoji, 12, lm, tm, sfont, sdrawformat, 0.0, g)
                     .hyoujinum(247, 26 + (row * 10), gznyusen.goukeinenteigendata.nenshotokuzei, hyoumoji, 12, lm, tm, sfont, sdrawformat, 0.0, g)
