@@ -24,6 +24,14 @@ Public Class WageLedgerTests
         Return f
     End Function
 
+    ''' <summary>Prints (OK in the print dialog) and gives the text of 社員1's page.</summary>
+    Private Function PrintFirstPage(ByVal f As Form) As String
+        Dim since = DateTime.Now
+        Answer(DialogResult.OK)
+        Click(f, "Button1")
+        Return PrintedWith(since, "社員1").Split(ChrW(12))(0)
+    End Function
+
     <Fact>
     Public Sub PrintsAPagePerEmployeeWithMonthsAndBonuses()
         Dim f = OpenLedger()
@@ -49,10 +57,7 @@ Public Class WageLedgerTests
     <Fact>
     Public Sub PrintsPayDatesInReiwa()
         Dim f = OpenLedger()
-        Dim since = DateTime.Now
-        Answer(DialogResult.OK)
-        Click(f, "Button1")
-        Dim page = PrintedWith(since, "社員1").Split(ChrW(12))(0)
+        Dim page = PrintFirstPage(f)
         ' Digits of these dates come out of the PDF text as other letters; the era letter and dots stay.
         Assert.Equal(3, Text.RegularExpressions.Regex.Matches(page, "R\S\S\.\S+\.\S+").Count)
         Assert.DoesNotMatch("H\S\S\.\S+\.", page)
@@ -70,10 +75,7 @@ Public Class WageLedgerTests
         Fill(k, "datanyu20", "070930")
         Click(k, "Button1")
         CloseBkisonyu()
-        Dim since = DateTime.Now
-        Answer(DialogResult.OK)
-        Click(f, "Button1")
-        Dim page = PrintedWith(since, "社員1").Split(ChrW(12))(0)
+        Dim page = PrintFirstPage(f)
         Assert.Matches("入社：R\.\S\S\.", page)
         Assert.Matches("退社：R\.\S\S\.", page)
         f.Dispose()

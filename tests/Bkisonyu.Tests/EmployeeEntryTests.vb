@@ -9,6 +9,14 @@ Public Class EmployeeEntryTests
         Return f
     End Function
 
+    ''' <summary>A new company with one employee, 山田太郎, whose entry screen is opened.</summary>
+    Private Function OpenYamada() As Form
+        NewWorkFolder()
+        RegisterCompany()
+        AddEmployee("山田太郎", "ヤマダタロウ")
+        Return OpenEmployee(1)
+    End Function
+
     Private Sub ReadEmployee(ByVal no As Integer)
         kaidatanyusen(1)
         sentakushano = no
@@ -91,10 +99,7 @@ Public Class EmployeeEntryTests
 
     <Fact>
     Public Sub AccountsAreChosenAndAnAccountRenamed()
-        NewWorkFolder()
-        RegisterCompany()
-        AddEmployee("山田太郎", "ヤマダタロウ")
-        Dim k = OpenEmployee(1)
+        Dim k = OpenYamada()
         Click(k, "Button3")
         Dim m = Application.OpenForms("frmkamoku")
         Assert.Equal("832", Ctl(m, "datanyu1").Text)
@@ -121,10 +126,7 @@ Public Class EmployeeEntryTests
 
     <Fact>
     Public Sub PreviousEmployerIsSavedAndCleared()
-        NewWorkFolder()
-        RegisterCompany()
-        AddEmployee("山田太郎", "ヤマダタロウ")
-        Dim k = OpenEmployee(1)
+        Dim k = OpenYamada()
         Click(k, "Button4")
         Dim z = Application.OpenForms("frmzenshoku")
         Fill(z, "zenkainyu", "前職商事")
@@ -152,10 +154,7 @@ Public Class EmployeeEntryTests
 
     <Fact>
     Public Sub TheAccountListPagesToItsLastPageInTheRenameBox()
-        NewWorkFolder()
-        RegisterCompany()
-        AddEmployee("山田太郎", "ヤマダタロウ")
-        Dim k = OpenEmployee(1)
+        Dim k = OpenYamada()
         Click(k, "Button3")
         Dim m = Application.OpenForms("frmkamoku")
         PressKey(m, "datanyu1", Keys.F1)
@@ -169,10 +168,7 @@ Public Class EmployeeEntryTests
 
     <Fact>
     Public Sub TypedAccountCodesAreKeptWhenTheSalaryCodeBoxIsEnteredAgain()
-        NewWorkFolder()
-        RegisterCompany()
-        AddEmployee("山田太郎", "ヤマダタロウ")
-        Dim k = OpenEmployee(1)
+        Dim k = OpenYamada()
         Click(k, "Button3")
         Dim m = Application.OpenForms("frmkamoku")
         Fill(m, "datanyu1", "831")
@@ -185,10 +181,7 @@ Public Class EmployeeEntryTests
 
     <Fact>
     Public Sub PreviousEmployerTypingIsKeptWhenTheNameBoxIsEnteredAgain()
-        NewWorkFolder()
-        RegisterCompany()
-        AddEmployee("山田太郎", "ヤマダタロウ")
-        Dim k = OpenEmployee(1)
+        Dim k = OpenYamada()
         Click(k, "Button4")
         Dim z = Application.OpenForms("frmzenshoku")
         Fill(z, "zenkainyu", "前職商事")

@@ -88,37 +88,29 @@ Public Class YearEndPrintTests
         CloseDnentyou()
     End Sub
 
-    ''' <summary>How often 31,000 stands in the text.</summary>
-    Private Function Count31000(ByVal page As String) As Integer
-        Return Text.RegularExpressions.Regex.Matches(page, "(?<![\d,])31,000").Count
+    ''' <summary>How often 31,000 stands in the list of employees 2 (佐藤花子, reduced) to last.</summary>
+    Private Function Count31000From2To(ByVal last As String) As Integer
+        Dim f As Form = Open()
+        Try
+            ReduceSato()
+            Fill(f, "Textex2", "2")
+            Fill(f, "Textex3", last)
+            Return Text.RegularExpressions.Regex.Matches(Print(f, "insatukakunin1", "年末調整一覧表")(0), "(?<![\d,])31,000").Count
+        Finally
+            f.Dispose()
+        End Try
     End Function
 
     <Fact>
     Public Sub ListTotalsOfTheReductionPrintThoughTheLastEmployeeUsedNone()
-        Dim f As Form = Open()
-        Try
-            ReduceSato()
-            Fill(f, "Textex2", "2")
-            Fill(f, "Textex3", "2")
-            ' Her row and the totals row: 減税額 and 控除しきれない額 31,000 each.
-            Assert.Equal(4, Count31000(Print(f, "insatukakunin1", "年末調整一覧表")(0)))
-        Finally
-            f.Dispose()
-        End Try
+        ' Her row and the totals row: 減税額 and 控除しきれない額 31,000 each.
+        Assert.Equal(4, Count31000From2To("2"))
     End Sub
 
     <Fact>
     Public Sub ListTotalsAddNoReductionForAnUnadjustedEmployee()
-        Dim f As Form = Open()
-        Try
-            ReduceSato()
-            Fill(f, "Textex2", "2")
-            Fill(f, "Textex3", "3")
-            ' 社員ウ (not adjusted) follows her: the totals stay 31,000, not 62,000.
-            Assert.Equal(4, Count31000(Print(f, "insatukakunin1", "年末調整一覧表")(0)))
-        Finally
-            f.Dispose()
-        End Try
+        ' 社員ウ (not adjusted) follows her: the totals stay 31,000, not 62,000.
+        Assert.Equal(4, Count31000From2To("3"))
     End Sub
 
     <Fact>

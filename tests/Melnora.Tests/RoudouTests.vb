@@ -12,6 +12,17 @@ Public Class RoudouTests
         CloseBkisonyu()
     End Sub
 
+    ''' <summary>Shows the summary, prints it (OK in the print dialog) and gives the text printed.</summary>
+    Private Function PrintSummary(ByVal f As Melnora.Frmroudou) As String
+        f.Show()
+        Application.DoEvents()
+        Ctl(f, "Button1").Focus()
+        Dim t = DateTime.Now
+        Answer(DialogResult.OK)
+        Click(f, "Button1")
+        Return PrintedWith(t, "製造経費")
+    End Function
+
     <Fact>
     Public Sub HaiPrintsTheYearWithItsPayAndTotals()
         NewWorkFolder()
@@ -21,13 +32,7 @@ Public Class RoudouTests
         EnterSalary(1, no, 254321)
         EnterBonus(1, no, 400000, #3/31/2025#)
         Dim f As New Melnora.Frmroudou()
-        f.Show()
-        Application.DoEvents()
-        Ctl(f, "Button1").Focus()
-        Dim t = DateTime.Now
-        Answer(DialogResult.OK)
-        Click(f, "Button1")
-        Dim text = PrintedWith(t, "製造経費")
+        Dim text = PrintSummary(f)
         Assert.Matches("7年\s*1月\s+1\s+254,321", text)
         Assert.Matches("賞与\s*7年\s*3月\s+1\s+400,000", text)
         Assert.Matches("合\s+計\s+1\s+654,321", text)
@@ -48,13 +53,7 @@ Public Class RoudouTests
         EnterSalary(1, older, 300000)
         EnterSalary(1, younger, 200000)
         Dim f As New Melnora.Frmroudou()
-        f.Show()
-        Application.DoEvents()
-        Ctl(f, "Button1").Focus()
-        Dim t = DateTime.Now
-        Answer(DialogResult.OK)
-        Click(f, "Button1")
-        Assert.Matches("(?m)7年\s*1月\s+2\s+500,000.*\s1\s+300,000\s*$", PrintedWith(t, "製造経費"))
+        Assert.Matches("(?m)7年\s*1月\s+2\s+500,000.*\s1\s+300,000\s*$", PrintSummary(f))
         Click(f, "Button2")
     End Sub
 End Class
