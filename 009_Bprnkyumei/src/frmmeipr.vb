@@ -453,7 +453,7 @@ Public Class frmmeipr
 
 
     ''' <summary>
-    ''' Draws up to two slips per call and keeps HasMorePages true until shano2 has been drawn.
+    ''' Draws up to two slips per call and keeps HasMorePages true until shano2 (or a later slip) has been drawn.
     ''' </summary>
     Private Sub CsmDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles CsmDocument1.PrintPage
         Dim g As Graphics = e.Graphics
@@ -504,18 +504,18 @@ Public Class frmmeipr
                     row = 0
                 End If
                 ' Two slips go on each sheet. The loop stops after the second slip counted from
-                ' shano1, or at shano2. With shano1=3 and shano2=7 the pages hold 3-4, 5-6 and 7.
-                If (shainbangou - shano1 + 1) Mod 2 = 0 Or shainbangou = shano2 Then
+                ' shano1, or at or past shano2. With shano1=3 and shano2=7 the pages hold 3-4, 5-6 and 7.
+                If (shainbangou - shano1 + 1) Mod 2 = 0 Or shainbangou >= shano2 Then
                     Exit Do
                 End If
                 shainbangou = shainbangou + 1
             Loop
 
 
-            ' Only reaching shano2 ends the job, so shano2 must not be below shano1. At the end
-            ' shainbangou goes back to shano1. Otherwise it moves past the last slip drawn, ready
-            ' for the next page.
-            If shainbangou = shano2 Then
+            ' Reaching or passing shano2 ends the job, so a shano1 above shano2 prints shano1 alone.
+            ' At the end shainbangou goes back to shano1. Otherwise it moves past the last slip
+            ' drawn, ready for the next page.
+            If shainbangou >= shano2 Then
                 shainbangou = shano1
                 e.HasMorePages = False
             Else
@@ -637,7 +637,8 @@ Public Class frmmeipr
         If shano1 > Val(Textex3.Value) Then
             Textex3.Text = Str(shano1)
         End If
-        ' shano2 must not fall below shano1, or the print job never reaches its last page.
+        ' A start number typed again afterwards can still exceed shano2; the print then ends
+        ' after shano1.
         shano2 = Val(Textex3.Value)
     End Sub
 

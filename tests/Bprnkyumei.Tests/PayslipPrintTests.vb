@@ -62,4 +62,27 @@ Public Class PayslipPrintTests
         Click(f, "Button1")
         Assert.Contains("7:50", PrintedWith(since, "日曜出勤者").Replace(" ", ""))
     End Sub
+
+    ''' <summary>A start number typed after a lower end number prints the start employee alone and ends the job.</summary>
+    <Fact>
+    Public Sub StartTypedAboveTheEndPrintsTheStartEmployeeOnly()
+        NewWorkFolder()
+        RegisterCompany()
+        EnterSalary(4, AddEmployee("社員1", "ｼｬｲﾝ"), 250000)
+        EnterSalary(4, AddEmployee("社員2", "ｼｬｲﾝ"), 250000)
+        Dim f As New Bprnkyumei.frmmeipr()
+        f.Show()
+        Application.DoEvents()
+        Fill(f, "Textex1", "4")
+        Fill(f, "Textex2", "1")
+        Fill(f, "Textex3", "1")
+        Fill(f, "Textex2", "2")
+        Ctl(f, "Button1").Focus()
+        Application.DoEvents()
+        Dim printed = NamesPrinted(f)
+        Answer(DialogResult.OK)
+        Click(f, "Button1")
+        Assert.Equal({"社員2"}, printed)
+        f.Dispose()
+    End Sub
 End Class
