@@ -408,12 +408,12 @@ Public Class frmgensenbo
 
             .hyoujitext(23.5, 16.5, sibu, tnyusen, lm, tm, sfont, sdrawformat, 0, g)
 
-            ' The hire date prints only when shanyugen is 4, the year in characters 1-2 of
+            ' The hire date prints only when shanyugen is 5 (令和), the year in characters 1-2 of
             ' shanyusha equals the ledger year, and the month in characters 3-4 is at least 1.
-            If kojindata.shanyugen = 4 And Val(Mid(kojindata.shanyusha, 1, 2)) = Val(kaidata.nen) And Val(Mid(kojindata.shanyusha, 3, 2)) >= 1 Then
+            If kojindata.shanyugen = 5 And Val(Mid(kojindata.shanyusha, 1, 2)) = Val(kaidata.nen) And Val(Mid(kojindata.shanyusha, 3, 2)) >= 1 Then
 
 
-                syuyo = "入社：H." + Mid(kojindata.shanyusha, 1, 2) + "." + Mid(kojindata.shanyusha, 3, 2) + "." + Mid(kojindata.shanyusha, 5, 2)
+                syuyo = "入社：R." + Mid(kojindata.shanyusha, 1, 2) + "." + Mid(kojindata.shanyusha, 3, 2) + "." + Mid(kojindata.shanyusha, 5, 2)
 
             Else
                 syuyo = ""
@@ -422,10 +422,10 @@ Public Class frmgensenbo
             .hyoujitext(40, 4, syuyo, tnyusen, lm, tm, sfont, sdrawformat, 0, g)
 
             ' The same rule applies to the leaving date, using shataigen and shataisha.
-            If kojindata.shataigen = 4 And Val(Mid(kojindata.shataisha, 1, 2)) = Val(kaidata.nen) And Val(Mid(kojindata.shataisha, 3, 2)) >= 1 Then
+            If kojindata.shataigen = 5 And Val(Mid(kojindata.shataisha, 1, 2)) = Val(kaidata.nen) And Val(Mid(kojindata.shataisha, 3, 2)) >= 1 Then
 
 
-                syuyo = "退社：H." + Mid(kojindata.shataisha, 1, 2) + "." + Mid(kojindata.shataisha, 3, 2) + "." + Mid(kojindata.shataisha, 5, 2)
+                syuyo = "退社：R." + Mid(kojindata.shataisha, 1, 2) + "." + Mid(kojindata.shataisha, 3, 2) + "." + Mid(kojindata.shataisha, 5, 2)
 
             Else
                 syuyo = ""

@@ -54,4 +54,32 @@ Public Class LedgerTests
         Click(f, "Button2")
         Assert.True(f.IsDisposed)
     End Sub
+
+    ''' <summary>山田太郎 hired and leaving in 令和7 (era code 5, as 005's entry screen takes it): both dates print with R.</summary>
+    <Fact>
+    Public Sub PrintsHireAndLeaveInReiwa()
+        NewWorkFolder()
+        RegisterCompany()
+        Dim k As Form = OpenEmployee(AddEmployee("山田太郎", "ﾔﾏﾀﾞﾀﾛｳ"))
+        Fill(k, "datanyu17", "5")
+        Fill(k, "datanyu18", "070401")
+        Fill(k, "datanyu19", "5")
+        Fill(k, "datanyu20", "070930")
+        Click(k, "Button1")
+        CloseBkisonyu()
+        Dim f As New Aprngensenbo.frmgensenbo()
+        f.Show()
+        Application.DoEvents()
+        Fill(f, "Textex2", "1")
+        Fill(f, "Textex3", "1")
+        Ctl(f, "Button1").Focus()
+        Application.DoEvents()
+        Dim since As DateTime = DateTime.Now
+        Answer(DialogResult.OK)
+        Click(f, "Button1")
+        Dim page As String = PdfText(Printed(since, "ﾔﾏﾀﾞﾀﾛｳ"))
+        Assert.Matches("入社：R\.\S\S\.", page)
+        Assert.Matches("退社：R\.\S\S\.", page)
+        f.Dispose()
+    End Sub
 End Class
