@@ -603,8 +603,8 @@ Public Class Frmkohokenprn
             If kurikubun(i).kubun = 1 Or kurikubun(i).kubun = 0 Then
                 nyubi = ""
                 Select Case kurikubun(i).shanyugen
-                    ' Only shanyugen 4 sets nyubi. For 1 to 3, nyubi stays empty. A date is shown
-                    ' only when its day part is 1 or more.
+                    ' Only shanyugen 4 (平成) and 5 (令和) set nyubi. For 1 to 3, nyubi stays empty. A
+                    ' date is shown only when its day part is 1 or more.
                     Case 4
                         If Val(Trim(Mid(kurikubun(i).shanyusha, 5, 2))) >= 1 Then
                             nyubi = "平成" & Mid(kurikubun(i).shanyusha, 1, 2) & "年" & Mid(kurikubun(i).shanyusha, 3, 2) & "月" & Mid(kurikubun(i).shanyusha, 5, 2) & "日"
@@ -613,6 +613,11 @@ Public Class Frmkohokenprn
 
                         End If
 
+
+                    Case 5
+                        If Val(Trim(Mid(kurikubun(i).shanyusha, 5, 2))) >= 1 Then
+                            nyubi = "令和" & Mid(kurikubun(i).shanyusha, 1, 2) & "年" & Mid(kurikubun(i).shanyusha, 3, 2) & "月" & Mid(kurikubun(i).shanyusha, 5, 2) & "日"
+                        End If
 
                     Case 1
 
@@ -625,7 +630,7 @@ Public Class Frmkohokenprn
 
                 ' shataisha is YYMMDD: characters 1-2 are the year, 3-4 the month and 5-6 the day.
                 If Val(Trim(Mid(kurikubun(i).shataisha, 5, 2))) >= 1 Then
-                    tainbi = "平成" & Mid(kurikubun(i).shataisha, 1, 2) & "年" & Mid(kurikubun(i).shataisha, 3, 2) & "月" & Mid(kurikubun(i).shataisha, 5, 2) & "日"
+                    tainbi = If(kurikubun(i).shataigen = 5, "令和", "平成") & Mid(kurikubun(i).shataisha, 1, 2) & "年" & Mid(kurikubun(i).shataisha, 3, 2) & "月" & Mid(kurikubun(i).shataisha, 5, 2) & "日"
 
                 Else
                     tainbi = ""

@@ -553,7 +553,7 @@ Public Class frmkohokenprn
             End If
             If kurikubun(i).kubun = 1 Or kurikubun(i).kubun = 0 Then
                 nyusyabi = ""
-                ' Only era code 4 sets the entry date text here.
+                ' Only era codes 4 (平成) and 5 (令和) set the entry date text here.
                 Select Case kurikubun(i).shanyugen
                     Case 1
                     Case 2
@@ -564,9 +564,13 @@ Public Class frmkohokenprn
                         Else
                             nyusyabi = ""
                         End If
+                    Case 5
+                        If Val(Trim(Mid(kurikubun(i).shanyusha, 5, 2))) >= 1 Then
+                            nyusyabi = "令和" & Mid(kurikubun(i).shanyusha, 1, 2) & "年" & Mid(kurikubun(i).shanyusha, 3, 2) & "月" & Mid(kurikubun(i).shanyusha, 5, 2) & "日"
+                        End If
                 End Select
                 If Val(Trim(Mid(kurikubun(i).shataisha, 5, 2))) >= 1 Then
-                    taisyabi = "平成" & Mid(kurikubun(i).shataisha, 1, 2) & "年" & Mid(kurikubun(i).shataisha, 3, 2) & "月" & Mid(kurikubun(i).shataisha, 5, 2) & "日"
+                    taisyabi = If(kurikubun(i).shataigen = 5, "令和", "平成") & Mid(kurikubun(i).shataisha, 1, 2) & "年" & Mid(kurikubun(i).shataisha, 3, 2) & "月" & Mid(kurikubun(i).shataisha, 5, 2) & "日"
                 Else
                     taisyabi = ""
                 End If

@@ -148,6 +148,24 @@ Public Class KohyoujunTests
         Assert.Equal("×", Ctl(p, "kubun0").Text)
     End Sub
 
+    ''' <summary>An employee hired and leaving in 令和7 (era code 5, as 005's entry screen takes it): the list shows both dates as 令和.</summary>
+    <Fact>
+    Public Sub ListShowsHireAndLeaveInReiwa()
+        NewWorkFolder()
+        RegisterCompany()
+        Dim k As Form = OpenEmployee(AddEmployee("令和一郎", "レイワイチロウ"))
+        Fill(k, "datanyu17", "5")
+        Fill(k, "datanyu18", "070401")
+        Fill(k, "datanyu19", "5")
+        Fill(k, "datanyu20", "070930")
+        Click(k, "Button1")
+        CloseBkisonyu()
+        Click(Start(), "Button2")
+        Dim p = Application.OpenForms("frmkohokenprn")
+        Assert.Equal("令和07年04月01日", Ctl(p, "nyunen0").Text)
+        Assert.Equal("令和07年09月30日", Ctl(p, "tainen0").Text)
+    End Sub
+
     <Fact>
     Public Sub GetsugakuHenkoAfterANoticeTakesTheMonthBox()
         Dim p = PrintScreenAfterPay(5, 350000)
