@@ -598,12 +598,12 @@ Partial Public Class Frmgensenhyou
         seinenTuki = sagyou3
         seinenHi = sagyou4
 
-        ' A joining date is recorded only when the era code is 4, the first two digits of
+        ' A joining date is recorded only when the era code is 5 (令和), the first two digits of
         ' shanyusha equal kaidata.nen, and the month digits are at least 1. For example,
         ' "050401" with nen 5 gives kubun 1, month 4, day 1. Val treats non-digits as 0, but
         ' CLng on the day digits raises an exception if they are not numeric.
-        If kojindata.shanyugen = 4 And Val(Mid(kojindata.shanyusha, 1, 2)) = Val(kaidata.nen) And Val(Mid(kojindata.shanyusha, 3, 2)) >= 1 Then
-            If kojindata.shataigen = 4 And Val(Mid(kojindata.shataisha, 1, 2)) = Val(kaidata.nen) And Val(Mid(kojindata.shataisha, 3, 2)) >= 1 Then
+        If kojindata.shanyugen = 5 And Val(Mid(kojindata.shanyusha, 1, 2)) = Val(kaidata.nen) And Val(Mid(kojindata.shanyusha, 3, 2)) >= 1 Then
+            If kojindata.shataigen = 5 And Val(Mid(kojindata.shataisha, 1, 2)) = Val(kaidata.nen) And Val(Mid(kojindata.shataisha, 3, 2)) >= 1 Then
                 nyutaiKubun = 1
                 Dim nyuusyaTuki As Long = CLng(Mid(kojindata.shanyusha, 3, 2))
                 nyutaiNen = kaidata.nen
@@ -621,8 +621,8 @@ Partial Public Class Frmgensenhyou
         ' This runs after the joining block. When the employee both joined and left in the
         ' filing year, these values overwrite the joining values, and the row reports kubun 2
         ' with the leaving date. Both inner branches set the same values.
-        If kojindata.shataigen = 4 And Val(Mid(kojindata.shataisha, 1, 2)) = Val(kaidata.nen) And Val(Mid(kojindata.shataisha, 3, 2)) >= 1 Then
-            If kojindata.shanyugen = 4 And Val(Mid(kojindata.shanyusha, 1, 2)) = Val(kaidata.nen) And Val(Mid(kojindata.shanyusha, 3, 2)) >= 1 Then
+        If kojindata.shataigen = 5 And Val(Mid(kojindata.shataisha, 1, 2)) = Val(kaidata.nen) And Val(Mid(kojindata.shataisha, 3, 2)) >= 1 Then
+            If kojindata.shanyugen = 5 And Val(Mid(kojindata.shanyusha, 1, 2)) = Val(kaidata.nen) And Val(Mid(kojindata.shanyusha, 3, 2)) >= 1 Then
                 nyutaiKubun = 2
                 Dim taisyaTuki As Long = CLng(Mid(kojindata.shataisha, 3, 2))
                 nyutaiNen = kaidata.nen

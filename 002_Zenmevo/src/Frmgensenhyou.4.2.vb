@@ -515,8 +515,8 @@ Partial Public Class Frmgensenhyou
         seiniti = niti
 
         '中途就職
-        If datateigi.kojindata.shanyugen = 4 And Val(Mid(datateigi.kojindata.shanyusha, 1, 2)) = Val(datateigi.kaidata.nen) And Val(Mid(datateigi.kojindata.shanyusha, 3, 2)) >= 1 Then
-            If datateigi.kojindata.shataigen = 4 And Val(Mid(datateigi.kojindata.shataisha, 1, 2)) = Val(datateigi.kaidata.nen) And Val(Mid(datateigi.kojindata.shataisha, 3, 2)) >= 1 Then
+        If datateigi.kojindata.shanyugen = 5 And Val(Mid(datateigi.kojindata.shanyusha, 1, 2)) = Val(datateigi.kaidata.nen) And Val(Mid(datateigi.kojindata.shanyusha, 3, 2)) >= 1 Then
+            If datateigi.kojindata.shataigen = 5 And Val(Mid(datateigi.kojindata.shataisha, 1, 2)) = Val(datateigi.kaidata.nen) And Val(Mid(datateigi.kojindata.shataisha, 3, 2)) >= 1 Then
                 tyuutokubun = 1
                 '月
                 Dim hen As Long = CLng(Mid(datateigi.kojindata.shanyusha, 3, 2))
@@ -536,8 +536,8 @@ Partial Public Class Frmgensenhyou
         End If
 
         '中途退職
-        If datateigi.kojindata.shataigen = 4 And Val(Mid(datateigi.kojindata.shataisha, 1, 2)) = Val(datateigi.kaidata.nen) And Val(Mid(datateigi.kojindata.shataisha, 3, 2)) >= 1 Then
-            If datateigi.kojindata.shanyugen = 4 And Val(Mid(datateigi.kojindata.shanyusha, 1, 2)) = Val(datateigi.kaidata.nen) And Val(Mid(datateigi.kojindata.shanyusha, 3, 2)) >= 1 Then
+        If datateigi.kojindata.shataigen = 5 And Val(Mid(datateigi.kojindata.shataisha, 1, 2)) = Val(datateigi.kaidata.nen) And Val(Mid(datateigi.kojindata.shataisha, 3, 2)) >= 1 Then
+            If datateigi.kojindata.shanyugen = 5 And Val(Mid(datateigi.kojindata.shanyusha, 1, 2)) = Val(datateigi.kaidata.nen) And Val(Mid(datateigi.kojindata.shanyusha, 3, 2)) >= 1 Then
                 tyuutokubun = 2
                 '月
                 Dim hen As Long = CLng(Mid(datateigi.kojindata.shataisha, 3, 2))

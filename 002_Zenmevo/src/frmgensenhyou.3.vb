@@ -536,11 +536,11 @@ Partial Public Class frmgensenhyou
         seinen = Mid(kojindata.shaseinen, 1, 2)
         seituki = Mid(kojindata.shaseinen, 3, 2)
         seibi = Mid(kojindata.shaseinen, 5, 2)
-        ' A hire counts only when shanyugen is 4, the first two characters of shanyusha equal
+        ' A hire counts only when shanyugen is 5 (令和), the first two characters of shanyusha equal
         ' the current year, and the month characters are at least 1. Both inner branches set
         ' the same values; the split only records the case.
-        If kojindata.shanyugen = 4 And Val(Mid(kojindata.shanyusha, 1, 2)) = Val(kaidata.nen) And Val(Mid(kojindata.shanyusha, 3, 2)) >= 1 Then
-            If kojindata.shataigen = 4 And Val(Mid(kojindata.shataisha, 1, 2)) = Val(kaidata.nen) And Val(Mid(kojindata.shataisha, 3, 2)) >= 1 Then
+        If kojindata.shanyugen = 5 And Val(Mid(kojindata.shanyusha, 1, 2)) = Val(kaidata.nen) And Val(Mid(kojindata.shanyusha, 3, 2)) >= 1 Then
+            If kojindata.shataigen = 5 And Val(Mid(kojindata.shataisha, 1, 2)) = Val(kaidata.nen) And Val(Mid(kojindata.shataisha, 3, 2)) >= 1 Then
                 '同年に入社と退社
                 nyutaikubun = 1
                 ' Mid returns text, and the assignment to Long converts it, so "04" becomes 4.
@@ -564,8 +564,8 @@ Partial Public Class frmgensenhyou
         ' This check runs after the hire check. When an employee both joins and leaves in the
         ' year, nyutaikubun ends as 2 and the leave month and day overwrite the hire date. Moving
         ' this block above the hire check would change that result.
-        If kojindata.shataigen = 4 And Val(Mid(kojindata.shataisha, 1, 2)) = Val(kaidata.nen) And Val(Mid(kojindata.shataisha, 3, 2)) >= 1 Then
-            If kojindata.shanyugen = 4 And Val(Mid(kojindata.shanyusha, 1, 2)) = Val(kaidata.nen) And Val(Mid(kojindata.shanyusha, 3, 2)) >= 1 Then
+        If kojindata.shataigen = 5 And Val(Mid(kojindata.shataisha, 1, 2)) = Val(kaidata.nen) And Val(Mid(kojindata.shataisha, 3, 2)) >= 1 Then
+            If kojindata.shanyugen = 5 And Val(Mid(kojindata.shanyusha, 1, 2)) = Val(kaidata.nen) And Val(Mid(kojindata.shanyusha, 3, 2)) >= 1 Then
                 '同年に入社と退社
                 nyutaikubun = 2
                 atai = Mid(kojindata.shataisha, 3, 2)

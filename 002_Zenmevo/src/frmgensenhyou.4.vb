@@ -524,8 +524,8 @@ Partial Public Class frmgensenhyou
         ' shanyusha is read as two-digit parts: year at 1-2, month at 3-4, day at 5-6. Val
         ' compares the year numerically, so "05" matches 5. The month and day pass through the
         ' Long shanyuku, so "03" is written as 3.
-        If datateigi.kojindata.shanyugen = 4 And Val(Mid(datateigi.kojindata.shanyusha, 1, 2)) = Val(datateigi.kaidata.nen) And Val(Mid(datateigi.kojindata.shanyusha, 3, 2)) >= 1 Then
-            If datateigi.kojindata.shataigen = 4 And Val(Mid(datateigi.kojindata.shataisha, 1, 2)) = Val(datateigi.kaidata.nen) And Val(Mid(datateigi.kojindata.shataisha, 3, 2)) >= 1 Then
+        If datateigi.kojindata.shanyugen = 5 And Val(Mid(datateigi.kojindata.shanyusha, 1, 2)) = Val(datateigi.kaidata.nen) And Val(Mid(datateigi.kojindata.shanyusha, 3, 2)) >= 1 Then
+            If datateigi.kojindata.shataigen = 5 And Val(Mid(datateigi.kojindata.shataisha, 1, 2)) = Val(datateigi.kaidata.nen) And Val(Mid(datateigi.kojindata.shataisha, 3, 2)) >= 1 Then
                 nyusha = 1
                 shanyuku = Mid(datateigi.kojindata.shanyusha, 3, 2)
                 shanyunen = datateigi.kaidata.nen
@@ -545,8 +545,8 @@ Partial Public Class frmgensenhyou
         ' This block runs after the start-date block. If both the start and leave dates fall in
         ' kaidata.nen, the leave date overwrites them and nyusha ends as 2. Both branches here,
         ' and the two branches above, assign the same values.
-        If datateigi.kojindata.shataigen = 4 And Val(Mid(datateigi.kojindata.shataisha, 1, 2)) = Val(datateigi.kaidata.nen) And Val(Mid(datateigi.kojindata.shataisha, 3, 2)) >= 1 Then
-            If datateigi.kojindata.shanyugen = 4 And Val(Mid(datateigi.kojindata.shanyusha, 1, 2)) = Val(datateigi.kaidata.nen) And Val(Mid(datateigi.kojindata.shanyusha, 3, 2)) >= 1 Then
+        If datateigi.kojindata.shataigen = 5 And Val(Mid(datateigi.kojindata.shataisha, 1, 2)) = Val(datateigi.kaidata.nen) And Val(Mid(datateigi.kojindata.shataisha, 3, 2)) >= 1 Then
+            If datateigi.kojindata.shanyugen = 5 And Val(Mid(datateigi.kojindata.shanyusha, 1, 2)) = Val(datateigi.kaidata.nen) And Val(Mid(datateigi.kojindata.shanyusha, 3, 2)) >= 1 Then
                 nyusha = 2
                 shanyuku = Mid(datateigi.kojindata.shataisha, 3, 2)
                 shanyunen = datateigi.kaidata.nen

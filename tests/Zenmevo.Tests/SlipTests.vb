@@ -32,6 +32,18 @@ Public Class SlipTests
         Return f
     End Function
 
+    ''' <summary>Writes 国税.csv, then 地方税.csv, for employees 1 to 2 (the mode button, the range, CSV書き込み).</summary>
+    Private Function WriteBothCsvs() As Zenmevo.frmgensenhyou
+        Dim f = Choose("senbtn6", 2)
+        Click(f, "Button3")
+        Click(f, "senbtn7")
+        Fill(f, "suutinyu0", "1")
+        Fill(f, "suutinyu1", "2")
+        Ctl(f, "Button3").Focus()
+        Click(f, "Button3")
+        Return f
+    End Function
+
     ''' <summary>The text of the PDF printed since then that holds the marker (other programs may print meanwhile).</summary>
     Private Function Printed(ByVal since As DateTime, ByVal marker As String) As String
         For i As Integer = 1 To 60
@@ -62,13 +74,7 @@ Public Class SlipTests
     <Fact>
     Public Sub WritesTheNationalAndLocalTaxCsv()
         MakeYear()
-        Dim f = Choose("senbtn6", 2)
-        Click(f, "Button3")
-        Click(f, "senbtn7")
-        Fill(f, "suutinyu0", "1")
-        Fill(f, "suutinyu1", "2")
-        Ctl(f, "Button3").Focus()
-        Click(f, "Button3")
+        Dim f = WriteBothCsvs()
         Dim kokuzei = File.ReadAllText(Fname & "\国税.csv", Text.Encoding.UTF8)
         Dim chihou = File.ReadAllText(Fname & "\地方税.csv", Text.Encoding.UTF8)
         Assert.DoesNotContain("徴収一郎", kokuzei)
@@ -76,6 +82,21 @@ Public Class SlipTests
         Assert.Contains("5100000", kokuzei)
         Assert.Contains("徴収一郎", chihou)
         Assert.Contains("高橋次郎", chihou)
+        f.Dispose()
+    End Sub
+
+    ''' <summary>高橋次郎 hired 令和7年4月1日 (era code 5, as 005's entry screen takes it): both CSVs mark 中途就職 1 with 7, 4, 1.</summary>
+    <Fact>
+    Public Sub BothCsvsMarkAHireInReiwa()
+        MakeYear()
+        Dim k As Form = OpenEmployee(2)
+        Fill(k, "datanyu17", "5")
+        Fill(k, "datanyu18", "070401")
+        Click(k, "Button1")
+        CloseBkisonyu()
+        Dim f = WriteBothCsvs()
+        Assert.Contains(",1,""7 "",4,1,", File.ReadAllText(Fname & "\国税.csv", Text.Encoding.UTF8))
+        Assert.Contains(",1,""7 "",4,1,", File.ReadAllLines(Fname & "\地方税.csv", Text.Encoding.UTF8).Last())
         f.Dispose()
     End Sub
 
