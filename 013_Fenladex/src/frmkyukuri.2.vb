@@ -210,9 +210,13 @@ Public Class Frmkyukuri
     End Sub
     Private Sub Button50_Click(sender As Object, e As EventArgs) Handles Button50.Click
         Dim filenm As String = ""
+        ' The overwrite path points Fname and the next year's databasho.txt at the next year's
+        ' data before writing it, and records the location in 7kyuyodatabasho.txt as well.
+        Fname = kuriname
+        FileOpen(1, HDdrv & "\Ginkyuyo\" & Trim(Str(CInt(kaidata.nen + 1))) & "kyuyo\databasho.txt", OpenMode.Output)
+        Write(1, Fname)
+        FileClose(1)
         Kakikomi()
-        ' The overwrite path records the location in 7kyuyodatabasho.txt, not in the per-year
-        ' databasho.txt.
         filenm = HDdrv & "\Ginkyuyo\7kyuyodatabasho.txt"
         FileOpen(1, filenm, OpenMode.Output)
         Write(1, Fname)
@@ -270,9 +274,11 @@ Public Class Frmkyukuri
                 If Directory.Exists(kuriname) = True Then
                     Panel3.Visible = True
                     sentaku = True
+                    Exit Sub
                 End If
             End If
-            ' The data-location file for the new year is written whatever branch was taken above.
+            ' The data-location file for the new year is written here only for a new folder; on
+            ' overwrite Button50 writes it.
             ' Write stores the path in double quotes.
             filenm = HDdrv & "\Ginkyuyo\" & yyyy & "kyuyo\databasho.txt"
             Fname = kuriname

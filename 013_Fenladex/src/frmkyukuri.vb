@@ -233,11 +233,15 @@ Public Class frmkyukuri
 
     End Sub
     ''' <summary>
-    ''' Overwrite path. It saves the data, then records Fname in 7kyuyodatabasho.txt. Write puts the
-    ''' string in quotes.
+    ''' Overwrite path. It points Fname and the next year's databasho.txt at the next year's data,
+    ''' saves the data, then records Fname in 7kyuyodatabasho.txt. Write puts the string in quotes.
     ''' </summary>
     Private Sub Button50_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button50.Click
         Dim ffname As String = ""
+        Fname = kuriname
+        FileOpen(1, HDdrv & "\Ginkyuyo\" & Trim(Str(kaidata.nen + 1)) & "kyuyo\databasho.txt", OpenMode.Output)
+        Write(1, Fname)
+        FileClose(1)
         Call kakikomi()
         ffname = HDdrv & "\Ginkyuyo\7kyuyodatabasho.txt"
         FileOpen(1, ffname, OpenMode.Output)
@@ -279,7 +283,8 @@ Public Class frmkyukuri
     End Sub
 
     ''' <summary>
-    ''' Creates the next year's folder and data location, then records that location.
+    ''' Creates the next year's folder and data location, then records that location. When the
+    ''' location already holds data, it only asks (Panel3); Button50 writes and records it.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim year As Integer
@@ -300,7 +305,7 @@ Public Class frmkyukuri
                 System.IO.Directory.CreateDirectory(strfoldname)
             End If
             ' A new data location has no data yet, so it is written straight away. An existing one
-            ' shows Panel3 and asks whether to overwrite.
+            ' shows Panel3 and asks whether to overwrite, and nothing more is done here.
             If System.IO.Directory.Exists(kuriname) = False Then
                 System.IO.Directory.CreateDirectory(kuriname)
                 'データがないとき
@@ -309,6 +314,7 @@ Public Class frmkyukuri
                 Me.Dispose()
             ElseIf System.IO.Directory.Exists(kuriname) = True Then
                 Panel3.Visible = True
+                Exit Sub
             End If
 
             ' databasho.txt in the next year's folder stores where that year's data lives.

@@ -90,10 +90,12 @@ Public Class CarryOverTests
         Click(Open(), "Button1")
         Dim f = Open()
         Click(f, "kubun0")
+        File.WriteAllText("C:\Ginkyuyo\8kyuyo\databasho.txt", """C:\Ginkyuyo\8kyuyo\他社"",")     ' another company's carry-over
         Click(f, "Button1")
         Assert.True(Ctl(f, "Panel3").Visible)
         Click(f, "Button51")        ' 中止
         Assert.True(f.IsDisposed)
+        Assert.Equal("C:\Ginkyuyo\8kyuyo\他社", ReadDatabasho("C:\Ginkyuyo\8kyuyo\databasho.txt"))
         Fname = NextYear
         kaidatanyusen(1)
         Assert.Equal(2, kaidata.maxsha)
@@ -102,6 +104,7 @@ Public Class CarryOverTests
         Click(f, "Button1")
         Click(f, "Button50")        ' 上書き
         Assert.True(f.IsDisposed)
+        Assert.Equal(NextYear, ReadDatabasho("C:\Ginkyuyo\8kyuyo\databasho.txt"))
         drvkakunin()
         Assert.Equal("C:\Ginkyuyo\7kyuyo\テスト商", Fname)
         Fname = NextYear
