@@ -130,12 +130,16 @@ Public Class Frmkyukuri
                         Else
                             shanyunyu = ""
                         End If
+                    Case 5
+                        If Val(Trim(Mid(kurikubun(no).shanyusha, 5, 2))) >= 1 Then
+                            shanyunyu = "令和" & Mid(kurikubun(no).shanyusha, 1, 2) & "年" & Mid(kurikubun(no).shanyusha, 3, 2) & "月" & Mid(kurikubun(no).shanyusha, 5, 2) & "日"
+                        End If
                     Case 1
                     Case 2
                     Case 3
                 End Select
                 If Val(Trim(Mid(kurikubun(no).shataisha, 5, 2))) >= 1 Then
-                    shataisyok = "平成" & Mid(kurikubun(no).shataisha, 1, 2) & "年" & Mid(kurikubun(no).shataisha, 3, 2) & "月" & Mid(kurikubun(no).shataisha, 5, 2) & "日"
+                    shataisyok = If(kurikubun(no).shataigen = 5, "令和", "平成") & Mid(kurikubun(no).shataisha, 1, 2) & "年" & Mid(kurikubun(no).shataisha, 3, 2) & "月" & Mid(kurikubun(no).shataisha, 5, 2) & "日"
                 Else
                     shataisyok = ""
                 End If

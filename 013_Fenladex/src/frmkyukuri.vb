@@ -138,7 +138,7 @@ Public Class frmkyukuri
             End If
 
             If (kurikubun(lp).kubun = 1) Or (kurikubun(lp).kubun = 0) Then
-                ' The entry date is formatted only when shanyugen is 4.
+                ' The entry date is formatted only when shanyugen is 4 (平成) or 5 (令和).
                 nyuusya = ""
                 Select Case kurikubun(lp).shanyugen
                     Case 1
@@ -153,10 +153,14 @@ Public Class frmkyukuri
                         Else
                             nyuusya = ""
                         End If
+                    Case 5
+                        If Val(Trim(Mid(kurikubun(lp).shanyusha, 5, 2))) >= 1 Then
+                            nyuusya = "令和" & Mid(kurikubun(lp).shanyusha, 1, 2) & "年" & Mid(kurikubun(lp).shanyusha, 3, 2) & "月" & Mid(kurikubun(lp).shanyusha, 5, 2) & "日"
+                        End If
                 End Select
 
                 If Val(Trim(Mid(kurikubun(lp).shataisha, 5, 2))) >= 1 Then
-                    taisyoku = "平成" & Mid(kurikubun(lp).shataisha, 1, 2) & "年" & Mid(kurikubun(lp).shataisha, 3, 2) & "月" & Mid(kurikubun(lp).shataisha, 5, 2) & "日"
+                    taisyoku = If(kurikubun(lp).shataigen = 5, "令和", "平成") & Mid(kurikubun(lp).shataisha, 1, 2) & "年" & Mid(kurikubun(lp).shataisha, 3, 2) & "月" & Mid(kurikubun(lp).shataisha, 5, 2) & "日"
                 Else
                     taisyoku = ""
                 End If

@@ -5,7 +5,7 @@ Imports Xunit
 Public Class CarryOverTests
     Private Const NextYear As String = "C:\Ginkyuyo\8kyuyo\テスト商"
 
-    ''' <summary>A company with employees 社員1.. of whom 社員2 retired (a retirement date through 005's entry screen).</summary>
+    ''' <summary>A company with employees 社員1.. of whom 社員2 was hired in 令和6 and retired in 令和7 (era code 5 through 005's entry screen).</summary>
     Private Sub Company(ByVal employees As Integer)
         NewWorkFolder()
         RegisterCompany()
@@ -14,6 +14,8 @@ Public Class CarryOverTests
         Next
         If employees < 2 Then Return
         Dim k As Form = OpenEmployee(2)
+        Fill(k, "datanyu17", "5")
+        Fill(k, "datanyu18", "060401")
         Fill(k, "datanyu19", "5")
         Fill(k, "datanyu20", "070331")
         Click(k, "Button1")
@@ -48,6 +50,8 @@ Public Class CarryOverTests
         Dim f = Open()
         Assert.Equal("○", Ctl(f, "kubun0").Text)
         Assert.Equal("×", Ctl(f, "kubun1").Text)
+        Assert.Equal("令和06年04月01日", Ctl(f, "nyunen1").Text)
+        Assert.Equal("令和07年03月31日", Ctl(f, "tainen1").Text)
         Assert.Equal("社員1", Trim(Ctl(f, "simei0").Text))
         Click(f, "kubun0")
         Assert.Equal("×", Ctl(f, "kubun0").Text)
