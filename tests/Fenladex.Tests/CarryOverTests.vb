@@ -13,13 +13,7 @@ Public Class CarryOverTests
             AddEmployee("社員" & i, "ｼｬｲﾝ")
         Next
         If employees < 2 Then Return
-        Dim k As Form = OpenEmployee(2)
-        Fill(k, "datanyu17", "5")
-        Fill(k, "datanyu18", "060401")
-        Fill(k, "datanyu19", "5")
-        Fill(k, "datanyu20", "070331")
-        Click(k, "Button1")
-        CloseBkisonyu()
+        EnterHireAndLeave(2, "5", "060401", "070331")
     End Sub
 
     Private Function Open() As Fenladex.frmkyukuri

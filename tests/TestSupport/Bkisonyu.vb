@@ -37,6 +37,19 @@ Public Module BkisonyuSupport
         Return Application.OpenForms("frmkiso")
     End Function
 
+    ''' <summary>On 005's entry screen, gives employee no a hire date and, unless leaving is "", a leave date: the era code (5 令和) and YYMMDD.</summary>
+    Public Sub EnterHireAndLeave(ByVal no As Integer, ByVal era As String, ByVal hired As String, Optional ByVal leaving As String = "")
+        Dim k As Form = OpenEmployee(no)
+        Fill(k, "datanyu17", era)
+        Fill(k, "datanyu18", hired)
+        If leaving <> "" Then
+            Fill(k, "datanyu19", era)
+            Fill(k, "datanyu20", leaving)
+        End If
+        Click(k, "Button1")
+        CloseBkisonyu()
+    End Sub
+
     ''' <summary>Closes the screens of 005 still open (the list is hidden, not closed, by the program).</summary>
     Public Sub CloseBkisonyu()
         For Each fm As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Assembly Is GetType(Bkisonyu.frmnamae).Assembly).ToList()

@@ -89,11 +89,7 @@ Public Class SlipTests
     <Fact>
     Public Sub BothCsvsMarkAHireInReiwa()
         MakeYear()
-        Dim k As Form = OpenEmployee(2)
-        Fill(k, "datanyu17", "5")
-        Fill(k, "datanyu18", "070401")
-        Click(k, "Button1")
-        CloseBkisonyu()
+        EnterHireAndLeave(2, "5", "070401")
         Dim f = WriteBothCsvs()
         Assert.Contains(",1,""7 "",4,1,", File.ReadAllText(Fname & "\国税.csv", Text.Encoding.UTF8))
         Assert.Contains(",1,""7 "",4,1,", File.ReadAllLines(Fname & "\地方税.csv", Text.Encoding.UTF8).Last())
