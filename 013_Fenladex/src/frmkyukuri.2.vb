@@ -122,17 +122,13 @@ Public Class Frmkyukuri
             If kurikubun(no).kubun = 1 Or kurikubun(no).kubun = 0 Then
                 shanyunyu = ""
                 Select Case kurikubun(no).shanyugen
-                    Case 4
+                    Case 4, 5
                         ' The date text is YYMMDD by position, so "310415" shows as 平成31年04月15日. A
                         ' day part below 1, such as zeros or blanks, leaves the cell empty.
                         If Val(Trim(Mid(kurikubun(no).shanyusha, 5, 2))) >= 1 Then
-                            shanyunyu = "平成" & Mid(kurikubun(no).shanyusha, 1, 2) & "年" & Mid(kurikubun(no).shanyusha, 3, 2) & "月" & Mid(kurikubun(no).shanyusha, 5, 2) & "日"
+                            shanyunyu = If(kurikubun(no).shanyugen = 5, "令和", "平成") & Mid(kurikubun(no).shanyusha, 1, 2) & "年" & Mid(kurikubun(no).shanyusha, 3, 2) & "月" & Mid(kurikubun(no).shanyusha, 5, 2) & "日"
                         Else
                             shanyunyu = ""
-                        End If
-                    Case 5
-                        If Val(Trim(Mid(kurikubun(no).shanyusha, 5, 2))) >= 1 Then
-                            shanyunyu = "令和" & Mid(kurikubun(no).shanyusha, 1, 2) & "年" & Mid(kurikubun(no).shanyusha, 3, 2) & "月" & Mid(kurikubun(no).shanyusha, 5, 2) & "日"
                         End If
                     Case 1
                     Case 2

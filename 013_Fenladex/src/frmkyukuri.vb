@@ -144,18 +144,14 @@ Public Class frmkyukuri
                     Case 1
                     Case 2
                     Case 3
-                    Case 4
+                    Case 4, 5
                         ' Dates are held as six characters: two for the year, two for the month,
                         ' two for the day. A day below 1 (blank or "00") counts as no date. For
                         ' example, "310401" becomes "平成31年04月01日".
                         If Val(Trim(Mid(kurikubun(lp).shanyusha, 5, 2))) >= 1 Then
-                            nyuusya = "平成" & Mid(kurikubun(lp).shanyusha, 1, 2) & "年" & Mid(kurikubun(lp).shanyusha, 3, 2) & "月" & Mid(kurikubun(lp).shanyusha, 5, 2) & "日"
+                            nyuusya = If(kurikubun(lp).shanyugen = 5, "令和", "平成") & Mid(kurikubun(lp).shanyusha, 1, 2) & "年" & Mid(kurikubun(lp).shanyusha, 3, 2) & "月" & Mid(kurikubun(lp).shanyusha, 5, 2) & "日"
                         Else
                             nyuusya = ""
-                        End If
-                    Case 5
-                        If Val(Trim(Mid(kurikubun(lp).shanyusha, 5, 2))) >= 1 Then
-                            nyuusya = "令和" & Mid(kurikubun(lp).shanyusha, 1, 2) & "年" & Mid(kurikubun(lp).shanyusha, 3, 2) & "月" & Mid(kurikubun(lp).shanyusha, 5, 2) & "日"
                         End If
                 End Select
 

@@ -95,8 +95,7 @@ Module Shakaikeisan
 
 
             Case 4, 5
-                kk = 2018 + Val(Mid(kojindata.shaseinen, 1, 2))
-                If kojindata.shaseigen = 4 Then kk = 1988 + Val(Mid(kojindata.shaseinen, 1, 2))
+                kk = If(kojindata.shaseigen = 4, 1988, 2018) + Val(Mid(kojindata.shaseinen, 1, 2))
                 genen = Val(Mid(kojindata.shaseinen, 5, 2)) - 1
                 seinen = Val(Mid(kojindata.shaseinen, 3, 2))
                 If (genen = 0) Then seinen = seinen - 1
@@ -175,8 +174,7 @@ Module Shakaikeisan
                 End If
 
             Case 4, 5
-                kk = 2018 + Val(Mid(datateigi.kojindata.shaseinen, 1, 2))
-                If datateigi.kojindata.shaseigen = 4 Then kk = 1988 + Val(Mid(datateigi.kojindata.shaseinen, 1, 2))
+                kk = If(datateigi.kojindata.shaseigen = 4, 1988, 2018) + Val(Mid(datateigi.kojindata.shaseinen, 1, 2))
                 seinen = Val(Mid(datateigi.kojindata.shaseinen, 3, 2))
                 sousa = Val(Mid(datateigi.kojindata.shaseinen, 5, 2))
                 kaisi = kk

@@ -74,8 +74,7 @@ Public Module shakaikeisan
             Case 4, 5      '厚生年金　平成 令和
                 shaseiday = Val(Mid(kojindata.shaseinen, 5, 2)) - 1    '誕生日の１日前
                 shaseiseki = Val(Mid(kojindata.shaseinen, 3, 2))
-                wareki = 2018 + Val(Mid(kojindata.shaseinen, 1, 2))
-                If kojindata.shaseigen = 4 Then wareki = 1988 + Val(Mid(kojindata.shaseinen, 1, 2))
+                wareki = If(kojindata.shaseigen = 4, 1988, 2018) + Val(Mid(kojindata.shaseinen, 1, 2))
                 If shaseiday = 0 Then
                     shaseiseki = shaseiseki - 1
                     shaseiday = 31
@@ -136,8 +135,7 @@ Public Module shakaikeisan
                 End If
 
             Case 4, 5      '健康保険　平成 令和
-                wareki = 2018 + Val(Mid(kojindata.shaseinen, 1, 2))
-                If kojindata.shaseigen = 4 Then wareki = 1988 + Val(Mid(kojindata.shaseinen, 1, 2))
+                wareki = If(kojindata.shaseigen = 4, 1988, 2018) + Val(Mid(kojindata.shaseinen, 1, 2))
                 kaigoseki = Val(Mid(kojindata.shaseinen, 3, 2))
                 kaigomin = Val(Mid(kojindata.shaseinen, 5, 2))
 

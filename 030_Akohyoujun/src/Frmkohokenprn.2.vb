@@ -605,19 +605,14 @@ Public Class Frmkohokenprn
                 Select Case kurikubun(i).shanyugen
                     ' Only shanyugen 4 (平成) and 5 (令和) set nyubi. For 1 to 3, nyubi stays empty. A
                     ' date is shown only when its day part is 1 or more.
-                    Case 4
+                    Case 4, 5
                         If Val(Trim(Mid(kurikubun(i).shanyusha, 5, 2))) >= 1 Then
-                            nyubi = "平成" & Mid(kurikubun(i).shanyusha, 1, 2) & "年" & Mid(kurikubun(i).shanyusha, 3, 2) & "月" & Mid(kurikubun(i).shanyusha, 5, 2) & "日"
+                            nyubi = If(kurikubun(i).shanyugen = 5, "令和", "平成") & Mid(kurikubun(i).shanyusha, 1, 2) & "年" & Mid(kurikubun(i).shanyusha, 3, 2) & "月" & Mid(kurikubun(i).shanyusha, 5, 2) & "日"
                         Else
                             nyubi = ""
 
                         End If
 
-
-                    Case 5
-                        If Val(Trim(Mid(kurikubun(i).shanyusha, 5, 2))) >= 1 Then
-                            nyubi = "令和" & Mid(kurikubun(i).shanyusha, 1, 2) & "年" & Mid(kurikubun(i).shanyusha, 3, 2) & "月" & Mid(kurikubun(i).shanyusha, 5, 2) & "日"
-                        End If
 
                     Case 1
 

@@ -558,15 +558,11 @@ Public Class frmkohokenprn
                     Case 1
                     Case 2
                     Case 3
-                    Case 4
+                    Case 4, 5
                         If Val(Trim(Mid(kurikubun(i).shanyusha, 5, 2))) >= 1 Then
-                            nyusyabi = "平成" & Mid(kurikubun(i).shanyusha, 1, 2) & "年" & Mid(kurikubun(i).shanyusha, 3, 2) & "月" & Mid(kurikubun(i).shanyusha, 5, 2) & "日"
+                            nyusyabi = If(kurikubun(i).shanyugen = 5, "令和", "平成") & Mid(kurikubun(i).shanyusha, 1, 2) & "年" & Mid(kurikubun(i).shanyusha, 3, 2) & "月" & Mid(kurikubun(i).shanyusha, 5, 2) & "日"
                         Else
                             nyusyabi = ""
-                        End If
-                    Case 5
-                        If Val(Trim(Mid(kurikubun(i).shanyusha, 5, 2))) >= 1 Then
-                            nyusyabi = "令和" & Mid(kurikubun(i).shanyusha, 1, 2) & "年" & Mid(kurikubun(i).shanyusha, 3, 2) & "月" & Mid(kurikubun(i).shanyusha, 5, 2) & "日"
                         End If
                 End Select
                 If Val(Trim(Mid(kurikubun(i).shataisha, 5, 2))) >= 1 Then
