@@ -12,6 +12,18 @@ Public Class LedgerTests
         Throw New Xunit.Sdk.XunitException("nothing printed with " & text)
     End Function
 
+    ''' <summary>Prints employees 1 to last (OK in the print dialog) and gives the PDF, found by 山田太郎's kana.</summary>
+    Private Function PrintFrom1To(ByVal f As Form, ByVal last As String) As String
+        Fill(f, "Textex2", "1")
+        Fill(f, "Textex3", last)
+        Ctl(f, "Button1").Focus()
+        Application.DoEvents()
+        Dim since As DateTime = DateTime.Now
+        Answer(DialogResult.OK)
+        Click(f, "Button1")
+        Return Printed(since, "ﾔﾏﾀﾞﾀﾛｳ")
+    End Function
+
     <Fact>
     Public Sub PrintsOnePagePerEmployeeOfTheRange()
         NewWorkFolder()
@@ -34,15 +46,8 @@ Public Class LedgerTests
         Assert.StartsWith(" 11.", Ctl(f, "lblnamae1").Text)
         PressKey(f, "Textex2", Keys.Left)
         Assert.Contains("山田太郎", Ctl(f, "lblnamae1").Text)
-        Fill(f, "Textex2", "1")
-        Fill(f, "Textex3", "2")
-        Ctl(f, "Button1").Focus()
-        Application.DoEvents()
 
-        Dim since As DateTime = DateTime.Now
-        Answer(DialogResult.OK)
-        Click(f, "Button1")
-        Dim pdf As String = Printed(since, "ﾔﾏﾀﾞﾀﾛｳ")
+        Dim pdf As String = PrintFrom1To(f, "2")
         Assert.Equal(2, PdfPages(pdf))
         Dim pages() As String = PdfText(pdf).Split(ChrW(12))
         Assert.Contains("山田太郎", pages(0))
@@ -64,14 +69,7 @@ Public Class LedgerTests
         Dim f As New Aprngensenbo.frmgensenbo()
         f.Show()
         Application.DoEvents()
-        Fill(f, "Textex2", "1")
-        Fill(f, "Textex3", "1")
-        Ctl(f, "Button1").Focus()
-        Application.DoEvents()
-        Dim since As DateTime = DateTime.Now
-        Answer(DialogResult.OK)
-        Click(f, "Button1")
-        Dim page As String = PdfText(Printed(since, "ﾔﾏﾀﾞﾀﾛｳ"))
+        Dim page As String = PdfText(PrintFrom1To(f, "1"))
         Assert.Matches("入社：R\.\S\S\.", page)
         Assert.Matches("退社：R\.\S\S\.", page)
         f.Dispose()

@@ -2,6 +2,23 @@ Imports Xunit
 
 ''' <summary>009 Bprnkyumei: the month's payslips, two a page, for the employees with a saved record.</summary>
 Public Class PayslipPrintTests
+    ''' <summary>The print screen with the month typed.</summary>
+    Private Function OpenMonth(ByVal month As String) As Bprnkyumei.frmmeipr
+        Dim f As New Bprnkyumei.frmmeipr()
+        f.Show()
+        Application.DoEvents()
+        Fill(f, "Textex1", month)
+        Return f
+    End Function
+
+    ''' <summary>はい, and OK in the print dialog.</summary>
+    Private Sub PrintSlips(ByVal f As Form)
+        Ctl(f, "Button1").Focus()
+        Application.DoEvents()
+        Answer(DialogResult.OK)
+        Click(f, "Button1")
+    End Sub
+
     <Fact>
     Public Sub PrintsTwoSlipsAPageWithRates()
         NewWorkFolder()
@@ -10,20 +27,14 @@ Public Class PayslipPrintTests
             EnterSalary(4, AddEmployee("社員" & i, "ｼｬｲﾝ"), 250000)
         Next
         AddEmployee("未入力", "ﾐﾆｭｳﾘｮｸ")
-        Dim f As New Bprnkyumei.frmmeipr()
-        f.Show()
-        Application.DoEvents()
-        Fill(f, "Textex1", "4")
+        Dim f = OpenMonth("4")
         Fill(f, "Textex2", "1")
         ' Only the three employees with a saved April record are listed.
         Assert.Equal("3.社員3", Ctl(f, "lblnamae3").Text.Trim())
         Assert.Equal("", Ctl(f, "lblnamae4").Text)
         Fill(f, "Textex3", "3")
-        Ctl(f, "Button1").Focus()
-        Application.DoEvents()
         Dim since = DateTime.Now
-        Answer(DialogResult.OK)
-        Click(f, "Button1")
+        PrintSlips(f)
         Dim pdf = PrintedSince(since).Single()
         Dim pages = PdfText(pdf).Split(ChrW(12))
         Assert.Equal(2, PdfPages(pdf))
@@ -49,17 +60,11 @@ Public Class PayslipPrintTests
                                                                              Fill(h, "suutinyu2", "1200")
                                                                              Ctl(h, "Button1").Focus()
                                                                          End Sub)
-        Dim f As New Bprnkyumei.frmmeipr()
-        f.Show()
-        Application.DoEvents()
-        Fill(f, "Textex1", "4")
+        Dim f = OpenMonth("4")
         Fill(f, "Textex2", "1")
         Fill(f, "Textex3", "1")
-        Ctl(f, "Button1").Focus()
-        Application.DoEvents()
         Dim since = DateTime.Now
-        Answer(DialogResult.OK)
-        Click(f, "Button1")
+        PrintSlips(f)
         Assert.Contains("7:50", PrintedWith(since, "日曜出勤者").Replace(" ", ""))
     End Sub
 
@@ -70,18 +75,12 @@ Public Class PayslipPrintTests
         RegisterCompany()
         EnterSalary(4, AddEmployee("社員1", "ｼｬｲﾝ"), 250000)
         EnterSalary(4, AddEmployee("社員2", "ｼｬｲﾝ"), 250000)
-        Dim f As New Bprnkyumei.frmmeipr()
-        f.Show()
-        Application.DoEvents()
-        Fill(f, "Textex1", "4")
+        Dim f = OpenMonth("4")
         Fill(f, "Textex2", "1")
         Fill(f, "Textex3", "1")
         Fill(f, "Textex2", "2")
-        Ctl(f, "Button1").Focus()
-        Application.DoEvents()
         Dim printed = NamesPrinted(f)
-        Answer(DialogResult.OK)
-        Click(f, "Button1")
+        PrintSlips(f)
         Assert.Equal({"社員2"}, printed)
         f.Dispose()
     End Sub

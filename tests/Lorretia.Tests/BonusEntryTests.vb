@@ -24,6 +24,17 @@ Public Class BonusEntryTests
         Return OpenLorretiaForm("frmnamae")
     End Function
 
+    ''' <summary>Bonus 1's list, the employee chosen: the base-amount screen (frmshokihon) with the amount and rate typed.</summary>
+    Private Function TypeBaseAmount(ByVal employee As Integer, ByVal amount As String, ByVal rate As String) As Form
+        Dim list = OpenList(1)
+        Fill(list, "suutinyu", CStr(employee))
+        PressKey(list, "suutinyu", Keys.Enter)
+        Dim kihon = OpenLorretiaForm("frmshokihon")
+        Fill(kihon, "suutinyu0", amount)
+        Fill(kihon, "suutinyu1", rate)
+        Return kihon
+    End Function
+
     <Fact>
     Public Sub ListIsPagedAndMarksFinished()
         NewWorkFolder()
@@ -83,18 +94,12 @@ Public Class BonusEntryTests
         NewWorkFolder()
         RegisterCompany()
         Dim e As Integer = AddEmployee("山田太郎", "ﾔﾏﾀﾞﾀﾛｳ")
-        Dim list = OpenList(1)
-        Fill(list, "suutinyu", CStr(e))
-        PressKey(list, "suutinyu", Keys.Enter)
-        Dim kihon = OpenLorretiaForm("frmshokihon")
-        Fill(kihon, "suutinyu0", "500000")
-        Fill(kihon, "suutinyu1", "2")
+        Dim kihon = TypeBaseAmount(e, "500000", "2")
         Ctl(kihon, "suutinyu0").Focus()
         Application.DoEvents()
         Assert.Equal(500000.0, Val(Ctl(kihon, "suutinyu0").Text.Replace(",", "")))
         Assert.Equal(2.0, Val(Ctl(kihon, "suutinyu1").Text))
         kihon.Dispose()
-        list.Dispose()
     End Sub
 
     <Fact>
@@ -103,12 +108,7 @@ Public Class BonusEntryTests
         RegisterCompany()
         Dim e As Integer = AddEmployee("山田太郎", "ﾔﾏﾀﾞﾀﾛｳ")
         For Each button As String In {"Button2", "Button3"}
-            Dim list = OpenList(1)
-            Fill(list, "suutinyu", CStr(e))
-            PressKey(list, "suutinyu", Keys.Enter)
-            Dim kihon = OpenLorretiaForm("frmshokihon")
-            Fill(kihon, "suutinyu0", "500000")
-            Fill(kihon, "suutinyu1", "1")
+            Dim kihon = TypeBaseAmount(e, "500000", "1")
             Ctl(kihon, "suutinyu2").Focus()
             Click(kihon, "Button1")
             Click(OpenLorretiaForm("frmshomei"), button)
